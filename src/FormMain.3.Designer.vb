@@ -1,0 +1,62 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblFreetextText09 As System.Windows.Forms.Label
+    Friend WithEvents TlpFreetext10 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LblFreetextHead10 As System.Windows.Forms.Label
+    Friend WithEvents LblFreetextText10 As System.Windows.Forms.Label
+    Friend WithEvents TimerApplication As System.Windows.Forms.Timer
+    Friend WithEvents PnlAnimationScale As System.Windows.Forms.Panel
+    Friend WithEvents BtnAnimationScale As System.Windows.Forms.Button
+    Friend WithEvents GrbAnimationScale As System.Windows.Forms.GroupBox
+    Friend WithEvents LblAnimationScaleName As System.Windows.Forms.Label
+    Friend WithEvents LblAnimationScaleNet As System.Windows.Forms.Label
+    Friend WithEvents LblAnimationScaleUm As System.Windows.Forms.Label
+    Friend WithEvents ConnectScaleMenuStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectScale1MenuStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectScale2MenuStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectScale3MenuStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectScale4MenuStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectScale5MenuStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectScale6MenuStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblDescrProductScale As System.Windows.Forms.Label
+    Friend WithEvents LblProductScale As System.Windows.Forms.Label
+    Friend WithEvents LblDescrCustomerScale As System.Windows.Forms.Label
+    Friend WithEvents LblCustomerScale As System.Windows.Forms.Label
+    Friend WithEvents LblDescrPriceScale As System.Windows.Forms.Label
+    Friend WithEvents TlpPriceScale As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LblPriceScale As System.Windows.Forms.Label
+    Friend WithEvents LblUmPriceScale As System.Windows.Forms.Label
+    Friend WithEvents LblDescrAmountScale As System.Windows.Forms.Label
+    Friend WithEvents TlpAmountScale As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LblAmountScale As System.Windows.Forms.Label
+    Friend WithEvents LblUmAmountScale As System.Windows.Forms.Label
+    Friend WithEvents DataSetMain As PC_Trace.DataSetMain
+    Friend WithEvents CategoriesBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CategoriesTableAdapter As PC_Trace.DataSetMainTableAdapters.CategoriesTableAdapter
+    Friend WithEvents CustomersBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CustomersTableAdapter As PC_Trace.DataSetMainTableAdapters.CustomersTableAdapter
+    Friend WithEvents FreetextBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FreetextTableAdapter As PC_Trace.DataSetMainTableAdapters.FreetextTableAdapter
+    Friend WithEvents ProductsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ProductsTableAdapter As PC_Trace.DataSetMainTableAdapters.ProductsTableAdapter
+    Friend WithEvents TransactionsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TransactionsTableAdapter As PC_Trace.DataSetMainTableAdapters.TransactionsTableAdapter
+    Friend WithEvents FillDatabaseBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents TxbCountRecord As System.Windows.Forms.TextBox
+    Friend WithEvents ArchivioBilanciaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListaPesateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PnlTransaction As System.Windows.Forms.Panel
+    Friend WithEvents PnlInOut As System.Windows.Forms.Panel
+    Friend WithEvents LblInOut As System.Windows.Forms.Label
+    Friend WithEvents FlpScaleList As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DettagliProduzioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DevicesBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DevicesTableAdapter As PC_Trace.DataSetMainTableAdapters.DevicesTableAdapter
+    Friend WithEvents SerialPortValidation As System.IO.Ports.SerialPort
+    Friend WithEvents GiacenzaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectScale7MenuStrip As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,7 @@
+Option Explicit On
+Option Strict On
+
+Partial Public Class FormMain
+    Inherits System.Windows.Forms.Form
+
+End Class
