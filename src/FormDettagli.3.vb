@@ -529,8 +529,8 @@ Partial Public Class FormDettagli
 
         ' Product and customer filters each carry two values, passed through in pairs and read
         ' back in pairs.
-        FormFilters.Item(0) = itemProduct(0)
-        FormFilters.Item(1) = itemProduct(1)
+        FormFilters.ProductItem(0) = itemProduct(0)
+        FormFilters.ProductItem(1) = itemProduct(1)
 
         FormFilters.CustomerItem(0) = itemCustomer(0)
         FormFilters.CustomerItem(1) = itemCustomer(1)
@@ -655,8 +655,8 @@ Partial Public Class FormDettagli
             checkProduct = 1
         Else
             checkProduct = 2
-            itemProduct(0) = FormFilters.Item(0)
-            itemProduct(1) = FormFilters.Item(1)
+            itemProduct(0) = FormFilters.ProductItem(0)
+            itemProduct(1) = FormFilters.ProductItem(1)
         End If
 
         itemCustomer(0) = String.Empty

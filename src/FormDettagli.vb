@@ -169,3 +169,12 @@ Imports System.Drawing.Printing
     End Sub
 
 End Class
+
+''' <summary>
+''' Stati di un campo del filtro (HIDDEN_FIELD, VISIBLE_FIELD, FILTERED_FIELD), con i valori di CheckState.
+''' </summary>
+Public Enum DettagliFilterOptions
+    NO_FILTER = CheckState.Unchecked
+    POSITIVO_FILTER = CheckState.Checked
+    NEGATIVO_FILTER = CheckState.Indeterminate
+End Enum

@@ -414,10 +414,10 @@ Partial Public Class FormGiacenze
             'PRINT SPECIFIC PAGE
             If DataGridInput.SelectedRows.Count < 2 Then
                 If TxbStartDate.Text = TxbEndDate.Text Then
-                    report.Title &= " " & get_tr("del") & " " & TxbStartDate.Text
+                    report.Title &= " " & tr("del") & " " & TxbStartDate.Text
                 Else
-                    report.Title &= " " & get_tr("dal") & " " & TxbStartDate.Text
-                    report.Title &= " " & get_tr("al") & " " & TxbEndDate.Text
+                    report.Title &= " " & tr("dal") & " " & TxbStartDate.Text
+                    report.Title &= " " & tr("al") & " " & TxbEndDate.Text
                 End If
             End If
 
@@ -454,10 +454,10 @@ Partial Public Class FormGiacenze
             'PRINT SPECIFIC PAGE
             If DataGridOutput.SelectedRows.Count < 2 Then
                 If TxbStartDate.Text = TxbEndDate.Text Then
-                    report.Title &= " " & get_tr("del") & " " & TxbStartDate.Text
+                    report.Title &= " " & tr("del") & " " & TxbStartDate.Text
                 Else
-                    report.Title &= " " & get_tr("dal") & " " & TxbStartDate.Text
-                    report.Title &= " " & get_tr("al") & " " & TxbEndDate.Text
+                    report.Title &= " " & tr("dal") & " " & TxbStartDate.Text
+                    report.Title &= " " & tr("al") & " " & TxbEndDate.Text
                 End If
             End If
 

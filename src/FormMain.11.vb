@@ -243,6 +243,8 @@ Partial Public Class FormMain
 
     End Sub
 
+    Private freetextPageCount As Integer
+
     Private Function SetDataTransaction(ByVal scale As Integer, ByVal str As String) As Boolean
 
         Try

@@ -118,7 +118,7 @@ Partial Public Class FormMain
     ''' <summary>
     ''' Each of the nine scales defaults to 3 decimals until another value is written.
     ''' </summary>
-    Private scaleDecimals() As Integer = {3, 3, 3, 3, 3, 3, 3, 3, 3}
+    Private scaleDecimals() As Integer? = {3, 3, 3, 3, 3, 3, 3, 3, 3}
 #End Region
 
     ''' <summary>

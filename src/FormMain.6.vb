@@ -151,7 +151,7 @@ Partial Public Class FormMain
         Dim connectionString As String = ResolveConnectionString()
         ' Writes the setting only when the resolved string differs.
         If Not My.Settings.DatabaseConnectionString = connectionString Then
-            My.Settings.DatabaseConnectionString = connectionString
+            My.Settings("DatabaseConnectionString") = connectionString
         End If
 
         Dim databaseManager As New DatabaseManagement

@@ -1,7 +1,7 @@
 Imports System.Globalization
 Imports System.Data.OleDb
 Imports Microsoft.VisualBasic
-Imports PC_Trace.DBPinnacle.DataSetMainTableAdapters
+Imports PC_Trace.DataSetMainTableAdapters
 
 Partial Public Class FormMain
    Inherits System.Windows.Forms.Form

@@ -656,8 +656,8 @@ Public Class FormPesate
             dialogForm.InOutItem = String.Empty
             dialogForm.PerUnitItem = String.Empty
             dialogForm.CategoryItem = String.Empty
-            dialogForm.ProductsItem(0) = String.Empty
-            dialogForm.ProductsItem(1) = String.Empty
+            dialogForm.ProductItem(0) = String.Empty
+            dialogForm.ProductItem(1) = String.Empty
             dialogForm.CustomerItem(0) = String.Empty
             dialogForm.CustomerItem(1) = String.Empty
             Dim index As Integer = 0
@@ -671,8 +671,8 @@ Public Class FormPesate
             dialogForm.InOutItem = FormDettagli.InOutItem
             dialogForm.PerUnitItem = FormDettagli.PerUnitItem
             dialogForm.CategoryItem = FormDettagli.CategoryItem
-            dialogForm.ProductsItem(0) = FormDettagli.ProductsItem(0)
-            dialogForm.ProductsItem(1) = FormDettagli.ProductsItem(1)
+            dialogForm.ProductItem(0) = FormDettagli.ProductItem(0)
+            dialogForm.ProductItem(1) = FormDettagli.ProductItem(1)
             dialogForm.CustomerItem(0) = FormDettagli.CustomerItem(0)
             dialogForm.CustomerItem(1) = FormDettagli.CustomerItem(1)
             Dim index As Integer = 0
@@ -773,16 +773,16 @@ Public Class FormPesate
             FormDettagli.visualCategory = DettagliFilterOptions.NEGATIVO_FILTER
             FormDettagli.CategoryItem = dialogForm.CategoryItem
         End If
-        FormDettagli.ProductsItem(0) = String.Empty
-        FormDettagli.ProductsItem(1) = String.Empty
+        FormDettagli.ProductItem(0) = String.Empty
+        FormDettagli.ProductItem(1) = String.Empty
         If dialogForm.ChbProduct.CheckState = CheckState.Unchecked Then
             FormDettagli.visualProduct = DettagliFilterOptions.NO_FILTER
         ElseIf dialogForm.ChbProduct.CheckState = CheckState.Checked Then
             FormDettagli.visualProduct = DettagliFilterOptions.POSITIVO_FILTER
         Else
             FormDettagli.visualProduct = DettagliFilterOptions.NEGATIVO_FILTER
-            FormDettagli.ProductsItem(0) = dialogForm.ProductsItem(0)
-            FormDettagli.ProductsItem(1) = dialogForm.ProductsItem(1)
+            FormDettagli.ProductItem(0) = dialogForm.ProductItem(0)
+            FormDettagli.ProductItem(1) = dialogForm.ProductItem(1)
         End If
 
         FormDettagli.CustomerItem(0) = String.Empty

@@ -35,4 +35,37 @@ Partial Public Class FormTrasmissione
     ''' </summary>
     Private timeStart As Date
 
+    ''' <summary>
+    ''' Records selected for the whole transfer; a scale's RecordCounter past it marks its list as finished.
+    ''' </summary>
+    Public Property MaxRecords As Integer
+        Get
+            Return totalRecords
+        End Get
+        Set(value As Integer)
+            totalRecords = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Steps of each record: 1, or the description rows when descriptions travel too.
+    ''' </summary>
+    Public Property MaxSubRecords As Integer
+        Get
+            Return totalSubRecords
+        End Get
+        Set(value As Integer)
+            totalSubRecords = value
+        End Set
+    End Property
+
+    Public Property StartTime As Date
+        Get
+            Return timeStart
+        End Get
+        Set(value As Date)
+            timeStart = value
+        End Set
+    End Property
+
 End Class

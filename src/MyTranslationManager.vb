@@ -303,3 +303,24 @@ Friend Module MyTranslationManager
     End Class
 
 End Module
+
+Namespace My
+
+    ''' <summary>
+    ''' Unica istanza del gestore delle traduzioni, inizializzata al primo uso con la lingua di My.Settings.Language
+    ''' </summary>
+    <HideModuleName()> _
+    Friend Module LanguagesProperties
+        Private initialized As Boolean
+
+        Friend ReadOnly Property Languages() As Global.PC_Trace.MyTranslationManager.TranslationManager
+            Get
+                If Not initialized Then
+                    initialized = True
+                    Global.PC_Trace.MyTranslationManager.TranslationManager.Default.Initialize()
+                End If
+                Return Global.PC_Trace.MyTranslationManager.TranslationManager.Default
+            End Get
+        End Property
+    End Module
+End Namespace

@@ -1281,7 +1281,12 @@ Namespace My
         ''' <summary>
         ''' GESTIONE DEGLI UPGRADE TRA UNA VERSIONE E L'ALTRA
         ''' </summary>
+        Private Shared versionChecked As Boolean
+
         Private Shared Sub CheckNewVersion()
+            ' Mono raises SettingsLoaded again from Reload: the upgrade runs once.
+            If versionChecked Then Return
+            versionChecked = True
             If My.Settings.Properties("NewVersion") IsNot Nothing AndAlso CBool(My.Settings("NewVersion")) Then
                 ' Effettuo l'upgrade delle settings
                 My.Settings.Upgrade()
