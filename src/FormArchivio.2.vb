@@ -53,7 +53,7 @@ Partial Class FormArchivio
     ''' This handler never sets e.Cancel, because e is not passed to RequestSave. The close
     ''' therefore goes ahead whatever RequestSave does.
     ''' </summary>
-    Private Sub FormArchivio_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormArchivio_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RequestSave()
     End Sub
 End Class

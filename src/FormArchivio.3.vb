@@ -6,7 +6,7 @@ Partial Public Class FormArchivio
     ''' between the counting and pricing layouts. The form stays minimized during this and is
     ''' restored in the Shown handler.
     ''' </summary>
-    Private Sub FormArchivio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormArchivio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = tr("Archivio Bilance")
         UndoToolStrip.Text = tr("Annulla Modifiche")
         SaveToolStrip.Text = tr("Salva")
@@ -201,7 +201,7 @@ Partial Public Class FormArchivio
     ''' The MDI children are cascaded first, then this window is restored. It is maximized only when
     ''' fState is Maximized. Any other state gives Normal.
     ''' </summary>
-    Private Sub FormArchivio_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormArchivio_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         FormMain.LayoutMdi(MdiLayout.Cascade)
         If fState = FormWindowState.Maximized Then
             Me.WindowState = FormWindowState.Maximized

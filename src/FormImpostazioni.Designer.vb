@@ -393,7 +393,6 @@ Partial Class FormImpostazioni
         Me.NumPort.Name = "NumPort"
         Me.NumPort.Size = New System.Drawing.Size(80, 21)
         Me.NumPort.TabIndex = 3
-        Me.NumPort.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumPort.Value = New Decimal(New Integer() {2101, 0, 0, 0})
         '
         'GrbMemory
@@ -508,7 +507,6 @@ Partial Class FormImpostazioni
         Me.NumRemoteValidationTimeout.Name = "NumRemoteValidationTimeout"
         Me.NumRemoteValidationTimeout.Size = New System.Drawing.Size(60, 21)
         Me.NumRemoteValidationTimeout.TabIndex = 5
-        Me.NumRemoteValidationTimeout.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumRemoteValidationTimeout.Value = New Decimal(New Integer() {5, 0, 0, 0})
         '
         'GrbRange

@@ -307,6 +307,7 @@ Partial Public Class FormMain
                                         progrV = CInt(New Random().Next(1000).ToString.PadLeft(3, "0"c) & progrX)
                                     End While
                                     drN.Item("Progressive") = progrV
+                                    drN.EndEdit()
                                     bdS.EndEdit()
                                     ' Original and copy share the new progressive, which links the
                                     ' unload to its source.
@@ -709,6 +710,7 @@ Partial Public Class FormMain
                             Try
                                 ' Validate ends edits in bound controls before the save.
                                 Me.Validate()
+                                drx.EndEdit()
                                 TransactionsBindingSource.EndEdit()
                                 TransactionsTableAdapter.Update(Me.DataSetMain.Transactions)
                                 UpdateCurrentTransaction(True)

@@ -473,6 +473,9 @@ Partial Public Class FormMain
         While DevicesBindingSource.Count > 13
             DevicesBindingSource.RemoveAt(DevicesBindingSource.Count - 1)
         End While
+        ' EndEdit commits the current row: on the last one, the row added last is saved too (Mono's
+        ' AddNew leaves the position where it was).
+        DevicesBindingSource.MoveLast()
         DevicesBindingSource.EndEdit()
         DevicesTableAdapter.Update(DataSetMain.Devices)
 
@@ -507,6 +510,7 @@ Partial Public Class FormMain
             While ProductsBindingSource.Count > 10000
                 Me.ProductsBindingSource.RemoveAt(ProductsBindingSource.Count - 1)
             End While
+            Me.ProductsBindingSource.MoveLast()
             Me.ProductsBindingSource.EndEdit()
             Me.ProductsTableAdapter.Update(Me.DataSetMain.Products)
         End If
@@ -522,6 +526,7 @@ Partial Public Class FormMain
             While FreetextBindingSource.Count > 10
                 Me.FreetextBindingSource.RemoveAt(FreetextBindingSource.Count - 1)
             End While
+            Me.FreetextBindingSource.MoveLast()
             Me.FreetextBindingSource.EndEdit()
             Me.FreetextTableAdapter.Update(Me.DataSetMain.Freetext)
         End If
@@ -544,6 +549,7 @@ Partial Public Class FormMain
             While CustomersBindingSource.Count > 1000
                 Me.CustomersBindingSource.RemoveAt(CustomersBindingSource.Count - 1)
             End While
+            Me.CustomersBindingSource.MoveLast()
             Me.CustomersBindingSource.EndEdit()
             Me.CustomersTableAdapter.Update(Me.DataSetMain.Customers)
         End If
@@ -561,6 +567,7 @@ Partial Public Class FormMain
             While CategoriesBindingSource.Count > 100
                 Me.CategoriesBindingSource.RemoveAt(CategoriesBindingSource.Count - 1)
             End While
+            Me.CategoriesBindingSource.MoveLast()
             Me.CategoriesBindingSource.EndEdit()
             Me.CategoriesTableAdapter.Update(Me.DataSetMain.Categories)
         End If

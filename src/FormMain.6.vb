@@ -113,7 +113,7 @@ Partial Public Class FormMain
         holdAutoSync = False
 
         ' Decimal separator
-        currentSeparator = My.Computer.Info.InstalledUICulture.NumberFormat.CurrencyDecimalSeparator
+        currentSeparator = CurrentCulture.NumberFormat.CurrencyDecimalSeparator
 
         'Network parameters
         connectionMode = My.Settings.ConnectionMode

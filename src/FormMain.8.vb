@@ -349,6 +349,7 @@ Partial Public Class FormMain
          ' either way.
          Try
             Me.Validate()
+            newRow.EndEdit()
             TransactionsBindingSource.EndEdit()
             TransactionsTableAdapter.Update(Me.DataSetMain.Transactions)
 

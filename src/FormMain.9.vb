@@ -581,18 +581,18 @@ Partial Public Class FormMain
                                         deviceStatus(deviceId) = 8
                                         GetDataTransaction(deviceId)
                                     End If
+                                ElseIf readDataString.Chars(1) = "H" And readDataString.Length > 10 Then
+                                    deviceStatus(deviceId) = 5
+                                    Dim programValue As String = readDataString.Substring(7, 2)
+                                    If IsNumeric(programValue) Then
+                                        ' The two digits at index 7 set the program, which is applied
+                                        ' and kept in My.Settings.MasterProgram.
+                                        masterProgram = programValue
+                                        SetScaleProgramParameters(masterProgram)
+                                        My.Settings.MasterProgram = masterProgram
+                                    End If
+                                    GetWeight(deviceId)
                                 End If
-                            ElseIf readDataString.Chars(1) = "H" And readDataString.Length > 10 Then
-                                deviceStatus(deviceId) = 5
-                                Dim programValue As String = readDataString.Substring(7, 2)
-                                If IsNumeric(programValue) Then
-                                    ' The two digits at index 7 set the program, which is applied
-                                    ' and kept in My.Settings.MasterProgram.
-                                    masterProgram = programValue
-                                    SetScaleProgramParameters(masterProgram)
-                                    My.Settings.MasterProgram = masterProgram
-                                End If
-                                GetWeight(deviceId)
                             End If
                         End If
                     End If

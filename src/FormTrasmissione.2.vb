@@ -75,6 +75,10 @@ Partial Public Class FormTrasmissione
             Controls.Find("LblDecsrTransmission" & n, True)(0).Text = tr("in corso") & "..."
             Controls.Find("LblDescrTime" & n, True)(0).Text = tr("al termine dell'operazione") & "..."
             Controls.Find("LblTime" & n, True)(0).Text = "..."
+            ' Mono draws no text in a label lower than a line: the status and record rows, 12
+            ' pixels in the designer, get the height of a line of text.
+            Controls.Find("TlpStatus" & n, True)(0).Height = Font.Height
+            Controls.Find("TlpRecord" & n, True)(0).Height = Font.Height
         Next
         FormMain.DataTransfer = True
     End Sub

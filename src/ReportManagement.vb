@@ -263,8 +263,8 @@ Public Class ReportManagement
     End Sub
 
     ''' <summary>
-    ''' Each column is as wide as its longest text; when they do not fit in the page all are
-    ''' narrowed in proportion and the texts cut.
+    ''' Each column is as wide as its longest text; when they do not fit in the page the widest
+    ''' are narrowed to one common width and their texts cut, so numbers and short texts stay whole.
     ''' </summary>
     Private Sub SetColumnsCoord(ByVal g As Graphics, ByVal l As Single, ByVal w As Single)
         Dim widths(Me.printColumns.Count - 1) As Single
@@ -275,7 +275,7 @@ Public Class ReportManagement
             widths(i) = Math.Max(g.MeasureString(Me.printColumns(i).HeaderText, Me.SKeyPrint).Width, _
                                  g.MeasureString(If(longest, String.Empty), Me.SKeyPrint).Width) + ColumnGap
             ' Numbers stay right aligned as in the grid.
-            Me.columnFormat(i) = New StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip) With {.Trimming = StringTrimming.EllipsisCharacter}
+            Me.columnFormat(i) = New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
             Select Case Me.printColumns(i).InheritedStyle.Alignment
                 Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
                     Me.columnFormat(i).Alignment = StringAlignment.Far
@@ -283,11 +283,23 @@ Public Class ReportManagement
                     Me.columnFormat(i).Alignment = StringAlignment.Center
             End Select
         Next
-        Dim scale As Single = Math.Min(1, w / Math.Max(1, widths.Sum()))
+        If widths.Sum() > w Then
+            Dim sorted As Single() = widths.OrderBy(Function(width) width).ToArray()
+            Dim room As Single = w
+            Dim common As Single = w
+            For k As Integer = 0 To sorted.Length - 1
+                common = room / (sorted.Length - k)
+                If sorted(k) > common Then Exit For
+                room -= sorted(k)
+            Next
+            For i As Integer = 0 To widths.Length - 1
+                widths(i) = Math.Min(widths(i), common)
+            Next
+        End If
         ReDim Me.columnCoord(Me.printColumns.Count)
         Me.columnCoord(0) = l
         For i As Integer = 0 To Me.printColumns.Count - 1
-            Me.columnCoord(i + 1) = Me.columnCoord(i) + widths(i) * scale
+            Me.columnCoord(i + 1) = Me.columnCoord(i) + widths(i)
         Next
     End Sub
 
@@ -315,7 +327,7 @@ Public Class ReportManagement
 
         Dim pageText As String = tr("Pagina") & " " & Me.countPage.ToString()
         Dim pageWidth As Single = e.Graphics.MeasureString(pageText, Me.SBodyPrint).Width
-        Dim titleFormat As New StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip) With {.Trimming = StringTrimming.EllipsisCharacter}
+        Dim titleFormat As New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
         e.Graphics.DrawString(Me.reportTitle, Me.STitlePrint, Brushes.Black, New RectangleF(l, nCurrentTop, Math.Max(1, w - pageWidth), Me.STitlePrint.GetHeight(e.Graphics)), titleFormat)
         e.Graphics.DrawString(pageText, Me.SBodyPrint, Brushes.Black, l + w - pageWidth, nCurrentTop)
         nCurrentTop += Me.STitlePrint.GetHeight(e.Graphics) + LineLeading * 5

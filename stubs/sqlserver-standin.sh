@@ -25,9 +25,13 @@ here=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 project=$here/SqlServerStandIn
 exe=$project/bin/standin/SqlServerStandIn.exe
 
-if [ ! -f "$exe" ] || [ -n "$(find "$project" -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' \) -newer "$exe")" ]; then
-    dotnet build "$project/SqlServerStandIn.vbproj" -c Release -o "$project/bin/standin" -nologo -v quiet >&2
-fi
+# One build at a time, when two starts come together.
+(
+    flock 9
+    if [ ! -f "$exe" ] || [ -n "$(find "$project" -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' \) -newer "$exe")" ]; then
+        dotnet build "$project/SqlServerStandIn.vbproj" -c Release -o "$project/bin/standin" -nologo -v quiet >&2
+    fi
+) 9>"${TMPDIR:-/tmp}/sqlserver-standin-build.lock"
 
 if [ -n "$appdir" ]; then
     mkdir -p "$appdir"

@@ -1,5 +1,8 @@
 Imports PC_Trace
 
+' Forms built on several test threads at once crash Mono's WinForms: the classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class CoreTests
 
     <Fact>

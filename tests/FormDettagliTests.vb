@@ -27,7 +27,7 @@ Public Class FormDettagliTests
             free.Start()
             Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
             free.Stop()
-            server = Process.Start(New ProcessStartInfo("sh", """" & Path.Combine(Root, "stubs", "sqlserver-standin.sh") & """ " & port & " """ & data & """") With {
+            server = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Root, "stubs", "sqlserver-standin.sh") & """ " & port & " """ & data & """") With {
                 .UseShellExecute = False, .RedirectStandardOutput = True})
             Assert.Contains("listening", server.StandardOutput.ReadLine())
 
@@ -40,6 +40,8 @@ Public Class FormDettagliTests
             settings("DatabaseConnectionString") = "Data Source=127.0.0.1," & port & ";Initial Catalog=PCTraceDetails;User Id=pctrace;Password=pctrace;"
             File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
             Call New DatabaseManagement().CreateTables()
+            ' The lists as a new installation has them (13 devices, 10 free texts, ...).
+            Call New SetEmptyDatabase().Initialize(True, True, True, True, True, False)
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -135,7 +137,11 @@ Public Class FormDettagliTests
     End Function
 
     Private Shared Sub CloseAll()
-        Global.PC_Trace.My.Forms.FormMain.Close()
+        Dim main As FormMain = Global.PC_Trace.My.Forms.FormMain
+        For Each child As Form In main.MdiChildren
+            child.Close()
+        Next
+        main.Close()
         Application.DoEvents()
     End Sub
 
@@ -293,7 +299,8 @@ Public Class FormDettagliTests
             Assert.Contains("Data: " & Now.Date.ToShortDateString() & "\tab Ora: " & Now.Date.AddHours(10).ToShortTimeString() & "\par", text)
             Assert.Contains("Modo: " & UtilityFunctions.OUTPUT & "\tab Tipo: " & UtilityFunctions.PESO & "\par", text)
             Assert.Contains("Netto (kg): " & 45.75D.ToString() & "\tab Tara (kg): " & 5D.ToString() & "\par", text)
-            Assert.Contains("Importo: " & 91.5D.ToString() & "\par", text)
+            ' Amounts come back with the two decimals of their SQL column.
+            Assert.Contains("Importo: " & 91.5D.ToString("F2") & "\par", text)
             Assert.Contains("Prodotto: A1 Pere\par", text)
             Assert.Contains("Cliente/Fornitore: C1 Rossi\par", text)
             Assert.Contains("Testo libero 1: Lotto 7\par", text)

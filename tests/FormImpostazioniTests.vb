@@ -1,61 +1,29 @@
 ' The windows behind FormMain's Strumenti > Impostazioni menu (FormImpostazioni through FormMain's own
-' handler) and SetEmptyDatabase, against the SQL Server stand-in (stubs/sqlserver-standin.sh). The
-' tests start it themselves on a free port with a folder of their own, point My.Settings at it
-' the way a user does in the settings (remote database on 127.0.0.1), give the new database its
-' standard rows and stop it at the end.
+' handler) and SetEmptyDatabase, against the SQL Server stand-in (SqlServerStandIn.vb): a database of
+' this class's own, reached the way a user sets it in the settings (remote database on 127.0.0.1)
+' and holding the rows of a new installation.
 Imports System.IO
 Imports PC_Trace
 Imports PC_Trace.DataSetMainTableAdapters
 
+<Collection("SqlServer")>
 Public Class FormImpostazioniTests
-    Implements IClassFixture(Of FormImpostazioniTests.SqlServer)
 
-    Public Class SqlServer
-        Implements IDisposable
+    Private Const DATABASE_NAME As String = "FormImpostazioni"
 
-        Public ReadOnly Port As Integer
-        Private ReadOnly root As String
-        Private ReadOnly server As Process
-
-        Public Sub New()
-            Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-            Do Until File.Exists(Path.Combine(dir.FullName, "stubs", "sqlserver-standin.sh"))
-                dir = dir.Parent
-            Loop
-            root = Path.Combine(Path.GetTempPath(), "pctrace-settings-" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(root)
-            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            free.Start()
-            Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
-            free.Stop()
-            server = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(dir.FullName, "stubs", "sqlserver-standin.sh") & """ " & Port & " """ & root & """") With {
-                .UseShellExecute = False, .RedirectStandardOutput = True})
-            ' Ready once it prints that it listens.
-            Assert.Contains("listening", server.StandardOutput.ReadLine())
-
-            Dim settings = Global.PC_Trace.My.Settings
-            settings.RemoteDatabaseEnabled = True
-            settings.RemoteServerSQL = "127.0.0.1," & Port
-            settings.RemoteDatabaseName = "PCTraceSettings"
-            settings.RemoteDatabaseUser = "pctrace"
-            settings.RemoteDatabasePassword = "pctrace"
-            settings("DatabaseConnectionString") = "Data Source=127.0.0.1," & Port & ";Initial Catalog=PCTraceSettings;User Id=pctrace;Password=pctrace;"
-            ' FormMain_Load skips CreateDatabase (integrated security on master) when the file it
-            ' names is there, as at every start after the first.
-            File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
-            Dim database As New DatabaseManagement
-            database.CreateTables()
-            ' The rows a database holds from its first start on.
-            Dim setEmptyDb As New SetEmptyDatabase
-            setEmptyDb.Initialize(True, True, True, True, True, True)
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            If Not server.HasExited Then server.Kill()
-            server.WaitForExit()
-            Directory.Delete(root, True)
-        End Sub
-    End Class
+    Public Sub New(server As SqlServerStandIn)
+        server.UseNewDatabase(DATABASE_NAME)
+        Dim settings = Global.PC_Trace.My.Settings
+        settings.RemoteDatabaseEnabled = True
+        settings.RemoteServerSQL = "127.0.0.1," & server.Port
+        settings.RemoteDatabaseName = DATABASE_NAME
+        settings.RemoteDatabaseUser = "pctrace"
+        settings.RemoteDatabasePassword = "pctrace"
+        ' FormMain_Load skips CreateDatabase (integrated security on master) when the file it
+        ' names is there, as at every start after the first.
+        File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
+        If Count("Devices") = 0 Then Call New SetEmptyDatabase().Initialize(True, True, True, True, True, True)
+    End Sub
 
     Private Shared Function Count(table As String) As Integer
         Dim ds As New DataSetMain
@@ -75,7 +43,7 @@ Public Class FormImpostazioniTests
     ''' other windows call back.
     ''' </summary>
     Private Shared Function OpenFormMain() As FormMain
-        Dim main As FormMain = Global.PC_Trace.My.MyProject.Forms.FormMain
+        Dim main As FormMain = Global.PC_Trace.My.Forms.FormMain
         main.Show()
         Application.DoEvents()
         Return main

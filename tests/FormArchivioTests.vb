@@ -1,0 +1,312 @@
+' FormArchivio (Visualizza > Archivio Bilancia) against the SQL Server stand-in (SqlServerStandIn.vb)
+' and, for the transfers, the device stand-in (stubs/devices-standin.sh). FormMain is started as the
+' program shows it after the licence check, each test on a database of its own, and the archive is
+' opened from its menu; every job goes through the window's own handlers. The modal windows on the
+' way (message boxes, search, descriptions, preview) are answered by a timer.
+Imports System.IO
+Imports System.Reflection
+Imports PC_Trace
+Imports PC_Trace.DataSetMainTableAdapters
+
+<Collection("SqlServer")>
+Public Class FormArchivioTests
+
+    Private Const Instance As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    Public Sub New(server As SqlServerStandIn)
+        Dim name As String = "FormArchivio" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        server.UseNewDatabase(name)
+        Dim settings = Global.PC_Trace.My.Settings
+        settings.RemoteDatabaseEnabled = True
+        settings.RemoteServerSQL = "127.0.0.1," & server.Port
+        settings.RemoteDatabaseName = name
+        settings.RemoteDatabaseUser = "pctrace"
+        settings.RemoteDatabasePassword = "pctrace"
+        settings.MemoryExpansion = False
+        settings.MasterProgram = 0
+        settings.DescriptionsEnabled = False
+        settings.ScaleMaster = 0
+        ' The rows a database holds from its first start on.
+        Call New SetEmptyDatabase().Initialize(True, True, True, True, True, True)
+        ' FormMain_Load skips CreateDatabase (integrated security on master) when the file it names is there.
+        File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
+    End Sub
+
+#Region "Helpers"
+
+    ''' <summary>FormMain's default instance shown, as after the licence check: it pads the new database.</summary>
+    Private Shared Function StartMain() As FormMain
+        Dim main As FormMain = Global.PC_Trace.My.Forms.FormMain
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>Visualizza > Archivio Bilancia.</summary>
+    Private Shared Function OpenArchive(main As FormMain) As FormArchivio
+        main.ArchivioBilanciaToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Dim archive As FormArchivio = Global.PC_Trace.My.Forms.FormArchivio
+        Assert.True(main.ChildIsOpen(archive))
+        Return archive
+    End Function
+
+    Private Shared Sub CloseAll()
+        Global.PC_Trace.My.Forms.FormMain.Close()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Wait(milliseconds As Integer, Optional done As Func(Of Boolean) = Nothing)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        Do While Now < until AndAlso (done Is Nothing OrElse Not done())
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+    End Sub
+
+    ''' <summary>Raises a protected Control event method (OnClick, OnMouseDown ...) as the user's action does.</summary>
+    Private Shared Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
+    Private Shared Sub Click(control As Control)
+        Raise(control, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Private Shared Sub Press(panel As Control)
+        Dim mouse As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+        Raise(panel, "OnMouseDown", mouse)
+        Raise(panel, "OnMouseUp", mouse)
+    End Sub
+
+    Private Shared Sub Key(form As Form, keyData As Keys)
+        Dim msg As New Message
+        GetType(FormArchivio).GetMethod("ProcessCmdKey", Instance).Invoke(form, {msg, keyData})
+    End Sub
+
+    ''' <summary>Types value into a grid cell and presses Enter.</summary>
+    Private Shared Sub Type(grid As DataGridView, row As Integer, column As String, value As String)
+        grid.CurrentCell = grid(column, row)
+        Assert.True(grid.BeginEdit(True))
+        grid.EditingControl.Text = value
+        Wait(50)
+        Assert.True(grid.EndEdit())
+    End Sub
+
+    ''' <summary>
+    ''' Runs act; meanwhile a timer hands each window that opens to the first pending answer, which
+    ''' returns True once it has dealt with (and closed) it. Gives back the answers left unused.
+    ''' </summary>
+    Private Shared Function Answering(act As Action, ParamArray answers As Func(Of Form, Boolean)()) As Integer
+        Dim pending As New List(Of Func(Of Form, Boolean))(answers)
+        Dim failure As Exception = Nothing
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       For Each window As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                           If pending.Count = 0 OrElse Not window.Visible Then Continue For
+                                           Try
+                                               If pending(0)(window) Then pending.RemoveAt(0)
+                                           Catch ex As Exception
+                                               failure = ex
+                                               pending.Clear()
+                                               window.Close()
+                                           End Try
+                                       Next
+                                       If pending.Count > 0 Then timer.Start()
+                                   End Sub
+            timer.Start()
+            act()
+        End Using
+        If failure IsNot Nothing Then Throw failure
+        Return pending.Count
+    End Function
+
+    Private Shared Function Showing(Of T As Form)(answer As Action(Of T)) As Func(Of Form, Boolean)
+        Return Function(window)
+                   If Not TypeOf window Is T Then Return False
+                   answer(CType(window, T))
+                   If window.Visible Then window.Close()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>A message box answered with result; its text is kept in said.</summary>
+    Private Shared Function Reply(result As DialogResult, Optional said As List(Of String) = Nothing) As Func(Of Form, Boolean)
+        Return Function(window)
+                   If window.GetType().Name <> "MessageBoxForm" Then Return False
+                   If said IsNot Nothing Then said.Add(String.Join(" ", window.Controls.Cast(Of Control).Select(Function(c) c.Text)) & window.Text)
+                   window.DialogResult = result
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Rows of a table as they are in the database: filled through a new adapter.</summary>
+    Private Shared Function Stored(Of T As DataTable)(fill As Action(Of DataSetMain), table As Func(Of DataSetMain, T)) As T
+        Dim data As New DataSetMain
+        fill(data)
+        Return table(data)
+    End Function
+
+    Private Shared Function StoredProducts() As DataSetMain.ProductsDataTable
+        Return Stored(Sub(d) Call New ProductsTableAdapter().Fill(d.Products), Function(d) d.Products)
+    End Function
+
+    Private Shared Function StoredCustomers() As DataSetMain.CustomersDataTable
+        Return Stored(Sub(d) Call New CustomersTableAdapter().Fill(d.Customers), Function(d) d.Customers)
+    End Function
+
+    ''' <summary>The row of a table with that ID.</summary>
+    Private Shared Function Row(table As DataTable, id As Integer) As DataRow
+        Return table.Select("ID = " & id).Single()
+    End Function
+
+    ''' <summary>Changes rows in the database through a new adapter, as another session would.</summary>
+    Private Shared Sub Store(change As Action(Of DataSetMain))
+        Dim data As New DataSetMain
+        Call New ProductsTableAdapter().Fill(data.Products)
+        Call New CustomersTableAdapter().Fill(data.Customers)
+        Call New CategoriesTableAdapter().Fill(data.Categories)
+        Call New FreetextTableAdapter().Fill(data.Freetext)
+        change(data)
+        Call New ProductsTableAdapter().Update(data.Products)
+        Call New CustomersTableAdapter().Update(data.Customers)
+        Call New CategoriesTableAdapter().Update(data.Categories)
+        Call New FreetextTableAdapter().Update(data.Freetext)
+    End Sub
+
+#End Region
+
+    <Fact>
+    Public Sub Explore()
+        Dim main As FormMain = StartMain()
+        Try
+            Dim archive As FormArchivio = OpenArchive(main)
+            Dim o2 As New Text.StringBuilder
+            Dim g = archive.DataGridProducts
+            Dim changed As Integer = 0
+            AddHandler g.CellValueChanged, Sub(sender, e) changed += 1
+            g.CurrentCell = g("ColumnProductName", 0)
+            g.BeginEdit(True)
+            g.EditingControl.Text = "Mele"
+            Wait(50)
+            o2.AppendLine("typed changed " & changed & " has " & archive.DataSetMain.HasChanges())
+            g.EndEdit()
+            Dim r = CType(archive.ProductsBindingSource.Current, DataRowView)
+            o2.AppendLine("ended changed " & changed & " has " & archive.DataSetMain.HasChanges() & " isedit " & r.IsEdit & " state " & r.Row.RowState.ToString & " proposed " & r.Row.HasVersion(DataRowVersion.Proposed))
+            Wait(50)
+            o2.AppendLine("after tick saved " & archive.Saved & " changed " & changed)
+            g.CurrentCell = g("ColumnProductName", 1)
+            o2.AppendLine("moved changed " & changed & " has " & archive.DataSetMain.HasChanges() & " isedit " & r.IsEdit & " state " & r.Row.RowState.ToString)
+            ' cell value set by code
+            g("ColumnProductCode", 3).Value = "X"
+            o2.AppendLine("code set changed " & changed & " has " & archive.DataSetMain.HasChanges())
+            File.WriteAllText("/tmp/fa/explore2.txt", o2.ToString)
+            Dim d As New DataSetMain
+            Call New ProductsTableAdapter().Fill(d.Products)
+            Call New CustomersTableAdapter().Fill(d.Customers)
+            Call New CategoriesTableAdapter().Fill(d.Categories)
+            Call New FreetextTableAdapter().Fill(d.Freetext)
+            Dim o As New Text.StringBuilder
+            For Each t As DataTable In {d.Products, d.Customers, d.Categories, d.Freetext}
+                o.AppendLine(t.TableName & " " & t.Rows.Count & " " & If(t.Rows.Count > 0, t.Rows(0)("ID") & ".." & t.Rows(t.Rows.Count - 1)("ID"), ""))
+            Next
+            o.AppendLine("main " & main.CustomersBindingSource.Count & " " & main.CustomersBindingSource.Filter & " / " & main.DataSetMain.Customers.Rows.Count)
+            File.WriteAllText("/tmp/fa/explore.txt", o.ToString)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheArchiveOpensFilledAndItsTabsKeysAndArrowsMoveThroughTheFourLists()
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d)
+                      Row(d.Products, 1)("Name") = "Mele"
+                      Row(d.Customers, 3)("Name") = "Rossi"
+                      Row(d.Categories, 99)("Name") = "Frutta"
+                      Row(d.Freetext, 10)("Head") = "Lotto"
+                  End Sub)
+            Dim archive As FormArchivio = OpenArchive(main)
+            Assert.Same(main, archive.MdiParent)
+            Assert.Equal(FormWindowState.Maximized, archive.WindowState)
+            ' Page 0 of the products, without the NESSUNO placeholder.
+            Assert.Equal(999, archive.DataGridProducts.RowCount)
+            Assert.Equal("Mele", archive.DataGridProducts("ColumnProductName", 0).Value)
+            Wait(100)
+            Assert.True(archive.Saved)
+            Assert.False(archive.SaveToolStrip.Enabled)
+
+            Key(archive, Keys.F6)
+            Assert.True(archive.GrbCustomers.Visible AndAlso Not archive.GrbProducts.Visible)
+            Assert.Equal(999, archive.DataGridCustomers.RowCount)
+            Assert.Equal("Rossi", archive.DataGridCustomers("ColumnCustomerName", 2).Value)
+            Click(archive.LblCategoriesButton)
+            Assert.True(archive.GrbCategories.Visible AndAlso Not archive.GrbCustomers.Visible)
+            Assert.Equal("Frutta", archive.DataGridCategories("ColumnCategoryName", 98).Value)
+            Key(archive, Keys.F8)
+            Assert.True(archive.GrbFreetext.Visible)
+            Assert.Equal("Lotto", archive.DataGridFreetext("ColumnFreetextHead", 9).Value)
+
+            Click(archive.LblCustomersButton)
+            Press(archive.BtnDownCustomer)
+            Press(archive.BtnDownCustomer)
+            Press(archive.BtnUpCustomer)
+            Press(archive.BtnDownCustomer)
+            Assert.Equal(2, archive.CustomersBindingSource.Position)
+            Wait(1000, Function() archive.TxbIdCustomer.Text = "3")
+            Assert.Equal("3", archive.TxbIdCustomer.Text)
+            ' A number typed in the box moves to that row.
+            archive.ActiveControl = archive.TxbIdCustomer
+            archive.TxbIdCustomer.Text = "25"
+            Assert.Equal(24, archive.CustomersBindingSource.Position)
+            Assert.Equal(25, archive.DataGridCustomers.CurrentRow.Cells("ColumnCustomerId").Value)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditsAreSavedUndoneOrSavedOnCloseAndAreThereAtTheNextStart()
+        Dim main As FormMain = StartMain()
+        Try
+            Dim archive As FormArchivio = OpenArchive(main)
+            Type(archive.DataGridProducts, 0, "ColumnProductName", "Mele")
+            Wait(1000, Function() Not archive.Saved)
+            Assert.False(archive.Saved)
+            archive.SaveToolStrip.PerformClick()
+            Assert.True(archive.Saved)
+            Assert.Equal("Mele", Row(StoredProducts(), 1)("Name"))
+
+            ' Undo, confirmed: the unsaved edit is gone from the grid and never reaches the database.
+            Type(archive.DataGridProducts, 1, "ColumnProductName", "Pere")
+            Wait(1000, Function() archive.UndoToolStrip.Enabled)
+            Assert.Equal(0, Answering(Sub() archive.UndoToolStrip.PerformClick(), Reply(DialogResult.Yes)))
+            Assert.Equal("", archive.DataGridProducts("ColumnProductName", 1).Value)
+            Assert.Equal("", Row(StoredProducts(), 2)("Name"))
+
+            ' Closing with an unsaved edit asks; Yes saves it.
+            Key(archive, Keys.F6)
+            Type(archive.DataGridCustomers, 4, "ColumnCustomerName", "Rossi")
+            Wait(1000, Function() Not archive.Saved)
+            Dim asked As New List(Of String)
+            Assert.Equal(0, Answering(Sub() archive.Close(), Reply(DialogResult.Yes, asked)))
+            Assert.Contains(tr("Salvare le modifiche?"), asked.Single())
+            Assert.True(archive.IsDisposed)
+            ' The closed window's timer is gone with it.
+            Wait(100)
+            Assert.Equal("Rossi", Row(StoredCustomers(), 5)("Name"))
+
+            CloseAll()
+            main = StartMain()
+            archive = OpenArchive(main)
+            Assert.Equal("Mele", archive.DataGridProducts("ColumnProductName", 0).Value)
+            Key(archive, Keys.F6)
+            Assert.Equal("Rossi", archive.DataGridCustomers("ColumnCustomerName", 4).Value)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,276 @@
+' The weighings list (FormPesate, "Lista Pesate") and its filter dialog (FormFiltraPesate), as
+' FormMain opens them, against the SQL Server stand-in (tests/SqlServerStandIn.vb) and the scale
+' stand-in (stubs/devices-standin.sh). Weighings come from the scale through FormMain's own
+' receiving path, or are added by hand with the list's own Add. The module below is shared with
+' FormGiacenzeTests.
+Imports System.IO
+Imports PC_Trace
+Imports PC_Trace.DataSetMainTableAdapters
+
+''' <summary>Two scales of the device stand-in (devices 1 and 2 on 127.0.0.1/2), on a free port.</summary>
+Public Class ScalesStandIn
+    Implements IDisposable
+
+    Public ReadOnly Port As Integer
+    Private ReadOnly state As String = Path.Combine(Path.GetTempPath(), "pctrace-scales-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        Run("start", "--port", Port.ToString(), "--scales", "2", "--scanners", "0", "--owner", Process.GetCurrentProcess().Id.ToString())
+    End Sub
+
+    Public Function Run(ParamArray args As String()) As String
+        Dim info As New ProcessStartInfo("sh", """" & Path.Combine(SqlServerStandIn.Root, "stubs", "devices-standin.sh") & """ " & String.Join(" ", args)) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        info.EnvironmentVariables("DEVICES_STATE") = state
+        Using p As Process = Process.Start(info)
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Assert.True(p.ExitCode = 0, "devices-standin.sh " & String.Join(" ", args) & ": " & output)
+            Return output
+        End Using
+    End Function
+
+    Public Function Log() As String
+        Return File.ReadAllText(Path.Combine(state, "standin.log"))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run("stop")
+        Directory.Delete(state, True)
+    End Sub
+End Class
+
+Friend Module ListTestSupport
+
+    ''' <summary>
+    ''' A database of the stand-in for the class, with the rows of a new installation, today's
+    ''' weighings emptied, scale 1 (INGRESSO) and scale 2 (USCITA) switched on at the scale
+    ''' stand-in, and a few products, customers and categories.
+    ''' </summary>
+    Sub Prepare(server As SqlServerStandIn, scales As ScalesStandIn, name As String)
+        ' The test host keeps its user settings between runs: every test starts from the defaults.
+        Dim settings = Global.PC_Trace.My.Settings
+        For Each setting As Configuration.SettingsProperty In settings.Properties
+            Try
+                settings(setting.Name) = ComponentModel.TypeDescriptor.GetConverter(setting.PropertyType).ConvertFromInvariantString(CStr(setting.DefaultValue))
+            Catch ' lists of column widths: kept
+            End Try
+        Next
+        server.UseNewDatabase(name)
+        settings.RemoteDatabaseEnabled = True
+        settings.RemoteServerSQL = "127.0.0.1," & server.Port
+        settings.RemoteDatabaseName = name
+        settings.RemoteDatabaseUser = "pctrace"
+        settings.RemoteDatabasePassword = "pctrace"
+        settings.ConnectionMode = 2
+        settings.TcpPort = scales.Port
+        settings.MasterProgram = 0
+        settings.ScaleMaster = -1
+        ' FormMain_Load skips CreateDatabase (integrated security on master) when its file is there.
+        File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
+
+        Dim ds As New DataSetMain
+        Dim devices As New DevicesTableAdapter
+        devices.Fill(ds.Devices)
+        If ds.Devices.Rows.Count = 0 Then
+            Call New SetEmptyDatabase().Initialize(True, True, True, True, True, True)
+        Else
+            Call New SetEmptyDatabase().Reset(False, False, False, False, False, True)
+        End If
+        devices.Fill(ds.Devices)
+        For Each row As DataRow In ds.Devices.Rows
+            row("Status") = If(CInt(row("ID")) <= 2, "ON", "OFF")
+            row("Network") = "127.0.0." & row("ID").ToString()
+            row("Mode") = If(CInt(row("ID")) = 1, UtilityFunctions.INPUT, If(CInt(row("ID")) = 2, UtilityFunctions.OUTPUT, UtilityFunctions.NESSUNO))
+            row("User") = UtilityFunctions.NESSUNO
+        Next
+        devices.Update(ds.Devices)
+        SetRow(New ProductsTableAdapter, ds.Products, 1, "Code", "A1", "Name", "Mele", "CategoryId", 1)
+        SetRow(New ProductsTableAdapter, ds.Products, 2, "Code", "B2", "Name", "Pere", "CategoryId", 2)
+        SetRow(New ProductsTableAdapter, ds.Products, 3, "Code", "", "Name", "Uva", "CategoryId", 1)
+        SetRow(New CategoriesTableAdapter, ds.Categories, 1, "Name", "Frutta")
+        SetRow(New CategoriesTableAdapter, ds.Categories, 2, "Name", "Verdura")
+        SetRow(New CustomersTableAdapter, ds.Customers, 1, "Code", "C1", "Name", "Rossi")
+        SetRow(New CustomersTableAdapter, ds.Customers, 2, "Code", "C2", "Name", "Bianchi")
+    End Sub
+
+    Private Sub SetRow(adapter As Object, table As DataTable, id As Integer, ParamArray values As Object())
+        If table.Rows.Count = 0 Then adapter.Fill(table)
+        Dim row As DataRow = table.Select("ID = " & id)(0)
+        For i As Integer = 0 To values.Length - 1 Step 2
+            row(CStr(values(i))) = values(i + 1)
+        Next
+        adapter.Update(table)
+    End Sub
+
+    ''' <summary>FormMain as the program shows it after the licence check, with its list of weighings.</summary>
+    Function OpenMain() As FormMain
+        Dim main As FormMain = Global.PC_Trace.My.Forms.FormMain
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    Sub CloseMain()
+        Global.PC_Trace.My.Forms.FormMain.Close()
+        Application.DoEvents()
+    End Sub
+
+    Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > until Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' A weighing on scale k of the stand-in, received and stored by FormMain: waits for the
+    ''' scale to be polled first, so that the weighing is new to the program.
+    ''' </summary>
+    Sub Weigh(scales As ScalesStandIn, k As Integer, net As Decimal, tare As Decimal, price As Decimal, plu As Integer, cust As Integer, user As String)
+        Dim main As FormMain = Global.PC_Trace.My.Forms.FormMain
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        scales.Run("set", k.ToString(), "net=" & net.ToString(inv), "tare=" & tare.ToString(inv), "price=" & price.ToString(inv), "plu=" & plu, "cust=" & cust, "user=" & user)
+        Dim stored As Integer = main.DataSetMain.Transactions.Rows.Count
+        ' The scale's weight on the main window: the program has read the scale's counter.
+        Dim label As Label = CType(main.Controls.Find("LblNetScale" & k, True)(0), Label)
+        Dim shown As Decimal
+        Assert.True(WaitFor(Function() Decimal.TryParse(label.Text, shown) AndAlso shown = net), "scale " & k & " not polled: " & label.Text)
+        scales.Run("weigh", k.ToString())
+        Assert.True(WaitFor(Function() main.DataSetMain.Transactions.Rows.Count > stored), "weighing of scale " & k & " not stored" & scales.Log())
+    End Sub
+
+    ''' <summary>
+    ''' Runs act; meanwhile a timer hands each window that opens to the first pending answer,
+    ''' which returns True once it has dealt with (and closed) it. Returns the answers left unused.
+    ''' </summary>
+    Function Answering(act As Action, ParamArray answers As Func(Of Form, Boolean)()) As Integer
+        Dim pending As New List(Of Func(Of Form, Boolean))(answers)
+        Dim failure As Exception = Nothing
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       For Each window As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                           If pending.Count = 0 OrElse Not window.Visible Then Continue For
+                                           Try
+                                               If pending(0)(window) Then pending.RemoveAt(0)
+                                           Catch ex As Exception
+                                               failure = ex
+                                               pending.Clear()
+                                               window.Close()
+                                           End Try
+                                       Next
+                                       If pending.Count > 0 Then timer.Start()
+                                   End Sub
+            timer.Start()
+            act()
+        End Using
+        If failure IsNot Nothing Then Throw failure
+        Return pending.Count
+    End Function
+
+    ''' <summary>A message box answered with the button of the given result; its text goes to said.</summary>
+    Function Reply(result As DialogResult, Optional said As List(Of String) = Nothing) As Func(Of Form, Boolean)
+        Return Function(box)
+                   If box.GetType().Name <> "MessageBoxForm" Then Return False
+                   If said IsNot Nothing Then said.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                   Dim button As Button = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = result)
+                   If button IsNot Nothing Then button.PerformClick() Else box.Close()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Types a value into a cell as a person does: begin the edit, change it, end it.</summary>
+    Sub EditCell(grid As DataGridView, row As Integer, column As DataGridViewColumn, value As String)
+        grid.CurrentCell = grid.Rows(row).Cells(column.Index)
+        Assert.True(grid.BeginEdit(False))
+        Dim combo = TryCast(grid.EditingControl, ComboBox)
+        If combo IsNot Nothing Then
+            combo.SelectedIndex = combo.FindStringExact(value)
+            Assert.True(combo.SelectedIndex >= 0, value & " not offered")
+        Else
+            grid.EditingControl.Text = value
+        End If
+        Assert.True(grid.EndEdit())
+    End Sub
+
+    ''' <summary>The weighings stored in the database, oldest first.</summary>
+    Function Stored() As DataRow()
+        Dim ds As New DataSetMain
+        Call New TransactionsTableAdapter().Fill(ds.Transactions)
+        Return ds.Transactions.Select("", "DateTime")
+    End Function
+
+End Module
+
+<Collection("SqlServer")>
+Public Class FormPesateTests
+    Implements IClassFixture(Of ScalesStandIn)
+
+    Private ReadOnly scales As ScalesStandIn
+
+    Public Sub New(server As SqlServerStandIn, scales As ScalesStandIn)
+        Me.scales = scales
+        Prepare(server, scales, "FormPesateTests")
+    End Sub
+
+    Private Shared ReadOnly Property List As FormPesate
+        Get
+            Return Global.PC_Trace.My.Forms.FormPesate
+        End Get
+    End Property
+
+    Private Shared Function Cell(row As Integer, column As DataGridViewColumn) As Object
+        Return List.DataGridTransactions.Rows(row).Cells(column.Index).Value
+    End Function
+
+    ''' <summary>Today: an incoming weighing on scale 1 and an outgoing one on scale 2.</summary>
+    Private Sub WeighTwice()
+        Weigh(scales, 1, 12.5D, 0.5D, 2D, 1, 1, "Mario")
+        Weigh(scales, 2, 4.25D, 0.25D, 2D, 2, 2, "Luigi")
+    End Sub
+
+    Private Shared Sub CloseAll()
+        ' Whatever is left unsaved is dropped (No) when the list asks on closing.
+        Answering(AddressOf CloseMain, Reply(DialogResult.No))
+    End Sub
+
+    <Fact>
+    Public Sub TheListOpenedAtStartShowsTheScaleWeighingsFromTheChosenDateAndTime()
+        Try
+            Dim main = OpenMain()
+            Assert.True(main.ChildIsOpen(List))
+            WeighTwice()
+            Dim grid = List.DataGridTransactions
+            Assert.True(2 = grid.RowCount, String.Join(vbLf, Stored().Select(Function(r) String.Join("|", r.ItemArray))))
+            Assert.Equal(UtilityFunctions.INPUT, Cell(0, List.ColumnMode))
+            Assert.Equal("A1", Cell(0, List.ColumnProductCode))
+            Assert.Equal("Mele", Cell(0, List.ColumnProduct))
+            Assert.Equal("Frutta", Cell(0, List.ColumnCategory))
+            Assert.Equal("Rossi", Cell(0, List.ColumnCustomer))
+            Assert.Equal(12.5D, CDec(Cell(0, List.ColumnNet)))
+            Assert.Equal(25D, CDec(Cell(0, List.ColumnAmount)))
+            Assert.Equal("Mario", Cell(0, List.ColumnUser))
+            Assert.Equal(UtilityFunctions.OUTPUT, Cell(1, List.ColumnMode))
+            Assert.Equal(8.5D, CDec(Cell(1, List.ColumnAmount)))
+
+            ' From a minute after the second weighing: none; from yesterday: both again.
+            Dim later As Date = CDate(Cell(1, List.ColumnDateTime)).AddMinutes(1)
+            List.DateTimeTime.Value = later
+            Assert.Equal(New Date(later.Year, later.Month, later.Day, later.Hour, later.Minute, later.Second), main.StartDateTransactions)
+            Assert.Equal(0, grid.RowCount)
+            List.DateTimeDate.Value = Now.Date.AddDays(-1)
+            Assert.Equal(2, grid.RowCount)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+End Class
