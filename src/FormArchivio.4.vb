@@ -202,9 +202,10 @@ Partial Public Class FormArchivio
     ''' </summary>
     Private Sub SaveManagement()
 
-        ' A dirty current row in any of the four grids counts as unsaved. This routine never sets
-        ' FileSaved back to True, so the buttons stay enabled until other code resets it.
-        If DataGridProducts.IsCurrentRowDirty() Or DataGridCustomers.IsCurrentRowDirty() Or DataGridCategories.IsCurrentRowDirty() Or DataGridFreetext.IsCurrentRowDirty Then FileSaved = False
+        ' A dirty current row in any of the four grids counts as unsaved, and so does an edit
+        ' already written to the tables (Mono's grid never reports a dirty row). This routine never
+        ' sets FileSaved back to True, so the buttons stay enabled until other code resets it.
+        If DataGridProducts.IsCurrentRowDirty() Or DataGridCustomers.IsCurrentRowDirty() Or DataGridCategories.IsCurrentRowDirty() Or DataGridFreetext.IsCurrentRowDirty Or DataSetMain.HasChanges Then FileSaved = False
 
         If FileSaved = True Then
             SaveToolStrip.Enabled = False

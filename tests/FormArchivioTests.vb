@@ -26,8 +26,8 @@ Public Class FormArchivioTests
         settings.MasterProgram = 0
         settings.DescriptionsEnabled = False
         settings.ScaleMaster = 0
-        ' The rows a database holds from its first start on.
-        Call New SetEmptyDatabase().Initialize(True, True, True, True, True, True)
+        settings.ConnectionMode = 2
+        settings.FormState_Local = FormWindowState.Maximized
         ' FormMain_Load skips CreateDatabase (integrated security on master) when the file it names is there.
         File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
     End Sub
@@ -178,47 +178,6 @@ Public Class FormArchivioTests
 #End Region
 
     <Fact>
-    Public Sub Explore()
-        Dim main As FormMain = StartMain()
-        Try
-            Dim archive As FormArchivio = OpenArchive(main)
-            Dim o2 As New Text.StringBuilder
-            Dim g = archive.DataGridProducts
-            Dim changed As Integer = 0
-            AddHandler g.CellValueChanged, Sub(sender, e) changed += 1
-            g.CurrentCell = g("ColumnProductName", 0)
-            g.BeginEdit(True)
-            g.EditingControl.Text = "Mele"
-            Wait(50)
-            o2.AppendLine("typed changed " & changed & " has " & archive.DataSetMain.HasChanges())
-            g.EndEdit()
-            Dim r = CType(archive.ProductsBindingSource.Current, DataRowView)
-            o2.AppendLine("ended changed " & changed & " has " & archive.DataSetMain.HasChanges() & " isedit " & r.IsEdit & " state " & r.Row.RowState.ToString & " proposed " & r.Row.HasVersion(DataRowVersion.Proposed))
-            Wait(50)
-            o2.AppendLine("after tick saved " & archive.Saved & " changed " & changed)
-            g.CurrentCell = g("ColumnProductName", 1)
-            o2.AppendLine("moved changed " & changed & " has " & archive.DataSetMain.HasChanges() & " isedit " & r.IsEdit & " state " & r.Row.RowState.ToString)
-            ' cell value set by code
-            g("ColumnProductCode", 3).Value = "X"
-            o2.AppendLine("code set changed " & changed & " has " & archive.DataSetMain.HasChanges())
-            File.WriteAllText("/tmp/fa/explore2.txt", o2.ToString)
-            Dim d As New DataSetMain
-            Call New ProductsTableAdapter().Fill(d.Products)
-            Call New CustomersTableAdapter().Fill(d.Customers)
-            Call New CategoriesTableAdapter().Fill(d.Categories)
-            Call New FreetextTableAdapter().Fill(d.Freetext)
-            Dim o As New Text.StringBuilder
-            For Each t As DataTable In {d.Products, d.Customers, d.Categories, d.Freetext}
-                o.AppendLine(t.TableName & " " & t.Rows.Count & " " & If(t.Rows.Count > 0, t.Rows(0)("ID") & ".." & t.Rows(t.Rows.Count - 1)("ID"), ""))
-            Next
-            o.AppendLine("main " & main.CustomersBindingSource.Count & " " & main.CustomersBindingSource.Filter & " / " & main.DataSetMain.Customers.Rows.Count)
-            File.WriteAllText("/tmp/fa/explore.txt", o.ToString)
-        Finally
-            CloseAll()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub TheArchiveOpensFilledAndItsTabsKeysAndArrowsMoveThroughTheFourLists()
         Dim main As FormMain = StartMain()
         Try
@@ -304,6 +263,169 @@ Public Class FormArchivioTests
             Assert.Equal("Mele", archive.DataGridProducts("ColumnProductName", 0).Value)
             Key(archive, Keys.F6)
             Assert.Equal("Rossi", archive.DataGridCustomers("ColumnCustomerName", 4).Value)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SearchFindsACustomerByNameAndTheArchiveMovesToIt()
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d)
+                      Row(d.Customers, 7)("Name") = "Rossi Mario"
+                      Row(d.Customers, 8)("Name") = "Bianchi"
+                  End Sub)
+            Dim archive As FormArchivio = OpenArchive(main)
+            Key(archive, Keys.F6)
+            Assert.Equal(0, Answering(Sub() Click(archive.BtnSearchCustomer),
+                                      Showing(Of FormRicerca)(Sub(search)
+                                                                  Click(search.LinkLabel1)
+                                                                  search.ActiveControl = search.TxbSearchCustomer
+                                                                  search.TxbSearchCustomer.Text = "ross"
+                                                                  Assert.Equal(1, search.DataGridCustomers.RowCount)
+                                                                  Raise(search.DataGridCustomers, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 0))
+                                                              End Sub)))
+            Assert.Equal(6, archive.CustomersBindingSource.Position)
+            Assert.Equal("Rossi Mario", archive.DataGridCustomers.CurrentRow.Cells("ColumnCustomerName").Value)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheDescriptionsEditorGivesTheProductItsLinesAndTheyAreSaved()
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d) Row(d.Products, 1)("Name") = "Mele")
+            Dim archive As FormArchivio = OpenArchive(main)
+            Dim grid As DataGridView = archive.DataGridProducts
+            ' Abilita Descrizioni Aggiuntive: the column opens to editing at the next tick.
+            Click(archive.LblDescriptionsEnabled)
+            Wait(1000, Function() Not grid.Columns("ColumnProductDescriptions").ReadOnly)
+            Assert.True(Global.PC_Trace.My.Settings.DescriptionsEnabled)
+
+            Dim shown As String = Nothing
+            Assert.Equal(0, Answering(Sub()
+                                          grid.CurrentCell = grid("ColumnProductDescriptions", 0)
+                                          grid.BeginEdit(True)
+                                      End Sub,
+                                      Showing(Of FormDescrizioni)(Sub(editor)
+                                                                      shown = editor.LblProduct.Text
+                                                                      editor.TxbDescriptions.Text = "Golden" & vbLf & New String("x"c, 70)
+                                                                      editor.BtnClose.PerformClick()
+                                                                  End Sub)))
+            Assert.Equal("Mele", shown)
+            ' Lines longer than 60 characters go on as a new line.
+            Dim lines As String = "Golden" & vbLf & New String("x"c, 60) & vbLf & New String("x"c, 10)
+            Assert.Equal(lines, grid("ColumnProductDescriptions", 0).Value)
+            Wait(1000, Function() Not archive.Saved)
+            archive.SaveToolStrip.PerformClick()
+            Assert.Equal(lines, Row(StoredProducts(), 1)("Descriptions"))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CellsAreCopiedPastedCutAndAllSelected()
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d)
+                      Row(d.Products, 1)("Code") = "A1"
+                      Row(d.Products, 1)("Name") = "Mele"
+                  End Sub)
+            Dim archive As FormArchivio = OpenArchive(main)
+            Dim grid As DataGridView = archive.DataGridProducts
+            Dim pick = Sub(row As Integer)
+                           grid.ClearSelection()
+                           grid("ColumnProductCode", row).Selected = True
+                           grid("ColumnProductName", row).Selected = True
+                       End Sub
+            pick(0)
+            archive.CopyToolStrip.PerformClick()
+            Assert.Contains(vbCrLf & "A1" & vbTab & "Mele" & vbTab & "<null>", Clipboard.GetText())
+            pick(4)
+            archive.PasteToolStrip.PerformClick()
+            Assert.Equal("A1", grid("ColumnProductCode", 4).Value)
+            Assert.Equal("Mele", grid("ColumnProductName", 4).Value)
+            Assert.Equal("", grid("ColumnProductTare", 4).FormattedValue.ToString().Trim("0"c, ","c, "."c))
+            pick(0)
+            archive.CutToolStrip.PerformClick()
+            Assert.Equal("", grid("ColumnProductCode", 0).Value)
+            Assert.Equal("", grid("ColumnProductName", 0).Value)
+            Assert.Contains("A1" & vbTab & "Mele", Clipboard.GetText())
+
+            archive.SelectAllContextMenu.PerformClick()
+            Assert.Equal(grid.RowCount * grid.ColumnCount, grid.SelectedCells.Count)
+
+            Wait(1000, Function() Not archive.Saved)
+            archive.SaveToolStrip.PerformClick()
+            Dim stored = StoredProducts()
+            Assert.Equal({"", ""}, {Row(stored, 1)("Code"), Row(stored, 1)("Name")})
+            Assert.Equal({"A1", "Mele"}, {Row(stored, 5)("Code"), Row(stored, 5)("Name")})
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Rows drawn on the pages of a print job: PreviewPrintController draws each page as an image,
+    ''' and every row (and the column header) is underlined across the whole page width.
+    ''' </summary>
+    Private Shared Function RowsDrawn(pages As Printing.PreviewPrintController) As Integer
+        Dim rows As Integer = 0
+        For Each page In pages.GetPreviewPageInfo()
+            Using image As New Bitmap(page.Image)
+                Dim inLine As Boolean = False
+                For y As Integer = 0 To image.Height - 1
+                    Dim dark As Integer = 0
+                    For x As Integer = image.Width \ 10 To image.Width * 9 \ 10
+                        If image.GetPixel(x, y).GetBrightness() < 0.5 Then dark += 1
+                    Next
+                    Dim line As Boolean = dark > image.Width * 7 \ 10
+                    If line And Not inLine Then rows += 1
+                    inLine = line
+                Next
+            End Using
+            rows -= 1
+        Next
+        Return rows
+    End Function
+
+    <Fact>
+    Public Sub PrintAndPreviewHoldEveryRowOfTheShownTableTheLastToo()
+        Assert.True(Printing.PrinterSettings.InstalledPrinters.Count > 0, "Mono draws pages only for an installed printer")
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d)
+                      For Each id In {1, 500, 999}
+                          Row(d.Products, id)("Name") = "Prodotto " & id
+                      Next
+                      For Each id In {1, 50, 99}
+                          Row(d.Categories, id)("Name") = "Categoria " & id
+                      Next
+                  End Sub)
+            Dim archive As FormArchivio = OpenArchive(main)
+            ' Stampa archivio selezionato, on the products: straight to the printer, here to a preview controller.
+            Dim pages As New Printing.PreviewPrintController
+            archive.PrintProducts.PrintController = pages
+            archive.PrintToolStrip.PerformClick()
+            Assert.True(archive.PrintProducts.DefaultPageSettings.Landscape)
+            Assert.Equal(3, RowsDrawn(pages))
+
+            ' Anteprima di stampa, on the categories.
+            Key(archive, Keys.F7)
+            Dim previewed As Printing.PrintDocument = Nothing
+            Assert.Equal(0, Answering(Sub() archive.PrintPreviewToolStrip.PerformClick(),
+                                      Showing(Of PrintPreviewDialog)(Sub(dialog)
+                                                                         previewed = dialog.Document
+                                                                         pages = New Printing.PreviewPrintController
+                                                                         previewed.PrintController = pages
+                                                                         previewed.Print()
+                                                                     End Sub)))
+            Assert.Same(archive.PrintCategories, previewed)
+            Assert.Equal(3, RowsDrawn(pages))
         Finally
             CloseAll()
         End Try

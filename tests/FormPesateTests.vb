@@ -249,7 +249,7 @@ Public Class FormPesateTests
             Assert.True(main.ChildIsOpen(List))
             WeighTwice()
             Dim grid = List.DataGridTransactions
-            Assert.True(2 = grid.RowCount, String.Join(vbLf, Stored().Select(Function(r) String.Join("|", r.ItemArray))))
+            Assert.True(2 = grid.RowCount, String.Join(vbLf, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))) & " main:" & main.DataSetMain.Transactions.Rows.Count & " bs:" & main.TransactionsBindingSource.Count)
             Assert.Equal(UtilityFunctions.INPUT, Cell(0, List.ColumnMode))
             Assert.Equal("A1", Cell(0, List.ColumnProductCode))
             Assert.Equal("Mele", Cell(0, List.ColumnProduct))
