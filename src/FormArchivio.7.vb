@@ -87,9 +87,8 @@ Partial Public Class FormArchivio
         nCurrentTop += LineLeading
         nLinesCounter = nLinesCounter + 1
 
-        ' The last grid row is never printed. Rows that are skipped still advance
-        ' countPrintingRecord but do not use up a line.
-        Do While nLinesCounter < nLinesMax And countPrintingRecord < DataGridProducts.RowCount - 1
+        ' Rows that are skipped still advance countPrintingRecord but do not use up a line.
+        Do While nLinesCounter < nLinesMax And countPrintingRecord < DataGridProducts.RowCount
 
             ' A row is printed only if cell 1 or cell 2 is non-empty. Both cells must hold a
             ' value, because this check sits outside the Try and a Nothing value throws here.
@@ -180,7 +179,7 @@ Partial Public Class FormArchivio
 
         ' Setting HasMorePages makes the framework raise PrintPage again. The next page then
         ' continues from countPrintingRecord.
-        If countPrintingRecord < DataGridProducts.RowCount - 1 Then
+        If countPrintingRecord < DataGridProducts.RowCount Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -239,7 +238,7 @@ Partial Public Class FormArchivio
         nLinesCounter = nLinesCounter + 1
 
 
-        Do While nLinesCounter < nLinesMax And countPrintingRecord < DataGridCustomers.RowCount - 1
+        Do While nLinesCounter < nLinesMax And countPrintingRecord < DataGridCustomers.RowCount
             ' The same skip rule as for products: a row with columns 1 and 2 both empty uses no
             ' line.
             If DataGridCustomers.Item(1, countPrintingRecord).Value.ToString <> String.Empty Or DataGridCustomers.Item(2, countPrintingRecord).Value.ToString <> String.Empty Then
@@ -254,7 +253,7 @@ Partial Public Class FormArchivio
             countPrintingRecord += 1
         Loop
 
-        If countPrintingRecord < DataGridCustomers.RowCount - 1 Then
+        If countPrintingRecord < DataGridCustomers.RowCount Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -307,7 +306,7 @@ Partial Public Class FormArchivio
         nCurrentTop += LineLeading
         nLinesCounter = nLinesCounter + 1
 
-        Do While nLinesCounter < nLinesMax And countPrintingRecord < DataGridCategories.RowCount - 1
+        Do While nLinesCounter < nLinesMax And countPrintingRecord < DataGridCategories.RowCount
             ' Unlike the other lists, only column 1 decides whether a category row is printed.
             If DataGridCategories.Item(1, countPrintingRecord).Value.ToString <> String.Empty Then
                 For i = 0 To DataGridCategories.ColumnCount - 1
@@ -320,7 +319,7 @@ Partial Public Class FormArchivio
             End If
             countPrintingRecord += 1
         Loop
-        If countPrintingRecord < DataGridCategories.RowCount - 1 Then
+        If countPrintingRecord < DataGridCategories.RowCount Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False

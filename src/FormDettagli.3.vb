@@ -392,7 +392,7 @@ Partial Public Class FormDettagli
 
         ' This reads back the visibility set by SetVisibleFieldTotal above, so the total headings
         ' appear when at least one total field is shown; keep it after those calls.
-        If LblInputNet.Visible Or LblInputTare.Visible Or LblInputQuantity.Visible Or LblInputAmount.Visible Then
+        If LblResultNet.Visible Or LblResultTare.Visible Or LblResultQuantity.Visible Or LblResultAmount.Visible Then
             LblDescrInput.Visible = True
             LblDescrOutput.Visible = True
             LblDescrTotal.Visible = True

@@ -210,7 +210,7 @@ Partial Class FormDettagli
         Me.PnlNavigator.Margin = New System.Windows.Forms.Padding(0)
         Me.PnlNavigator.Name = "PnlNavigator"
         Me.PnlNavigator.Size = New System.Drawing.Size(604, 27)
-        Me.PnlNavigator.TabIndex = 0
+        Me.PnlNavigator.TabIndex = 1
         '
         'BtnUp
         '
@@ -398,7 +398,7 @@ Partial Class FormDettagli
         Me.DataGridTransactions.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
         Me.DataGridTransactions.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridTransactions.Size = New System.Drawing.Size(600, 192)
-        Me.DataGridTransactions.TabIndex = 12
+        Me.DataGridTransactions.TabIndex = 0
         '
         'ColumnId
         '
@@ -711,7 +711,7 @@ Partial Class FormDettagli
         Me.PnlTotals.Margin = New System.Windows.Forms.Padding(0)
         Me.PnlTotals.Name = "PnlTotals"
         Me.PnlTotals.Size = New System.Drawing.Size(604, 96)
-        Me.PnlTotals.TabIndex = 13
+        Me.PnlTotals.TabIndex = 2
         '
         'TlpTotals
         '

@@ -710,7 +710,7 @@ Partial Public Class FormMain
                             Try
                                 ' Validate ends edits in bound controls before the save.
                                 Me.Validate()
-                                drx.EndEdit()
+                                TransactionsBindingSource.MoveLast()
                                 TransactionsBindingSource.EndEdit()
                                 TransactionsTableAdapter.Update(Me.DataSetMain.Transactions)
                                 UpdateCurrentTransaction(True)

@@ -206,6 +206,9 @@ Partial Public Class FormMain
     ''' InitializeComponent is called.
     ''' </summary>
     Public Sub New()
+        ' The language of the settings, and with it the culture, comes first: the data set made
+        ' here takes the culture its filters and conversions use.
+        My.LanguagesProperties.Languages.SetCurrent(My.Settings.Language)
         InitializeComponent()
     End Sub
 

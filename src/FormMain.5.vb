@@ -24,7 +24,7 @@ Partial Public Class FormMain
                 My.Settings.FormSize_Local = Size
             End If
             My.Settings.FormState_Local = WindowState
-            My.Settings.DescriptionsEnabled = FormArchivio.Descriptions
+            If ChildIsOpen(FormArchivio) Then My.Settings.DescriptionsEnabled = FormArchivio.Descriptions
             My.Settings.ScaleMaster = scaleMaster
         Catch
         End Try

@@ -349,7 +349,7 @@ Partial Public Class FormMain
          ' either way.
          Try
             Me.Validate()
-            newRow.EndEdit()
+            TransactionsBindingSource.MoveLast()
             TransactionsBindingSource.EndEdit()
             TransactionsTableAdapter.Update(Me.DataSetMain.Transactions)
 
@@ -487,7 +487,7 @@ Partial Public Class FormMain
             tempFormat.NumberGroupSeparator = String.Empty
 
             netValue = CDec(currentRow.Item("Net"))
-            If scaleDecimals(iDevice) Is Nothing Then
+            If iDevice > 8 OrElse scaleDecimals(iDevice) Is Nothing Then
                LblNet.Text = netValue.ToString("N2", tempFormat)
             Else
                LblNet.Text = netValue.ToString("N" & scaleDecimals(iDevice).ToString, tempFormat)
@@ -495,7 +495,7 @@ Partial Public Class FormMain
             LblUnitWeight.Text = LblNet.Text
 
             netValue = CDec(currentRow.Item("Tare"))
-            If scaleDecimals(iDevice) Is Nothing Then
+            If iDevice > 8 OrElse scaleDecimals(iDevice) Is Nothing Then
                LblTare.Text = netValue.ToString("N2", tempFormat)
             Else
                LblTare.Text = netValue.ToString("N" & scaleDecimals(iDevice).ToString, tempFormat)
@@ -520,7 +520,7 @@ Partial Public Class FormMain
                TlpAmount.Visible = True
 
                If ScaleProgram = 1 Then
-                  If scaleDecimals(iDevice) Is Nothing Then
+                  If iDevice > 8 OrElse scaleDecimals(iDevice) Is Nothing Then
                      LblPrice.Text = netValue.ToString("N2", tempFormat)
                   Else
                      LblPrice.Text = netValue.ToString("N" & scaleDecimals(iDevice).ToString, tempFormat)

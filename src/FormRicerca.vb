@@ -566,9 +566,11 @@ Public Class FormRicerca
 
                             ' Columns 0 to 2 (Id, Code, Name) always stay visible, plus the column
                             ' at parameter + 1. For example, parameter 2 shows column 3, the tare.
-                            ' Parameter 0 or 1 adds no column. This overrides whatever visibility
-                            ' SetSearchTable set.
-                            If (index < 3) Or (index = parameter + 1) Then
+                            ' The grid has no column for the body/weight mode (5), which shows the
+                            ' nominal weight, so from parameter 6 on the column is the parameter's
+                            ' own number. Parameter 0 or 1 adds no column. This overrides whatever
+                            ' visibility SetSearchTable set.
+                            If (index < 3) Or (index = parameter + If(parameter > 5, 0, 1)) Then
 
                                 If index > 1 Then
 
@@ -620,8 +622,7 @@ Public Class FormRicerca
                     ElseIf parameter = 5 Then
 
                         ' Only the first letter of the trimmed text counts, in either case. Other
-                        ' text leaves parameterText empty and the filter compares PerUnit with an
-                        ' empty string.
+                        ' text leaves parameterText empty and the filter then matches no product.
                         If TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" ").ToUpper.StartsWith("C") Then
                             parameterText = UtilityFunctions.CORPO
                         ElseIf TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" ").ToUpper.StartsWith("P") Then
@@ -702,9 +703,9 @@ Public Class FormRicerca
                         Case 4
                             ProductsBindingSource.Filter = "(Expiry = " & parameterText & ")" & memoryExpansion
                         Case 5
-                            ' PerUnit is text, so this value is quoted, unlike the other numeric
-                            ' cases.
-                            ProductsBindingSource.Filter = "(PerUnit = '" & parameterText & "')" & memoryExpansion
+                            ' The choice is matched with the product's Mode (FormArchivio.MODE_*);
+                            ' no choice gives -1, which no product has.
+                            ProductsBindingSource.Filter = "(Mode = " & If(parameterText = UtilityFunctions.CORPO, FormArchivio.MODE_PERUNIT_OR_PCS, If(parameterText = UtilityFunctions.PESO, FormArchivio.MODE_WEIGHT, -1)) & ")" & memoryExpansion
                         Case 6
                             ProductsBindingSource.Filter = "(UnitWeight = " & parameterText & ")" & memoryExpansion
                         Case 7

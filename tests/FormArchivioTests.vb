@@ -10,10 +10,14 @@ Imports PC_Trace.DataSetMainTableAdapters
 
 <Collection("SqlServer")>
 Public Class FormArchivioTests
+    Implements IClassFixture(Of FormArchivioTests.Scales)
 
     Private Const Instance As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
-    Public Sub New(server As SqlServerStandIn)
+    Private ReadOnly scales As Scales
+
+    Public Sub New(server As SqlServerStandIn, scales As Scales)
+        Me.scales = scales
         Dim name As String = "FormArchivio" & Guid.NewGuid().ToString("N").Substring(0, 8)
         server.UseNewDatabase(name)
         Dim settings = Global.PC_Trace.My.Settings
@@ -27,7 +31,9 @@ Public Class FormArchivioTests
         settings.DescriptionsEnabled = False
         settings.ScaleMaster = 0
         settings.ConnectionMode = 2
-        settings.FormState_Local = FormWindowState.Maximized
+        ' Room for the archive's grids (no window manager maximizes here).
+        settings.FormState_Local = FormWindowState.Normal
+        settings.FormSize_Local = New Size(1280, 1000)
         ' FormMain_Load skips CreateDatabase (integrated security on master) when the file it names is there.
         File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
     End Sub
@@ -51,8 +57,9 @@ Public Class FormArchivioTests
         Return archive
     End Function
 
+    ''' <summary>Closes FormMain and so the archive; a save prompt left by a failed test is answered No.</summary>
     Private Shared Sub CloseAll()
-        Global.PC_Trace.My.Forms.FormMain.Close()
+        Answering(Sub() Global.PC_Trace.My.Forms.FormMain.Close(), Reply(DialogResult.No))
         Application.DoEvents()
     End Sub
 
@@ -141,19 +148,14 @@ Public Class FormArchivioTests
                End Function
     End Function
 
-    ''' <summary>Rows of a table as they are in the database: filled through a new adapter.</summary>
-    Private Shared Function Stored(Of T As DataTable)(fill As Action(Of DataSetMain), table As Func(Of DataSetMain, T)) As T
+    ''' <summary>The four archives as they are in the database: filled through new adapters.</summary>
+    Private Shared Function Stored() As DataSetMain
         Dim data As New DataSetMain
-        fill(data)
-        Return table(data)
-    End Function
-
-    Private Shared Function StoredProducts() As DataSetMain.ProductsDataTable
-        Return Stored(Sub(d) Call New ProductsTableAdapter().Fill(d.Products), Function(d) d.Products)
-    End Function
-
-    Private Shared Function StoredCustomers() As DataSetMain.CustomersDataTable
-        Return Stored(Sub(d) Call New CustomersTableAdapter().Fill(d.Customers), Function(d) d.Customers)
+        Call New ProductsTableAdapter().Fill(data.Products)
+        Call New CustomersTableAdapter().Fill(data.Customers)
+        Call New CategoriesTableAdapter().Fill(data.Categories)
+        Call New FreetextTableAdapter().Fill(data.Freetext)
+        Return data
     End Function
 
     ''' <summary>The row of a table with that ID.</summary>
@@ -161,13 +163,9 @@ Public Class FormArchivioTests
         Return table.Select("ID = " & id).Single()
     End Function
 
-    ''' <summary>Changes rows in the database through a new adapter, as another session would.</summary>
+    ''' <summary>Changes rows in the database through new adapters, as another session would.</summary>
     Private Shared Sub Store(change As Action(Of DataSetMain))
-        Dim data As New DataSetMain
-        Call New ProductsTableAdapter().Fill(data.Products)
-        Call New CustomersTableAdapter().Fill(data.Customers)
-        Call New CategoriesTableAdapter().Fill(data.Categories)
-        Call New FreetextTableAdapter().Fill(data.Freetext)
+        Dim data As DataSetMain = Stored()
         change(data)
         Call New ProductsTableAdapter().Update(data.Products)
         Call New CustomersTableAdapter().Update(data.Customers)
@@ -236,14 +234,14 @@ Public Class FormArchivioTests
             Assert.False(archive.Saved)
             archive.SaveToolStrip.PerformClick()
             Assert.True(archive.Saved)
-            Assert.Equal("Mele", Row(StoredProducts(), 1)("Name"))
+            Assert.Equal("Mele", Row(Stored().Products, 1)("Name"))
 
             ' Undo, confirmed: the unsaved edit is gone from the grid and never reaches the database.
             Type(archive.DataGridProducts, 1, "ColumnProductName", "Pere")
             Wait(1000, Function() archive.UndoToolStrip.Enabled)
             Assert.Equal(0, Answering(Sub() archive.UndoToolStrip.PerformClick(), Reply(DialogResult.Yes)))
             Assert.Equal("", archive.DataGridProducts("ColumnProductName", 1).Value)
-            Assert.Equal("", Row(StoredProducts(), 2)("Name"))
+            Assert.Equal("", Row(Stored().Products, 2)("Name"))
 
             ' Closing with an unsaved edit asks; Yes saves it.
             Key(archive, Keys.F6)
@@ -255,7 +253,7 @@ Public Class FormArchivioTests
             Assert.True(archive.IsDisposed)
             ' The closed window's timer is gone with it.
             Wait(100)
-            Assert.Equal("Rossi", Row(StoredCustomers(), 5)("Name"))
+            Assert.Equal("Rossi", Row(Stored().Customers, 5)("Name"))
 
             CloseAll()
             main = StartMain()
@@ -294,6 +292,40 @@ Public Class FormArchivioTests
     End Sub
 
     <Fact>
+    Public Sub ProductSearchByBodyOrWeightUsesTheModeAndShowsTheColumnOfTheChosenField()
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d)
+                      Row(d.Products, 2)("Name") = "Pane"
+                      Row(d.Products, 2)("Mode") = FormArchivio.MODE_PERUNIT_OR_PCS
+                      Row(d.Products, 3)("Ean") = 123456
+                  End Sub)
+            Dim archive As FormArchivio = OpenArchive(main)
+            Assert.Equal(0, Answering(Sub() Click(archive.BtnSearchProduct),
+                                      Showing(Of FormRicerca)(Sub(search)
+                                                                  Click(search.LinkLabel5)
+                                                                  search.ActiveControl = search.TxbSearchProduct
+                                                                  search.TxbSearchProduct.Text = "c"
+                                                                  Assert.Equal(1, search.DataGridProducts.RowCount)
+                                                                  Assert.Equal("Pane", search.DataGridProducts("ColumnProductName", 0).Value)
+                                                                  search.TxbSearchProduct.Text = "p"
+                                                                  Assert.Equal(998, search.DataGridProducts.RowCount)
+                                                                  ' Codice EAN: the EAN column is the one shown beside code and name.
+                                                                  Click(search.LinkLabel7)
+                                                                  search.ActiveControl = search.TxbSearchProduct
+                                                                  search.TxbSearchProduct.Text = "123456"
+                                                                  Assert.Equal(1, search.DataGridProducts.RowCount)
+                                                                  Assert.Equal({"ColumnProductId", "ColumnProductCode", "ColumnProductName", "ColumnProductEan"},
+                                                                               search.DataGridProducts.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name))
+                                                                  Raise(search.DataGridProducts, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 0))
+                                                              End Sub)))
+            Assert.Equal(2, archive.ProductsBindingSource.Position)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheDescriptionsEditorGivesTheProductItsLinesAndTheyAreSaved()
         Dim main As FormMain = StartMain()
         Try
@@ -321,7 +353,7 @@ Public Class FormArchivioTests
             Assert.Equal(lines, grid("ColumnProductDescriptions", 0).Value)
             Wait(1000, Function() Not archive.Saved)
             archive.SaveToolStrip.PerformClick()
-            Assert.Equal(lines, Row(StoredProducts(), 1)("Descriptions"))
+            Assert.Equal(lines, Row(Stored().Products, 1)("Descriptions"))
         Finally
             CloseAll()
         End Try
@@ -361,9 +393,9 @@ Public Class FormArchivioTests
 
             Wait(1000, Function() Not archive.Saved)
             archive.SaveToolStrip.PerformClick()
-            Dim stored = StoredProducts()
-            Assert.Equal({"", ""}, {Row(stored, 1)("Code"), Row(stored, 1)("Name")})
-            Assert.Equal({"A1", "Mele"}, {Row(stored, 5)("Code"), Row(stored, 5)("Name")})
+            Dim products = Stored().Products
+            Assert.Equal({"", ""}, {Row(products, 1)("Code"), Row(products, 1)("Name")})
+            Assert.Equal({"A1", "Mele"}, {Row(products, 5)("Code"), Row(products, 5)("Name")})
         Finally
             CloseAll()
         End Try
@@ -426,6 +458,104 @@ Public Class FormArchivioTests
                                                                      End Sub)))
             Assert.Same(archive.PrintCategories, previewed)
             Assert.Equal(3, RowsDrawn(pages))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The device stand-in (stubs/devices-standin.sh, as DevicesTests starts it) with two scales,
+    ''' devices 1 and 2 on 127.0.0.1 and 127.0.0.2, on a free port with a state folder of its own.
+    ''' </summary>
+    Public Class Scales
+        Implements IDisposable
+
+        Public ReadOnly Port As Integer
+        Private ReadOnly script As String = Path.Combine(SqlServerStandIn.Root, "stubs", "devices-standin.sh")
+        Private ReadOnly state As String = Path.Combine(Path.GetTempPath(), "pctrace-archive-scales-" & Guid.NewGuid().ToString("N"))
+
+        Public Sub New()
+            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            free.Start()
+            Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+            free.Stop()
+            Run("start", "--port", Port.ToString(), "--scales", "2", "--scanners", "0", "--owner", Process.GetCurrentProcess().Id.ToString())
+        End Sub
+
+        ''' <summary>Runs a command of the stand-in's script and returns what it printed.</summary>
+        Public Function Run(ParamArray args As String()) As String
+            Dim info As New ProcessStartInfo("sh", """" & script & """ " & String.Join(" ", args)) With {
+                .UseShellExecute = False, .RedirectStandardOutput = True}
+            info.EnvironmentVariables("DEVICES_STATE") = state
+            Using p As Process = Process.Start(info)
+                Dim output As String = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Assert.True(p.ExitCode = 0, "stand-in script " & String.Join(" ", args) & ": " & output)
+                Return output
+            End Using
+        End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Run("stop")
+            Directory.Delete(state, True)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub AllArchivesGoToEveryScaleAndComeBackFromTheMaster()
+        ' Scales 1 (the master) and 2 switched on, on the network at the stand-in's addresses.
+        Global.PC_Trace.My.Settings.TcpPort = scales.Port
+        Call New SetEmptyDatabase().Initialize(False, False, False, False, True, False)
+        Dim devices As New DataSetMain
+        Dim adapter As New DevicesTableAdapter
+        adapter.Fill(devices.Devices)
+        For Each device As DataRow In devices.Devices.Rows
+            device("Network") = "127.0.0." & device("ID").ToString()
+            If CInt(device("ID")) <= 2 Then device("Status") = "ON"
+        Next
+        adapter.Update(devices.Devices)
+        Dim main As FormMain = StartMain()
+        Try
+            Dim archives = Sub(d As DataSetMain, named As Boolean)
+                               Row(d.Freetext, 1)("Head") = If(named, "Lotto", "")
+                               Row(d.Freetext, 1)("Text") = If(named, "L7", "")
+                               Row(d.Categories, 1)("Name") = If(named, "Frutta", "")
+                               Row(d.Customers, 1)("Code") = If(named, "C1", "")
+                               Row(d.Customers, 1)("Name") = If(named, "Rossi", "")
+                               Row(d.Products, 1)("Code") = If(named, "A1", "")
+                               Row(d.Products, 1)("Name") = If(named, "Mele", "")
+                               Row(d.Products, 999)("Name") = If(named, "Ultimo", "")
+                           End Sub
+            Store(Sub(d) archives(d, True))
+            Dim status = CType(GetType(FormMain).GetField("deviceStatus", Instance).GetValue(main), Integer())
+            Wait(20000, Function() status(0) > 2 AndAlso status(1) > 2)
+            Dim archive As FormArchivio = OpenArchive(main)
+
+            ' Trasmissione... > Trasmetti Tutto
+            archive.WriteAllToolStrip.PerformClick()
+            Wait(10000, Function() Not main.DataTransfer)
+            For Each scale In {"1", "2"}
+                Dim shown As String = scales.Run("show", scale)
+                Assert.Contains("T.1=Lotto|L7|", shown)
+                Assert.Contains("G.1=Frutta|", shown)
+                Assert.Contains("C.1=C1|Rossi|", shown)
+                Assert.Contains("A.1=A1|Mele|", shown)
+                Assert.Contains("A.999=|Ultimo|", shown)
+            Next
+
+            ' Importazione... > Importa Tutto, into archives emptied meanwhile: the master's records come back.
+            archive.Close()
+            Store(Sub(d) archives(d, False))
+            archive = OpenArchive(main)
+            archive.ReadAllToolStrip.PerformClick()
+            Wait(10000, Function() Not main.DataTransfer)
+            Wait(1000, Function() Not archive.Saved)
+            archive.SaveToolStrip.PerformClick()
+            Dim back As DataSetMain = Stored()
+            Assert.Equal({"Lotto", "L7", "Frutta", "C1", "Rossi", "A1", "Mele", "Ultimo"},
+                         {Row(back.Freetext, 1)("Head"), Row(back.Freetext, 1)("Text"), Row(back.Categories, 1)("Name"),
+                          Row(back.Customers, 1)("Code"), Row(back.Customers, 1)("Name"),
+                          Row(back.Products, 1)("Code"), Row(back.Products, 1)("Name"), Row(back.Products, 999)("Name")})
         Finally
             CloseAll()
         End Try

@@ -222,6 +222,7 @@ Public Class FormDettagliTests
                                              End Sub)))
             Assert.Equal(2, details.DataGridTransactions.RowCount)
             Assert.False(details.TlpTotalInput.Visible)
+            Assert.True(details.LblDescrTotal.Visible)
             Assert.Equal(145.75D, details.TotalNet)
             Assert.Equal(0D, details.OutputNet)
 

@@ -201,6 +201,19 @@ Friend Module ListTestSupport
         Assert.True(grid.EndEdit())
     End Sub
 
+    Sub Click(control As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The lines of the report behind a print preview, as its PrintPage handler draws them.</summary>
+    Function Printed(dialog As PrintPreviewDialog) As List(Of ReportManagement.ReportLine)
+        Dim handler = CType(GetType(Drawing.Printing.PrintDocument).GetField("PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog.Document), [Delegate])
+        Dim report = CType(handler.GetInvocationList()(0).Target, ReportManagement)
+        dialog.Document.PrintController = New Drawing.Printing.PreviewPrintController
+        dialog.Document.Print()
+        Return report.ReportLines
+    End Function
+
     ''' <summary>The weighings stored in the database, oldest first.</summary>
     Function Stored() As DataRow()
         Dim ds As New DataSetMain
@@ -238,8 +251,8 @@ Public Class FormPesateTests
     End Sub
 
     Private Shared Sub CloseAll()
-        ' Whatever is left unsaved is dropped (No) when the list asks on closing.
-        Answering(AddressOf CloseMain, Reply(DialogResult.No))
+        ' Whatever is left unsaved is dropped (No) when the list asks on closing, then reloaded (OK).
+        Answering(AddressOf CloseMain, Reply(DialogResult.No), Reply(DialogResult.OK))
     End Sub
 
     <Fact>
@@ -248,8 +261,10 @@ Public Class FormPesateTests
             Dim main = OpenMain()
             Assert.True(main.ChildIsOpen(List))
             WeighTwice()
+            ' From yesterday: both.
+            List.DateTimeDate.Value = Now.Date.AddDays(-1)
             Dim grid = List.DataGridTransactions
-            Assert.True(2 = grid.RowCount, String.Join(vbLf, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))) & " main:" & main.DataSetMain.Transactions.Rows.Count & " bs:" & main.TransactionsBindingSource.Count)
+            Assert.Equal(2, grid.RowCount)
             Assert.Equal(UtilityFunctions.INPUT, Cell(0, List.ColumnMode))
             Assert.Equal("A1", Cell(0, List.ColumnProductCode))
             Assert.Equal("Mele", Cell(0, List.ColumnProduct))
@@ -261,13 +276,205 @@ Public Class FormPesateTests
             Assert.Equal(UtilityFunctions.OUTPUT, Cell(1, List.ColumnMode))
             Assert.Equal(8.5D, CDec(Cell(1, List.ColumnAmount)))
 
-            ' From a minute after the second weighing: none; from yesterday: both again.
+            ' From a minute after the second weighing: none.
             Dim later As Date = CDate(Cell(1, List.ColumnDateTime)).AddMinutes(1)
+            List.DateTimeDate.Value = later.Date
             List.DateTimeTime.Value = later
             Assert.Equal(New Date(later.Year, later.Month, later.Day, later.Hour, later.Minute, later.Second), main.StartDateTransactions)
             Assert.Equal(0, grid.RowCount)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    ''' <summary>Edit mode on, as an administrator does; FormMain's timer then enables Add and Delete.</summary>
+    Private Shared Sub EnableEdit()
+        List.EnableEditToolStrip.PerformClick()
+        Assert.False(List.DataGridTransactions.ReadOnly)
+        Assert.True(WaitFor(Function() List.AddToolStrip.Enabled))
+    End Sub
+
+    ''' <summary>Adds a weighing by hand: outgoing, Pere to Rossi, 3 kg at 1.50 a kg.</summary>
+    Private Shared Sub AddByHand()
+        Dim grid = List.DataGridTransactions
+        List.AddToolStrip.PerformClick()
+        Dim row As Integer = List.TransactionsBindingSource.Position
+        Assert.Equal(UtilityFunctions.NESSUNO, Cell(row, List.ColumnModeBox))
+        Assert.Equal(UtilityFunctions.CORPO, Cell(row, List.ColumnType))
+        Assert.Equal(1, CInt(Cell(row, List.ColumnQuantity)))
+        EditCell(grid, row, List.ColumnModeBox, UtilityFunctions.OUTPUT)
+        EditCell(grid, row, List.ColumnProductCodeBox, "B2")
+        EditCell(grid, row, List.ColumnCustomerBox, "Rossi")
+        EditCell(grid, row, List.ColumnType, UtilityFunctions.PESO)
+        EditCell(grid, row, List.ColumnNet, 3D.ToString())
+        EditCell(grid, row, List.ColumnPrice, 1.5D.ToString())
+        Assert.Equal("Pere", Cell(row, List.ColumnProductBox))
+        Assert.Equal("C1", Cell(row, List.ColumnCustomerCodeBox))
+        Assert.Equal(4.5D, CDec(Cell(row, List.ColumnAmount)))
+        Assert.False(List.Saved)
+    End Sub
+
+    <Fact>
+    Public Sub AWeighingAddedByHandAndEditedInTheGridIsSaved()
+        Try
+            OpenMain()
+            EnableEdit()
+            Assert.True(List.ColumnProductBox.Visible AndAlso Not List.ColumnProduct.Visible)
+            AddByHand()
+            Dim said As New List(Of String)
+            Assert.Equal(0, Answering(Sub() List.SaveToolStrip.PerformClick(), Reply(DialogResult.OK, said)))
+            Assert.StartsWith(tr("Modifiche salvate"), said(0))
+            Assert.True(List.Saved)
+            Dim row = Stored().Single()
+            Assert.Equal({UtilityFunctions.OUTPUT, UtilityFunctions.PESO, "B2", "Pere", "C1", "Rossi"},
+                         {row("Mode"), row("PerUnit"), row("ProductCode"), row("ProductName"), row("CustomerCode"), row("CustomerName")})
+            Assert.Equal({3D, 1.5D, 4.5D}, {CDec(row("Net")), CDec(row("Price")), CDec(row("Amount"))})
+
+            ' Edit mode off again: the text columns are back.
+            List.EnableEditToolStrip.PerformClick()
+            Assert.True(List.ColumnProduct.Visible AndAlso Not List.ColumnProductBox.Visible)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAScaleWeighingIsUndoneOrSaved()
+        Try
+            OpenMain()
+            WeighTwice()
+            EnableEdit()
+            Dim grid = List.DataGridTransactions
+            grid.CurrentCell = grid.Rows(0).Cells(List.ColumnDateTime.Index)
+            Dim said As New List(Of String)
+            Assert.Equal(0, Answering(Sub() List.DeleteToolStrip.PerformClick(), Reply(DialogResult.Yes)))
+            Assert.Equal(1, List.TransactionsBindingSource.Count)
+            Assert.Equal(2, Stored().Length)
+            Assert.Equal(0, Answering(Sub() List.UndoToolStrip.PerformClick(), Reply(DialogResult.OK, said)))
+            Assert.StartsWith(tr("Modifiche annullate"), said(0))
+            Assert.Equal(2, List.TransactionsBindingSource.Count)
+
+            grid.CurrentCell = grid.Rows(0).Cells(List.ColumnDateTime.Index)
+            Assert.Equal(0, Answering(Sub() List.DeleteToolStrip.PerformClick(), Reply(DialogResult.Yes)))
+            Assert.Equal(0, Answering(Sub() List.SaveToolStrip.PerformClick(), Reply(DialogResult.OK)))
+            Assert.Equal(UtilityFunctions.OUTPUT, Stored().Single()("Mode"))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheListWithChangesAsksWhetherToSaveThem()
+        Try
+            Dim main = OpenMain()
+            EnableEdit()
+            AddByHand()
+            ' Yes saves.
+            Assert.Equal(0, Answering(Sub() List.Close(), Reply(DialogResult.Yes), Reply(DialogResult.OK)))
+            Assert.False(main.ChildIsOpen(List))
+            Assert.Single(Stored())
+
+            ' Visualizza > Lista Pesate opens it again; No drops the new changes.
+            main.ListaPesateToolStripMenuItem.PerformClick()
+            Assert.True(main.ChildIsOpen(List))
+            EnableEdit()
+            AddByHand()
+            Assert.Equal(0, Answering(Sub() List.Close(), Reply(DialogResult.No), Reply(DialogResult.OK)))
+            Assert.Single(Stored())
+            Assert.Equal(1, main.TransactionsBindingSource.Count)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub APreviewPrintsTheScaleAndHandWeighingsWithTheirTotals()
+        Assert.True(Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0, "Mono draws pages only for an installed printer")
+        Try
+            OpenMain()
+            WeighTwice()
+            EnableEdit()
+            AddByHand()
+            Answering(Sub() List.SaveToolStrip.PerformClick(), Reply(DialogResult.OK))
+            List.EnableEditToolStrip.PerformClick()
+            ' From yesterday, as the title says.
             List.DateTimeDate.Value = Now.Date.AddDays(-1)
-            Assert.Equal(2, grid.RowCount)
+            Dim title As String = Nothing
+            Dim lines As List(Of ReportManagement.ReportLine) = Nothing
+            Assert.Equal(0, Answering(Sub() List.PrintPreviewToolStrip.PerformClick(), Function(window)
+                                                                                            Dim dialog = TryCast(window, PrintPreviewDialog)
+                                                                                            If dialog Is Nothing Then Return False
+                                                                                            title = dialog.Text
+                                                                                            lines = Printed(dialog)
+                                                                                            dialog.Close()
+                                                                                            Return True
+                                                                                        End Function))
+            Assert.Equal(tr("Anteprima di stampa") & " - " & tr("Transazioni") & " " & tr("dal") & " " & Now.Date.AddDays(-1).ToLongDateString(), title)
+            Assert.Equal(3 + 1, lines.Count)
+            Dim total = lines(3)
+            Assert.Equal(ReportManagement.LINE_TYPE.TOTAL, total.Kind)
+            Dim shown = Function(column As DataGridViewColumn, value As Decimal) value.ToString(column.InheritedStyle.Format, column.InheritedStyle.FormatProvider)
+            Assert.Contains(shown(List.ColumnNet, 12.5D + 4.25D + 3D), total.Texts)
+            Assert.Contains(shown(List.ColumnTare, 0.75D), total.Texts)
+            Assert.Contains(shown(List.ColumnAmount, 25D + 8.5D + 4.5D), total.Texts)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchButtonOpensTheDetailsWithTheFilterChosenAndKeepsItForNextTime()
+        Try
+            Dim main = OpenMain()
+            WeighTwice()
+            Assert.Equal(0, Answering(Sub() Click(List.BtnSearch), Filter(Sub(dialog)
+                                                                              dialog.ChbUser.CheckState = CheckState.Indeterminate
+                                                                              dialog.CmbUser.SelectedItem = "Mario"
+                                                                              dialog.ChbNet.CheckState = CheckState.Checked
+                                                                              dialog.ChbTare.CheckState = CheckState.Unchecked
+                                                                          End Sub)))
+            Dim details As FormDettagli = Global.PC_Trace.My.Forms.FormDettagli
+            Assert.True(main.ChildIsOpen(details))
+            Assert.Equal(1, details.DataGridTransactions.RowCount)
+            Assert.Equal("Mario", details.UserItem)
+            Dim settings = Global.PC_Trace.My.Settings
+            Assert.Equal({CheckState.Indeterminate, CheckState.Checked, CheckState.Unchecked}, {settings.VisualUser_Local, settings.VisualNet_Local, settings.VisualTare_Local})
+
+            ' Again: the dialog shows the same choices; now Luigi's weighings.
+            Assert.Equal(0, Answering(Sub() Click(List.BtnSearch), Filter(Sub(dialog)
+                                                                              Assert.Equal(CheckState.Indeterminate, dialog.ChbUser.CheckState)
+                                                                              Assert.True(dialog.CmbUser.Visible)
+                                                                              Assert.Equal("Mario", dialog.CmbUser.SelectedItem)
+                                                                              Assert.Equal(CheckState.Unchecked, dialog.ChbTare.CheckState)
+                                                                              dialog.CmbUser.SelectedItem = "Luigi"
+                                                                          End Sub)))
+            Assert.Equal(1, details.DataGridTransactions.RowCount)
+            Assert.Equal("Luigi", details.UserItem)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    ''' <summary>The filter window: setUp, then Chiudi.</summary>
+    Private Shared Function Filter(setUp As Action(Of FormFiltraPesate)) As Func(Of Form, Boolean)
+        Return Function(window)
+                   Dim dialog = TryCast(window, FormFiltraPesate)
+                   If dialog Is Nothing Then Return False
+                   setUp(dialog)
+                   dialog.BtnClose.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    <Fact>
+    Public Sub ChoosingAProductByANameWithoutCodeEmptiesTheCode()
+        Try
+            OpenMain()
+            EnableEdit()
+            AddByHand()
+            Dim row As Integer = List.TransactionsBindingSource.Position
+            EditCell(List.DataGridTransactions, row, List.ColumnProductBox, "Uva")
+            Assert.Equal("", Cell(row, List.ColumnProductCodeBox))
         Finally
             CloseAll()
         End Try
