@@ -424,6 +424,7 @@ Partial Class FormGiacenze
         DataGridViewCellStyle32.BackColor = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(115, Byte), Integer))
         DataGridViewCellStyle32.ForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle32.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(10, Byte), Integer), CType(CType(33, Byte), Integer), CType(CType(35, Byte), Integer))
+        Me.ColumnTotInputQuantity.DataPropertyName = "IN_Quantity"
         Me.ColumnTotInputQuantity.DefaultCellStyle = DataGridViewCellStyle32
         Me.ColumnTotInputQuantity.HeaderText = "Colli (Ingresso)"
         Me.ColumnTotInputQuantity.MinimumWidth = 10
@@ -439,6 +440,7 @@ Partial Class FormGiacenze
         DataGridViewCellStyle33.BackColor = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(115, Byte), Integer))
         DataGridViewCellStyle33.ForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle33.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(10, Byte), Integer), CType(CType(33, Byte), Integer), CType(CType(35, Byte), Integer))
+        Me.ColumnTotInputNet.DataPropertyName = "IN_Net"
         Me.ColumnTotInputNet.DefaultCellStyle = DataGridViewCellStyle33
         Me.ColumnTotInputNet.HeaderText = "Netto (Ingresso)"
         Me.ColumnTotInputNet.MinimumWidth = 10
@@ -454,6 +456,7 @@ Partial Class FormGiacenze
         DataGridViewCellStyle34.BackColor = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(115, Byte), Integer))
         DataGridViewCellStyle34.ForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle34.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(10, Byte), Integer), CType(CType(33, Byte), Integer), CType(CType(35, Byte), Integer))
+        Me.ColumnTotInputTare.DataPropertyName = "IN_Tare"
         Me.ColumnTotInputTare.DefaultCellStyle = DataGridViewCellStyle34
         Me.ColumnTotInputTare.HeaderText = "Tara (Ingresso)"
         Me.ColumnTotInputTare.MinimumWidth = 10
@@ -469,6 +472,7 @@ Partial Class FormGiacenze
         DataGridViewCellStyle35.BackColor = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(113, Byte), Integer), CType(CType(115, Byte), Integer))
         DataGridViewCellStyle35.ForeColor = System.Drawing.Color.Black
         DataGridViewCellStyle35.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(10, Byte), Integer), CType(CType(33, Byte), Integer), CType(CType(35, Byte), Integer))
+        Me.ColumnTotInputAmount.DataPropertyName = "IN_Amount"
         Me.ColumnTotInputAmount.DefaultCellStyle = DataGridViewCellStyle35
         Me.ColumnTotInputAmount.HeaderText = "Importo (Ingresso)"
         Me.ColumnTotInputAmount.MinimumWidth = 10

@@ -91,7 +91,7 @@ Public Class FormOpzioni
                 If TxbFreetextOutput.Text = String.Empty Then
                     strMessage = MyTranslationManager.tr("Inserire il valore per pesate in  USCITA .")
                     TxbFreetextOutput.SelectAll()
-                ElseIf headInOutFreetext = String.Empty Then
+                ElseIf headInOutFreetext = String.Empty And idInOutFreetext >= 0 Then
                     strMessage = MyTranslationManager.tr("Impossibile utilizzare un testo libero vuoto per la selezione Ingresso/Uscita. Cambiare il numero del testo libero.")
                 Else
                     TxbFreetextInput.SelectAll()

@@ -346,9 +346,9 @@ Public Class FormPesate
                 Case ColumnProductBox.Index
                     'aggiorna nome prodotto
                     Dim searchValue As String = CType(DataGridTransactions.Item(e.ColumnIndex, e.RowIndex).Value.ToString, String)
-                    Dim index As Integer = ProductsCodeBindingSource.Find("Name", searchValue)
+                    Dim index As Integer = ProductsNameBindingSource.Find("Name", searchValue)
                     If index >= 0 Then
-                        Dim dataRowView As DataRowView = CType(ProductsCodeBindingSource.Item(index), DataRowView)
+                        Dim dataRowView As DataRowView = CType(ProductsNameBindingSource.Item(index), DataRowView)
                         CType(TransactionsBindingSource.Current, DataRowView)("ProductCode") = dataRowView("Code")
                     End If
                 Case ColumnCustomerCodeBox.Index
@@ -362,9 +362,9 @@ Public Class FormPesate
                 Case ColumnCustomerBox.Index
                     'aggiorna nome cliente
                     Dim searchValue As String = CType(DataGridTransactions.Item(e.ColumnIndex, e.RowIndex).Value.ToString, String)
-                    Dim index As Integer = CustomersCodeBindingSource.Find("Name", searchValue)
+                    Dim index As Integer = CustomersNameBindingSource.Find("Name", searchValue)
                     If index >= 0 Then
-                        Dim dataRowView As DataRowView = CType(CustomersCodeBindingSource.Item(index), DataRowView)
+                        Dim dataRowView As DataRowView = CType(CustomersNameBindingSource.Item(index), DataRowView)
                         CType(TransactionsBindingSource.Current, DataRowView)("CustomerCode") = dataRowView("Code")
                     End If
                 Case ColumnNet.Index

@@ -14,10 +14,10 @@ Public Class FormArchivioTests
 
     Private Const Instance As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
-    Private ReadOnly scales As Scales
+    Private ReadOnly devices As Scales
 
     Public Sub New(server As SqlServerStandIn, scales As Scales)
-        Me.scales = scales
+        devices = scales
         Dim name As String = "FormArchivio" & Guid.NewGuid().ToString("N").Substring(0, 8)
         server.UseNewDatabase(name)
         Dim settings = Global.PC_Trace.My.Settings
@@ -504,16 +504,16 @@ Public Class FormArchivioTests
     <Fact>
     Public Sub AllArchivesGoToEveryScaleAndComeBackFromTheMaster()
         ' Scales 1 (the master) and 2 switched on, on the network at the stand-in's addresses.
-        Global.PC_Trace.My.Settings.TcpPort = scales.Port
+        Global.PC_Trace.My.Settings.TcpPort = devices.Port
         Call New SetEmptyDatabase().Initialize(False, False, False, False, True, False)
-        Dim devices As New DataSetMain
+        Dim table As New DataSetMain.DevicesDataTable
         Dim adapter As New DevicesTableAdapter
-        adapter.Fill(devices.Devices)
-        For Each device As DataRow In devices.Devices.Rows
+        adapter.Fill(table)
+        For Each device As DataRow In table.Rows
             device("Network") = "127.0.0." & device("ID").ToString()
             If CInt(device("ID")) <= 2 Then device("Status") = "ON"
         Next
-        adapter.Update(devices.Devices)
+        adapter.Update(table)
         Dim main As FormMain = StartMain()
         Try
             Dim archives = Sub(d As DataSetMain, named As Boolean)
@@ -535,7 +535,7 @@ Public Class FormArchivioTests
             archive.WriteAllToolStrip.PerformClick()
             Wait(10000, Function() Not main.DataTransfer)
             For Each scale In {"1", "2"}
-                Dim shown As String = scales.Run("show", scale)
+                Dim shown As String = devices.Run("show", scale)
                 Assert.Contains("T.1=Lotto|L7|", shown)
                 Assert.Contains("G.1=Frutta|", shown)
                 Assert.Contains("C.1=C1|Rossi|", shown)

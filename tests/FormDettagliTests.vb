@@ -1,61 +1,32 @@
-' FormDettagli (Dettagli Produzione) against the SQL Server stand-in (stubs/sqlserver-standin.sh),
-' started by the tests on a free port with a folder of their own. The weighings are stored through
-' the program's TransactionsTableAdapter; the window is opened as a person opens it, from FormMain's
-' menu through FormFiltraPesate, and every job goes through the window's own handlers. The modal
-' windows on the way (filter, preview, save dialog, separator, message box) are answered by a timer.
+' FormDettagli (Dettagli Produzione) against the SQL Server stand-in (tests/SqlServerStandIn.vb).
+' The weighings are stored through the program's TransactionsTableAdapter; the window is opened as
+' a person opens it, from FormMain's menu through FormFiltraPesate, and every job goes through the
+' window's own handlers. The modal windows on the way (filter, preview, save dialog, separator,
+' message box) are answered by a timer.
 Imports System.IO
 Imports PC_Trace
 Imports PC_Trace.DataSetMainTableAdapters
 
+<Collection("SqlServer")>
 Public Class FormDettagliTests
-    Implements IClassFixture(Of FormDettagliTests.SqlServer)
 
-    Public Class SqlServer
-        Implements IDisposable
-
-        Public ReadOnly Root As String
-        Private ReadOnly server As Process
-
-        Public Sub New()
-            Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-            Do Until File.Exists(Path.Combine(dir.FullName, "stubs", "sqlserver-standin.sh"))
-                dir = dir.Parent
-            Loop
-            Root = dir.FullName
-            Dim data As String = Path.Combine(Path.GetTempPath(), "pctrace-details-" & Guid.NewGuid().ToString("N"))
-            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            free.Start()
-            Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
-            free.Stop()
-            server = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Root, "stubs", "sqlserver-standin.sh") & """ " & port & " """ & data & """") With {
-                .UseShellExecute = False, .RedirectStandardOutput = True})
-            Assert.Contains("listening", server.StandardOutput.ReadLine())
-
-            Dim settings = Global.PC_Trace.My.Settings
-            settings.RemoteDatabaseEnabled = True
-            settings.RemoteServerSQL = "127.0.0.1," & port
-            settings.RemoteDatabaseName = "PCTraceDetails"
-            settings.RemoteDatabaseUser = "pctrace"
-            settings.RemoteDatabasePassword = "pctrace"
-            settings("DatabaseConnectionString") = "Data Source=127.0.0.1," & port & ";Initial Catalog=PCTraceDetails;User Id=pctrace;Password=pctrace;"
-            File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
-            Call New DatabaseManagement().CreateTables()
-            ' The lists as a new installation has them (13 devices, 10 free texts, ...).
-            Call New SetEmptyDatabase().Initialize(True, True, True, True, True, False)
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            If Not server.HasExited Then server.Kill()
-            server.WaitForExit()
-        End Sub
-    End Class
-
-    Private ReadOnly fixture As SqlServer
-
-    Public Sub New(fixture As SqlServer)
-        Me.fixture = fixture
+    Public Sub New(server As SqlServerStandIn)
+        ' A database of its own with the lists of a new installation (13 devices, 10 free texts,
+        ' ...), pointed at as the program's settings do, and no weighings.
+        server.UseNewDatabase("PCTraceDetails")
+        Dim settings = Global.PC_Trace.My.Settings
+        settings.RemoteDatabaseEnabled = True
+        settings.RemoteServerSQL = "127.0.0.1," & server.Port
+        settings.RemoteDatabaseName = "PCTraceDetails"
+        settings.RemoteDatabaseUser = "pctrace"
+        settings.RemoteDatabasePassword = "pctrace"
+        settings.MasterProgram = 0
+        ' FormMain_Load skips CreateDatabase (integrated security on master) when its file is there.
+        File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
+        Dim devices As New DataSetMain
+        Call New DevicesTableAdapter().Fill(devices.Devices)
+        If devices.Devices.Rows.Count = 0 Then Call New SetEmptyDatabase().Initialize(True, True, True, True, True, False)
         Call New SetEmptyDatabase().Reset(False, False, False, False, False, True)
-        Global.PC_Trace.My.Settings.MasterProgram = 0
     End Sub
 
     ''' <summary>Stores a weighing as FormMain does, through the program's adapter.</summary>
@@ -281,7 +252,7 @@ Public Class FormDettagliTests
 
     <Fact>
     Public Sub TheCertificateTemplateIsFilledWithTheCurrentWeighing()
-        File.Copy(Path.Combine(fixture.Root, "src", "Certificato.rtf"), Global.PC_Trace.My.Application.Info.DirectoryPath & "\Certificato.rtf", True)
+        File.Copy(Path.Combine(SqlServerStandIn.Root, "src", "Certificato.rtf"), Global.PC_Trace.My.Application.Info.DirectoryPath & "\Certificato.rtf", True)
         Dim filled As String = Global.PC_Trace.My.Application.Info.DirectoryPath & "\Temporary.rtf"
         File.Delete(filled)
         WeighToday()

@@ -89,13 +89,16 @@ Friend Module ListTestSupport
             row("User") = UtilityFunctions.NESSUNO
         Next
         devices.Update(ds.Devices)
-        SetRow(New ProductsTableAdapter, ds.Products, 1, "Code", "A1", "Name", "Mele", "CategoryId", 1)
-        SetRow(New ProductsTableAdapter, ds.Products, 2, "Code", "B2", "Name", "Pere", "CategoryId", 2)
+        SetRow(New ProductsTableAdapter, ds.Products, 1, "Code", "A1", "Name", "Mele", "CategoryId", 1, "HideInStock", False)
+        SetRow(New ProductsTableAdapter, ds.Products, 2, "Code", "B2", "Name", "Pere", "CategoryId", 2, "HideInStock", False)
         SetRow(New ProductsTableAdapter, ds.Products, 3, "Code", "", "Name", "Uva", "CategoryId", 1)
         SetRow(New CategoriesTableAdapter, ds.Categories, 1, "Name", "Frutta")
         SetRow(New CategoriesTableAdapter, ds.Categories, 2, "Name", "Verdura")
         SetRow(New CustomersTableAdapter, ds.Customers, 1, "Code", "C1", "Name", "Rossi")
         SetRow(New CustomersTableAdapter, ds.Customers, 2, "Code", "C2", "Name", "Bianchi")
+        For id As Integer = 1 To 10
+            SetRow(New FreetextTableAdapter, ds.Freetext, id, "Head", "")
+        Next
     End Sub
 
     Private Sub SetRow(adapter As Object, table As DataTable, id As Integer, ParamArray values As Object())
@@ -172,7 +175,7 @@ Friend Module ListTestSupport
             timer.Start()
             act()
         End Using
-        If failure IsNot Nothing Then Throw failure
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Return pending.Count
     End Function
 
@@ -181,8 +184,7 @@ Friend Module ListTestSupport
         Return Function(box)
                    If box.GetType().Name <> "MessageBoxForm" Then Return False
                    If said IsNot Nothing Then said.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
-                   Dim button As Button = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = result)
-                   If button IsNot Nothing Then button.PerformClick() Else box.Close()
+                   box.DialogResult = result
                    Return True
                End Function
     End Function
@@ -221,6 +223,44 @@ Friend Module ListTestSupport
         Return ds.Transactions.Select("", "DateTime")
     End Function
 
+    ReadOnly Property List As FormPesate
+        Get
+            Return Global.PC_Trace.My.Forms.FormPesate
+        End Get
+    End Property
+
+    Function Cell(row As Integer, column As DataGridViewColumn) As Object
+        Return List.DataGridTransactions.Rows(row).Cells(column.Index).Value
+    End Function
+
+    ''' <summary>Edit mode on, as an administrator does; FormMain's timer then enables Add and Delete.</summary>
+    Sub EnableEdit()
+        List.EnableEditToolStrip.PerformClick()
+        Assert.False(List.DataGridTransactions.ReadOnly)
+        Assert.True(WaitFor(Function() List.AddToolStrip.Enabled))
+    End Sub
+
+    ''' <summary>Adds a weighing by hand: outgoing, Pere to Rossi, 3 kg at 1.50 a kg.</summary>
+    Sub AddByHand()
+        Dim grid = List.DataGridTransactions
+        List.AddToolStrip.PerformClick()
+        Dim row As Integer = List.TransactionsBindingSource.Position
+        Assert.Equal(UtilityFunctions.NESSUNO, Cell(row, List.ColumnModeBox))
+        Assert.Equal(UtilityFunctions.CORPO, Cell(row, List.ColumnType))
+        Assert.Equal(1, CInt(Cell(row, List.ColumnQuantity)))
+        EditCell(grid, row, List.ColumnModeBox, UtilityFunctions.OUTPUT)
+        EditCell(grid, row, List.ColumnProductCodeBox, "B2")
+        EditCell(grid, row, List.ColumnCategoryBox, "Verdura")
+        EditCell(grid, row, List.ColumnCustomerBox, "Rossi")
+        EditCell(grid, row, List.ColumnType, UtilityFunctions.PESO)
+        EditCell(grid, row, List.ColumnNet, 3D.ToString())
+        EditCell(grid, row, List.ColumnPrice, 1.5D.ToString())
+        Assert.Equal("Pere", Cell(row, List.ColumnProductBox))
+        Assert.Equal("C1", Cell(row, List.ColumnCustomerCodeBox))
+        Assert.Equal(4.5D, CDec(Cell(row, List.ColumnAmount)))
+        Assert.False(List.Saved)
+    End Sub
+
 End Module
 
 <Collection("SqlServer")>
@@ -233,16 +273,6 @@ Public Class FormPesateTests
         Me.scales = scales
         Prepare(server, scales, "FormPesateTests")
     End Sub
-
-    Private Shared ReadOnly Property List As FormPesate
-        Get
-            Return Global.PC_Trace.My.Forms.FormPesate
-        End Get
-    End Property
-
-    Private Shared Function Cell(row As Integer, column As DataGridViewColumn) As Object
-        Return List.DataGridTransactions.Rows(row).Cells(column.Index).Value
-    End Function
 
     ''' <summary>Today: an incoming weighing on scale 1 and an outgoing one on scale 2.</summary>
     Private Sub WeighTwice()
@@ -285,33 +315,6 @@ Public Class FormPesateTests
         Finally
             CloseAll()
         End Try
-    End Sub
-
-    ''' <summary>Edit mode on, as an administrator does; FormMain's timer then enables Add and Delete.</summary>
-    Private Shared Sub EnableEdit()
-        List.EnableEditToolStrip.PerformClick()
-        Assert.False(List.DataGridTransactions.ReadOnly)
-        Assert.True(WaitFor(Function() List.AddToolStrip.Enabled))
-    End Sub
-
-    ''' <summary>Adds a weighing by hand: outgoing, Pere to Rossi, 3 kg at 1.50 a kg.</summary>
-    Private Shared Sub AddByHand()
-        Dim grid = List.DataGridTransactions
-        List.AddToolStrip.PerformClick()
-        Dim row As Integer = List.TransactionsBindingSource.Position
-        Assert.Equal(UtilityFunctions.NESSUNO, Cell(row, List.ColumnModeBox))
-        Assert.Equal(UtilityFunctions.CORPO, Cell(row, List.ColumnType))
-        Assert.Equal(1, CInt(Cell(row, List.ColumnQuantity)))
-        EditCell(grid, row, List.ColumnModeBox, UtilityFunctions.OUTPUT)
-        EditCell(grid, row, List.ColumnProductCodeBox, "B2")
-        EditCell(grid, row, List.ColumnCustomerBox, "Rossi")
-        EditCell(grid, row, List.ColumnType, UtilityFunctions.PESO)
-        EditCell(grid, row, List.ColumnNet, 3D.ToString())
-        EditCell(grid, row, List.ColumnPrice, 1.5D.ToString())
-        Assert.Equal("Pere", Cell(row, List.ColumnProductBox))
-        Assert.Equal("C1", Cell(row, List.ColumnCustomerCodeBox))
-        Assert.Equal(4.5D, CDec(Cell(row, List.ColumnAmount)))
-        Assert.False(List.Saved)
     End Sub
 
     <Fact>
@@ -370,7 +373,10 @@ Public Class FormPesateTests
             EnableEdit()
             AddByHand()
             ' Yes saves.
-            Assert.Equal(0, Answering(Sub() List.Close(), Reply(DialogResult.Yes), Reply(DialogResult.OK)))
+            Dim said As New List(Of String)
+            Assert.Equal(0, Answering(Sub() List.Close(), Reply(DialogResult.Yes, said), Reply(DialogResult.OK, said)))
+            Assert.StartsWith(tr("La lista pesate contiene modifiche non salvate"), said(0))
+            Assert.StartsWith(tr("Modifiche salvate"), said(1))
             Assert.False(main.ChildIsOpen(List))
             Assert.Single(Stored())
 
@@ -381,7 +387,7 @@ Public Class FormPesateTests
             AddByHand()
             Assert.Equal(0, Answering(Sub() List.Close(), Reply(DialogResult.No), Reply(DialogResult.OK)))
             Assert.Single(Stored())
-            Assert.Equal(1, main.TransactionsBindingSource.Count)
+            Assert.Equal(1, main.DataSetMain.Transactions.Rows.Count)
         Finally
             CloseAll()
         End Try
@@ -475,6 +481,36 @@ Public Class FormPesateTests
             Dim row As Integer = List.TransactionsBindingSource.Position
             EditCell(List.DataGridTransactions, row, List.ColumnProductBox, "Uva")
             Assert.Equal("", Cell(row, List.ColumnProductCodeBox))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAnUnloadFreesItsWeighingAndDeletingTheWeighingDropsItsUnload()
+        ' Two weighings unloaded by the barcode reader, stored as FormMain stores them: the
+        ' weighing and its outgoing copy, both managed, sharing year & scale & progressive.
+        Dim adapter As New TransactionsTableAdapter
+        For Each pair In {New With {.Progressive = 261000001, .Hour = 1}, New With {.Progressive = 261000002, .Hour = 3}}
+            adapter.Insert(Now.Date.AddHours(pair.Hour), UtilityFunctions.INPUT, 1, UtilityFunctions.PESO, 1, 10, 0, 1, 10, "Frutta", "A1", "Mele",
+                           "", "", "", "", "", "", "", "", "", "", "C1", "Rossi", "Mario", pair.Progressive, True)
+            adapter.Insert(Now.Date.AddHours(pair.Hour + 1), UtilityFunctions.OUTPUT, 10, UtilityFunctions.PESO, 1, 10, 0, 1, 10, "Frutta", "A1", "Mele",
+                           "", "", "", "", "", "", "", "", "", "", "C1", "Rossi", "Mario", pair.Progressive, True)
+        Next
+        Try
+            OpenMain()
+            EnableEdit()
+            Dim grid = List.DataGridTransactions
+            ' The first unload: its weighing is no longer managed and gets its own progressive back.
+            grid.CurrentCell = grid.Rows(1).Cells(List.ColumnDateTime.Index)
+            Assert.Equal(0, Answering(Sub() List.DeleteToolStrip.PerformClick(), Reply(DialogResult.Yes)))
+            Assert.Equal({False, 1}, {Cell(0, List.ColumnManaged), Cell(0, List.ColumnProgressive)})
+            ' The second weighing: its unload goes with it.
+            grid.CurrentCell = grid.Rows(1).Cells(List.ColumnDateTime.Index)
+            Assert.Equal(0, Answering(Sub() List.DeleteToolStrip.PerformClick(), Reply(DialogResult.Yes)))
+            Answering(Sub() List.SaveToolStrip.PerformClick(), Reply(DialogResult.OK))
+            Dim row = Stored().Single()
+            Assert.Equal({UtilityFunctions.INPUT, False, 1}, {row("Mode"), row("Managed"), row("Progressive")})
         Finally
             CloseAll()
         End Try
