@@ -360,15 +360,15 @@ Partial Public Class FormArchivio
         ' BindingSource clamps a position beyond the end to the last row. If the reload returns
         ' fewer rows, the grid lands on the last row.
         ProductsBindingSource.Position = m
-        ' CurrentRow is Nothing for an empty grid, so each of these lines requires its grid to
-        ' hold at least one row after the reload.
-        DataGridProducts.CurrentRow.Selected = True
+        ' CurrentRow is Nothing for an empty grid and for a grid not shown yet, which then has no
+        ' row to select.
+        If DataGridProducts.CurrentRow IsNot Nothing Then DataGridProducts.CurrentRow.Selected = True
         CustomersBindingSource.Position = c
-        DataGridCustomers.CurrentRow.Selected = True
+        If DataGridCustomers.CurrentRow IsNot Nothing Then DataGridCustomers.CurrentRow.Selected = True
         CategoriesBindingSource.Position = g
-        DataGridCategories.CurrentRow.Selected = True
+        If DataGridCategories.CurrentRow IsNot Nothing Then DataGridCategories.CurrentRow.Selected = True
         FreetextBindingSource.Position = f
-        DataGridFreetext.CurrentRow.Selected = True
+        If DataGridFreetext.CurrentRow IsNot Nothing Then DataGridFreetext.CurrentRow.Selected = True
         fileSaved = True
     End Sub
 

@@ -710,6 +710,7 @@ Partial Public Class FormMain
                             Try
                                 ' Validate ends edits in bound controls before the save.
                                 Me.Validate()
+                                ' EndEdit commits the current row: the new one, last in the list.
                                 TransactionsBindingSource.MoveLast()
                                 TransactionsBindingSource.EndEdit()
                                 TransactionsTableAdapter.Update(Me.DataSetMain.Transactions)

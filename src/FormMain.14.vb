@@ -473,8 +473,8 @@ Partial Public Class FormMain
         While DevicesBindingSource.Count > 13
             DevicesBindingSource.RemoveAt(DevicesBindingSource.Count - 1)
         End While
-        ' EndEdit commits the current row: on the last one, the row added last is saved too (Mono's
-        ' AddNew leaves the position where it was).
+        ' EndEdit commits only the current row: the last one, added last (Mono's AddNew does not move
+        ' the position to the row it adds), here and below.
         DevicesBindingSource.MoveLast()
         DevicesBindingSource.EndEdit()
         DevicesTableAdapter.Update(DataSetMain.Devices)

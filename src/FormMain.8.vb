@@ -349,6 +349,7 @@ Partial Public Class FormMain
          ' either way.
          Try
             Me.Validate()
+            ' EndEdit commits the current row: the new one, last in the list.
             TransactionsBindingSource.MoveLast()
             TransactionsBindingSource.EndEdit()
             TransactionsTableAdapter.Update(Me.DataSetMain.Transactions)

@@ -201,7 +201,8 @@ Public Class FormPesate
                     ' row.Index no longer points at it afterwards. A failed read, for example on a
                     ' null cell, falls back to not managed with progressive 0, and no bound row is
                     ' then touched.
-                    DataGridTransactions.Rows.Remove(row)
+                    ' Through the binding source: Mono's Rows.Remove drops only the grid row.
+                    TransactionsBindingSource.Remove(row.DataBoundItem)
                     Try  'aggiorna TransactionsBindingSource
                         If managed Then
                             ' This finds a row still in the list that shares the deleted row's
@@ -588,6 +589,8 @@ Public Class FormPesate
         ' AddNew makes the new row current, which the selection at the end relies on. Progressive
         ' 0 with Managed False means that deleting this row skips the counterpart lookup.
         rowView = TransactionsBindingSource.AddNew()
+        ' Mono's AddNew leaves the position where it was.
+        TransactionsBindingSource.Position = TransactionsBindingSource.IndexOf(rowView)
         rowView("DateTime") = Now
         rowView("Mode") = UtilityFunctions.NESSUNO
         rowView("IdScale") = 1

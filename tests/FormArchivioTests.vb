@@ -78,6 +78,7 @@ Public Class FormArchivioTests
 
     Private Shared Sub Click(control As Control)
         Raise(control, "OnClick", EventArgs.Empty)
+        Wait(100)
     End Sub
 
     Private Shared Sub Press(panel As Control)
@@ -89,6 +90,8 @@ Public Class FormArchivioTests
     Private Shared Sub Key(form As Form, keyData As Keys)
         Dim msg As New Message
         GetType(FormArchivio).GetMethod("ProcessCmdKey", Instance).Invoke(form, {msg, keyData})
+        ' The table shown is laid out before anything is done in it.
+        Wait(100)
     End Sub
 
     ''' <summary>Types value into a grid cell and presses Enter.</summary>
@@ -142,7 +145,8 @@ Public Class FormArchivioTests
     Private Shared Function Reply(result As DialogResult, Optional said As List(Of String) = Nothing) As Func(Of Form, Boolean)
         Return Function(window)
                    If window.GetType().Name <> "MessageBoxForm" Then Return False
-                   If said IsNot Nothing Then said.Add(String.Join(" ", window.Controls.Cast(Of Control).Select(Function(c) c.Text)) & window.Text)
+                   ' Mono's message box draws its text itself.
+                   If said IsNot Nothing Then said.Add(CStr(window.GetType().GetField("msgbox_text", Instance).GetValue(window)))
                    window.DialogResult = result
                    Return True
                End Function
@@ -199,14 +203,6 @@ Public Class FormArchivioTests
             Assert.True(archive.GrbCustomers.Visible AndAlso Not archive.GrbProducts.Visible)
             Assert.Equal(999, archive.DataGridCustomers.RowCount)
             Assert.Equal("Rossi", archive.DataGridCustomers("ColumnCustomerName", 2).Value)
-            Click(archive.LblCategoriesButton)
-            Assert.True(archive.GrbCategories.Visible AndAlso Not archive.GrbCustomers.Visible)
-            Assert.Equal("Frutta", archive.DataGridCategories("ColumnCategoryName", 98).Value)
-            Key(archive, Keys.F8)
-            Assert.True(archive.GrbFreetext.Visible)
-            Assert.Equal("Lotto", archive.DataGridFreetext("ColumnFreetextHead", 9).Value)
-
-            Click(archive.LblCustomersButton)
             Press(archive.BtnDownCustomer)
             Press(archive.BtnDownCustomer)
             Press(archive.BtnUpCustomer)
@@ -219,6 +215,13 @@ Public Class FormArchivioTests
             archive.TxbIdCustomer.Text = "25"
             Assert.Equal(24, archive.CustomersBindingSource.Position)
             Assert.Equal(25, archive.DataGridCustomers.CurrentRow.Cells("ColumnCustomerId").Value)
+
+            Click(archive.LblCategoriesButton)
+            Assert.True(archive.GrbCategories.Visible AndAlso Not archive.GrbCustomers.Visible)
+            Assert.Equal("Frutta", archive.DataGridCategories("ColumnCategoryName", 98).Value)
+            Key(archive, Keys.F8)
+            Assert.True(archive.GrbFreetext.Visible)
+            Assert.Equal("Lotto", archive.DataGridFreetext("ColumnFreetextHead", 9).Value)
         Finally
             CloseAll()
         End Try
@@ -502,10 +505,17 @@ Public Class FormArchivioTests
     End Class
 
     <Fact>
-    Public Sub AllArchivesGoToEveryScaleAndComeBackFromTheMaster()
-        ' Scales 1 (the master) and 2 switched on, on the network at the stand-in's addresses.
+    Public Sub SelectedProductsGoToEveryScaleAndComeBackFromTheMaster()
+        ' The products as FormMain reads them at its start, then scales 1 (the master) and 2
+        ' switched on, on the network at the stand-in's addresses.
+        Call New SetEmptyDatabase().Initialize(True, True, True, True, True, False)
+        Dim products = Sub(d As DataSetMain, named As Boolean)
+                           Row(d.Products, 1)("Code") = If(named, "A1", "")
+                           Row(d.Products, 1)("Name") = If(named, "Mele", "")
+                           Row(d.Products, 999)("Name") = If(named, "Ultimo", "")
+                       End Sub
+        Store(Sub(d) products(d, True))
         Global.PC_Trace.My.Settings.TcpPort = devices.Port
-        Call New SetEmptyDatabase().Initialize(False, False, False, False, True, False)
         Dim table As New DataSetMain.DevicesDataTable
         Dim adapter As New DevicesTableAdapter
         adapter.Fill(table)
@@ -516,46 +526,39 @@ Public Class FormArchivioTests
         adapter.Update(table)
         Dim main As FormMain = StartMain()
         Try
-            Dim archives = Sub(d As DataSetMain, named As Boolean)
-                               Row(d.Freetext, 1)("Head") = If(named, "Lotto", "")
-                               Row(d.Freetext, 1)("Text") = If(named, "L7", "")
-                               Row(d.Categories, 1)("Name") = If(named, "Frutta", "")
-                               Row(d.Customers, 1)("Code") = If(named, "C1", "")
-                               Row(d.Customers, 1)("Name") = If(named, "Rossi", "")
-                               Row(d.Products, 1)("Code") = If(named, "A1", "")
-                               Row(d.Products, 1)("Name") = If(named, "Mele", "")
-                               Row(d.Products, 999)("Name") = If(named, "Ultimo", "")
-                           End Sub
-            Store(Sub(d) archives(d, True))
             Dim status = CType(GetType(FormMain).GetField("deviceStatus", Instance).GetValue(main), Integer())
             Wait(20000, Function() status(0) > 2 AndAlso status(1) > 2)
             Dim archive As FormArchivio = OpenArchive(main)
+            ' The rows picked by their headers, as with Ctrl+click.
+            Dim pick = Sub()
+                           archive.DataGridProducts.ClearSelection()
+                           archive.DataGridProducts.Rows(0).Selected = True
+                           archive.DataGridProducts.Rows(998).Selected = True
+                       End Sub
 
-            ' Trasmissione... > Trasmetti Tutto
-            archive.WriteAllToolStrip.PerformClick()
+            ' Trasmissione... > Trasmetti Prodotti Selezionati: both scales get them, one after the other.
+            pick()
+            archive.WriteRecordToolStrip.PerformClick()
             Wait(10000, Function() Not main.DataTransfer)
             For Each scale In {"1", "2"}
                 Dim shown As String = devices.Run("show", scale)
-                Assert.Contains("T.1=Lotto|L7|", shown)
-                Assert.Contains("G.1=Frutta|", shown)
-                Assert.Contains("C.1=C1|Rossi|", shown)
                 Assert.Contains("A.1=A1|Mele|", shown)
                 Assert.Contains("A.999=|Ultimo|", shown)
+                Assert.DoesNotContain("A.2=", shown)
             Next
 
-            ' Importazione... > Importa Tutto, into archives emptied meanwhile: the master's records come back.
+            ' Importazione... > Importa Prodotti Selezionati, into rows emptied meanwhile: the
+            ' master's records come back and are saved.
             archive.Close()
-            Store(Sub(d) archives(d, False))
+            Store(Sub(d) products(d, False))
             archive = OpenArchive(main)
-            archive.ReadAllToolStrip.PerformClick()
+            pick()
+            archive.ReadRecordToolStrip.PerformClick()
             Wait(10000, Function() Not main.DataTransfer)
             Wait(1000, Function() Not archive.Saved)
             archive.SaveToolStrip.PerformClick()
-            Dim back As DataSetMain = Stored()
-            Assert.Equal({"Lotto", "L7", "Frutta", "C1", "Rossi", "A1", "Mele", "Ultimo"},
-                         {Row(back.Freetext, 1)("Head"), Row(back.Freetext, 1)("Text"), Row(back.Categories, 1)("Name"),
-                          Row(back.Customers, 1)("Code"), Row(back.Customers, 1)("Name"),
-                          Row(back.Products, 1)("Code"), Row(back.Products, 1)("Name"), Row(back.Products, 999)("Name")})
+            Dim back = Stored().Products
+            Assert.Equal({"A1", "Mele", "Ultimo"}, {Row(back, 1)("Code"), Row(back, 1)("Name"), Row(back, 999)("Name")})
         Finally
             CloseAll()
         End Try

@@ -9,7 +9,7 @@ Imports PC_Trace.DataSetMainTableAdapters
 
 <Collection("SqlServer")>
 Public Class FormMainTests
-    Implements IClassFixture(Of FormMainTests.StandIn)
+    Implements IClassFixture(Of FormMainTests.StandIn), IDisposable
 
     Private Const STX As Char = ChrW(2), ETX As Char = ChrW(3), EOT As Char = ChrW(4)
 
@@ -51,11 +51,22 @@ Public Class FormMainTests
     Private ReadOnly server As SqlServerStandIn
     Private ReadOnly devices As StandIn
     Private ReadOnly settings As Global.PC_Trace.My.MySettings = Global.PC_Trace.My.Settings
+    Private ReadOnly cultures As Globalization.CultureInfo() = {Globalization.CultureInfo.CurrentCulture, Globalization.CultureInfo.CurrentUICulture}
 
     Public Sub New(server As SqlServerStandIn, devices As StandIn)
         Me.server = server
         Me.devices = devices
+        ' The program's one thread runs in the culture of its language, as the translation manager
+        ' leaves it (the tests may come on another thread than the one it was applied on).
+        Dim language As New Globalization.CultureInfo(Global.PC_Trace.My.LanguagesProperties.Languages.Current.Code)
+        Threading.Thread.CurrentThread.CurrentCulture = language
+        Threading.Thread.CurrentThread.CurrentUICulture = language
         UseDatabase("FormMainTests")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = cultures(0)
+        Threading.Thread.CurrentThread.CurrentUICulture = cultures(1)
     End Sub
 
     ''' <summary>Points the program's own settings at a database of the stand-in and at the devices.</summary>
@@ -442,6 +453,7 @@ Public Class FormMainTests
     <Fact>
     Public Sub ClosingStopsTheTimerClosesThePortsAndFreesTheDevices()
         Prepare(1, 10)
+        Dim descriptions As Boolean = settings.DescriptionsEnabled
         Try
             Dim form As FormMain = Open()
             Assert.True(WaitFor(Function() Field(Of Integer())(form, "deviceStatus")(0) > 2 AndAlso Field(Of Integer())(form, "deviceStatus")(9) = 2), "devices not linked")
@@ -460,6 +472,7 @@ Public Class FormMainTests
             Assert.Equal(FormWindowState.Normal, settings.FormState_Local)
             Assert.True(settings.DescriptionsEnabled)
         Finally
+            settings.DescriptionsEnabled = descriptions
             CloseMain()
         End Try
     End Sub
@@ -488,14 +501,19 @@ Public Class FormMainTests
 
             Dim weight As String = "  1.250Q    12     2.50     30.00001001P"
             reply("NS" & weight & "    41")
-            reply("NS" & weight & "    42")
-            Assert.Equal(7, Field(Of Integer())(form, "deviceStatus")(0))
-            reply("MS" & weight & "    42USER: " & "MARIO".PadRight(18))
-            Dim row As DataRow = Stored().Rows.Cast(Of DataRow).Single()
-            Assert.Equal({UtilityFunctions.CORPO, "12", "1.25", "2.5", "30", "Mele", "Rossi", "MARIO", "42", "1"},
+            For Each counter As String In {"    42", "    43"}
+                reply("NS" & weight & counter)
+                Assert.Equal(7, Field(Of Integer())(form, "deviceStatus")(0))
+                reply("MS" & weight & counter & "USER: " & "MARIO".PadRight(18))
+            Next
+            ' Both weighings of the day are stored, the second after the first.
+            Dim rows As DataRow() = Stored().Select("", "Progressive")
+            Assert.Equal({"42", "43"}, rows.Select(Function(r) r("Progressive").ToString()))
+            Dim row As DataRow = rows(1)
+            Assert.Equal({UtilityFunctions.CORPO, "12", "1.25", "2.5", "30", "Mele", "Rossi", "MARIO", "1"},
                          {row("PerUnit").ToString(), row("Quantity").ToString(), CSng(row("Net")).ToString(Globalization.CultureInfo.InvariantCulture),
                           CDec(row("Price")).ToString("0.##", Globalization.CultureInfo.InvariantCulture), CDec(row("Amount")).ToString("0.##", Globalization.CultureInfo.InvariantCulture),
-                          row("ProductName").ToString(), row("CustomerName").ToString(), row("ScaleUser").ToString(), row("Progressive").ToString(), row("IdScale").ToString()})
+                          row("ProductName").ToString(), row("CustomerName").ToString(), row("ScaleUser").ToString(), row("IdScale").ToString()})
         Finally
             CloseMain()
         End Try

@@ -68,8 +68,6 @@ Friend Module ListTestSupport
         settings.RemoteDatabasePassword = "pctrace"
         settings.ConnectionMode = 2
         settings.TcpPort = scales.Port
-        settings.MasterProgram = 0
-        settings.ScaleMaster = -1
         ' FormMain_Load skips CreateDatabase (integrated security on master) when its file is there.
         File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")
 
