@@ -117,4 +117,28 @@ Public Class DataLayerTests
         Assert.Equal("A1", total("ProductCode"))
     End Sub
 
+    ''' <summary>Every column of a table as the server describes it: name, type, size, nulls.</summary>
+    Private Shared Function Schema(table As String) As String()
+        Using cn As New SqlClient.SqlConnection(PC_Trace.My.Settings.DatabaseConnectionString)
+            cn.Open()
+            Using reader = New SqlClient.SqlCommand("SELECT * FROM [" & table & "]", cn).ExecuteReader(CommandBehavior.SchemaOnly)
+                Return reader.GetSchemaTable().Rows.Cast(Of DataRow).Select(Function(c) String.Join(" ", c("ColumnName"), c("DataTypeName"), c("ColumnSize"), c("AllowDBNull"))).ToArray()
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub TheCheckWidensTheTablesMadeOnANewDatabaseAndASecondCheckChangesNothing()
+        Dim tables As String() = {"Products", "Customers", "Categories", "Freetext", "Devices", "Transactions"}
+        Dim database As New DatabaseManagement
+        database.VerifyDatabase()
+        Dim checkedOnce As String()() = tables.Select(Function(t) Schema(t)).ToArray()
+        ' CreateTables makes Descriptions 750 long; the check brings it to the verified size.
+        Assert.Contains("Descriptions nvarchar 1707 True", checkedOnce(0))
+        database.VerifyDatabase()
+        For i As Integer = 0 To tables.Length - 1
+            Assert.Equal(checkedOnce(i), Schema(tables(i)))
+        Next
+    End Sub
+
 End Class
