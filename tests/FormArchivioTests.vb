@@ -103,35 +103,6 @@ Public Class FormArchivioTests
         Assert.True(grid.EndEdit())
     End Sub
 
-    ''' <summary>
-    ''' Runs act; meanwhile a timer hands each window that opens to the first pending answer, which
-    ''' returns True once it has dealt with (and closed) it. Gives back the answers left unused.
-    ''' </summary>
-    Private Shared Function Answering(act As Action, ParamArray answers As Func(Of Form, Boolean)()) As Integer
-        Dim pending As New List(Of Func(Of Form, Boolean))(answers)
-        Dim failure As Exception = Nothing
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick, Sub()
-                                       timer.Stop()
-                                       For Each window As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                           If pending.Count = 0 OrElse Not window.Visible Then Continue For
-                                           Try
-                                               If pending(0)(window) Then pending.RemoveAt(0)
-                                           Catch ex As Exception
-                                               failure = ex
-                                               pending.Clear()
-                                               window.Close()
-                                           End Try
-                                       Next
-                                       If pending.Count > 0 Then timer.Start()
-                                   End Sub
-            timer.Start()
-            act()
-        End Using
-        If failure IsNot Nothing Then Throw failure
-        Return pending.Count
-    End Function
-
     Private Shared Function Showing(Of T As Form)(answer As Action(Of T)) As Func(Of Form, Boolean)
         Return Function(window)
                    If Not TypeOf window Is T Then Return False
