@@ -208,6 +208,9 @@ Partial Public Class FormArchivio
         Else
             Me.WindowState = FormWindowState.Normal
         End If
+        ' Mono anchors the hidden lists to the panel's size at their first layout, not to the designer's,
+        ' and they show collapsed: they take the shown list's bounds once the window has its size.
+        GrbCustomers.Bounds = GrbProducts.Bounds : GrbCategories.Bounds = GrbProducts.Bounds : GrbFreetext.Bounds = GrbProducts.Bounds
     End Sub
 
     ''' <summary>

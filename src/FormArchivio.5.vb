@@ -396,16 +396,24 @@ Partial Public Class FormArchivio
         PasteRecord(currentTable)
     End Sub
 
+    ' Selects every row of the grid, as SelectAll does on .NET with RowHeaderSelect; Mono's SelectAll
+    ' selects the cells only, and the transfers, which send the selected rows, then sent just one.
+    Private Shared Sub SelectAllRows(ByVal grid As DataGridView)
+        For Each row As DataGridViewRow In grid.Rows
+            row.Selected = True
+        Next
+    End Sub
+
     Private Sub SelectAllMenuStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllContextMenu.Click
         Select Case currentTable
             Case 0
-                DataGridProducts.SelectAll()
+                SelectAllRows(DataGridProducts)
             Case 1
-                DataGridCustomers.SelectAll()
+                SelectAllRows(DataGridCustomers)
             Case 2
-                DataGridCategories.SelectAll()
+                SelectAllRows(DataGridCategories)
             Case Else
-                DataGridFreetext.SelectAll()
+                SelectAllRows(DataGridFreetext)
         End Select
     End Sub
 
@@ -619,7 +627,7 @@ Partial Public Class FormArchivio
             Dim z As Integer
             For z = 0 To 9
                 FormMain.SetProductPage(z)
-                DataGridProducts.SelectAll()
+                SelectAllRows(DataGridProducts)
                 WriteRecords(0)
                 ' Wait until the current transfer ends before loading the next page. DoEvents
                 ' keeps the form responsive meanwhile.
@@ -632,7 +640,7 @@ Partial Public Class FormArchivio
                 End If
             Next
         Else
-            DataGridProducts.SelectAll()
+            SelectAllRows(DataGridProducts)
             WriteRecords(0)
         End If
     End Sub
@@ -640,21 +648,21 @@ Partial Public Class FormArchivio
     Private Sub WriteCustomersToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteCustomersToolStrip.Click
         RequestSave()
         SelectTable(1)
-        DataGridCustomers.SelectAll()
+        SelectAllRows(DataGridCustomers)
         WriteRecords(1)
     End Sub
 
     Private Sub WriteCategoriesToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteCategoriesToolStrip.Click
         RequestSave()
         SelectTable(2)
-        DataGridCategories.SelectAll()
+        SelectAllRows(DataGridCategories)
         WriteRecords(2)
     End Sub
 
     Private Sub WriteFreetextToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteFreetextToolStrip.Click
         RequestSave()
         SelectTable(3)
-        DataGridFreetext.SelectAll()
+        SelectAllRows(DataGridFreetext)
         WriteRecords(3)
     End Sub
 

@@ -20,7 +20,7 @@ Partial Public Class FormArchivio
             Call RequestSave()
             ' Invia free text
             SelectTable(3)
-            DataGridFreetext.SelectAll()
+            SelectAllRows(DataGridFreetext)
             WriteRecords(3)
             ' DoEvents keeps the form's messages flowing while waiting. The loop ends only when
             ' FormMain.DataTransfer turns False, and clicks made during the wait are handled
@@ -32,7 +32,7 @@ Partial Public Class FormArchivio
             FormMain.CoffeeBreak((System.Convert.ToInt32(4000)))
             ' Invia categorie
             SelectTable(2)
-            DataGridCategories.SelectAll()
+            SelectAllRows(DataGridCategories)
             WriteRecords(2)
             Do While FormMain.DataTransfer
                 Application.DoEvents()
@@ -41,7 +41,7 @@ Partial Public Class FormArchivio
             FormMain.CoffeeBreak((System.Convert.ToInt32(4000)))
             ' Invia clienti
             SelectTable(1)
-            DataGridCustomers.SelectAll()
+            SelectAllRows(DataGridCustomers)
             WriteRecords(1)
             Do While FormMain.DataTransfer
                 Application.DoEvents()
@@ -55,7 +55,7 @@ Partial Public Class FormArchivio
             If FormMain.MemoryExpansion Then
                 For da As Integer = 0 To 9
                     Call FormMain.SetProductPage(da)
-                    DataGridProducts.SelectAll()
+                    SelectAllRows(DataGridProducts)
                     WriteRecords(0)
                     Do While FormMain.DataTransfer
                         Application.DoEvents()
@@ -65,7 +65,7 @@ Partial Public Class FormArchivio
             Else
                 ' Without expansion nothing waits for the end of the product transfer, so the
                 ' method can return while records are still being sent.
-                DataGridProducts.SelectAll()
+                SelectAllRows(DataGridProducts)
                 WriteRecords(0)
             End If
         Catch
@@ -150,7 +150,7 @@ Partial Public Class FormArchivio
         If FormMain.MemoryExpansion Then
             For da As Integer = 0 To 9
                 Call FormMain.SetProductPage(da)
-                DataGridProducts.SelectAll()
+                SelectAllRows(DataGridProducts)
                 ' Each page is read only after the previous page's transfer has ended, and pages
                 ' are separated by a pause of 1000.
                 GetRecords(0)
@@ -160,7 +160,7 @@ Partial Public Class FormArchivio
                 If da < 9 Then FormMain.CoffeeBreak((System.Convert.ToInt32(1000)))
             Next
         Else
-            DataGridProducts.SelectAll()
+            SelectAllRows(DataGridProducts)
             GetRecords(0)
         End If
 
@@ -177,7 +177,7 @@ Partial Public Class FormArchivio
         ' Seleziona il database
         SelectTable(1)
         ' Acquisisce i clienti
-        DataGridCustomers.SelectAll()
+        SelectAllRows(DataGridCustomers)
         ' Single-archive reads return at once and do not wait for the transfer to end.
         GetRecords(1)
 
@@ -194,7 +194,7 @@ Partial Public Class FormArchivio
         ' Seleziona il database
         SelectTable(2)
         ' Acquisisce le categorie
-        DataGridCategories.SelectAll()
+        SelectAllRows(DataGridCategories)
         GetRecords(2)
 
     End Sub
@@ -210,7 +210,7 @@ Partial Public Class FormArchivio
         ' Seleziona il database
         SelectTable(3)
         ' Acquisisce i testi liberi
-        DataGridFreetext.SelectAll()
+        SelectAllRows(DataGridFreetext)
         GetRecords(3)
 
     End Sub
@@ -224,7 +224,7 @@ Partial Public Class FormArchivio
         ' Acquisisce freetext
         InitializeList(3)
         SelectTable(3)
-        DataGridFreetext.SelectAll()
+        SelectAllRows(DataGridFreetext)
         GetRecords(3)
         Do While FormMain.DataTransfer
             Application.DoEvents()
@@ -234,7 +234,7 @@ Partial Public Class FormArchivio
         ' Acquisisce categorie
         InitializeList(2)
         SelectTable(2)
-        DataGridCategories.SelectAll()
+        SelectAllRows(DataGridCategories)
         GetRecords(2)
         Do While FormMain.DataTransfer
             Application.DoEvents()
@@ -244,7 +244,7 @@ Partial Public Class FormArchivio
         ' Acquisisce clienti
         InitializeList(1)
         SelectTable(1)
-        DataGridCustomers.SelectAll()
+        SelectAllRows(DataGridCustomers)
         GetRecords(1)
         Do While FormMain.DataTransfer
             Application.DoEvents()
@@ -257,7 +257,7 @@ Partial Public Class FormArchivio
         If FormMain.MemoryExpansion Then
             For da As Integer = 0 To 9
                 Call FormMain.SetProductPage(da)
-                DataGridProducts.SelectAll()
+                SelectAllRows(DataGridProducts)
                 GetRecords(0)
                 Do While FormMain.DataTransfer
                     Application.DoEvents()
@@ -265,7 +265,7 @@ Partial Public Class FormArchivio
                 If da < 9 Then FormMain.CoffeeBreak((System.Convert.ToInt32(1000)))
             Next
         Else
-            DataGridProducts.SelectAll()
+            SelectAllRows(DataGridProducts)
             GetRecords(0)
         End If
     End Sub
@@ -281,7 +281,7 @@ Partial Public Class FormArchivio
             ' save and the write sequence.
             InitializeList(3)
             SelectTable(3)
-            DataGridFreetext.SelectAll()
+            SelectAllRows(DataGridFreetext)
             GetRecords(3)
             Do While FormMain.DataTransfer
                 Application.DoEvents()
@@ -293,7 +293,7 @@ Partial Public Class FormArchivio
         If rCategories Then
             InitializeList(2)
             SelectTable(2)
-            DataGridCategories.SelectAll()
+            SelectAllRows(DataGridCategories)
             GetRecords(2)
             Do While FormMain.DataTransfer
                 Application.DoEvents()
@@ -305,7 +305,7 @@ Partial Public Class FormArchivio
         If rCustomers Then
             InitializeList(1)
             SelectTable(1)
-            DataGridCustomers.SelectAll()
+            SelectAllRows(DataGridCustomers)
             GetRecords(1)
             Do While FormMain.DataTransfer
                 Application.DoEvents()
@@ -322,7 +322,7 @@ Partial Public Class FormArchivio
             If FormMain.MemoryExpansion Then
                 For da As Integer = 0 To 9
                     Call FormMain.SetProductPage(da)
-                    DataGridProducts.SelectAll()
+                    SelectAllRows(DataGridProducts)
                     GetRecords(0)
                     Do While FormMain.DataTransfer
                         Application.DoEvents()
@@ -330,7 +330,7 @@ Partial Public Class FormArchivio
                     If da < 9 Then FormMain.CoffeeBreak((System.Convert.ToInt32(1000)))
                 Next
             Else
-                DataGridProducts.SelectAll()
+                SelectAllRows(DataGridProducts)
                 GetRecords(0)
             End If
             ' Attesa dopo la trasmissione di record
@@ -355,7 +355,7 @@ Partial Public Class FormArchivio
                 ' archive just saved, not unsaved grid edits.
                 Me.FreetextTableAdapter.Fill(Me.DataSetMain.Freetext)
                 SelectTable(3)
-                DataGridFreetext.SelectAll()
+                SelectAllRows(DataGridFreetext)
                 WriteRecords(3)
                 Do While FormMain.DataTransfer
                     Application.DoEvents()
@@ -367,7 +367,7 @@ Partial Public Class FormArchivio
             If rCategories Then
                 Me.CategoriesTableAdapter.Fill(Me.DataSetMain.Categories)
                 SelectTable(2)
-                DataGridCategories.SelectAll()
+                SelectAllRows(DataGridCategories)
                 WriteRecords(2)
                 Do While FormMain.DataTransfer
                     Application.DoEvents()
@@ -379,7 +379,7 @@ Partial Public Class FormArchivio
             If rCustomers Then
                 Me.CustomersTableAdapter.Fill(Me.DataSetMain.Customers)
                 SelectTable(1)
-                DataGridCustomers.SelectAll()
+                SelectAllRows(DataGridCustomers)
                 WriteRecords(1)
                 Do While FormMain.DataTransfer
                     Application.DoEvents()
@@ -394,7 +394,7 @@ Partial Public Class FormArchivio
                 If FormMain.MemoryExpansion Then
                     For da As Integer = 0 To 9
                         Call FormMain.SetProductPage(da)
-                        DataGridProducts.SelectAll()
+                        SelectAllRows(DataGridProducts)
                         WriteRecords(0)
                         Do While FormMain.DataTransfer
                             Application.DoEvents()
@@ -402,7 +402,7 @@ Partial Public Class FormArchivio
                         If da < 9 Then FormMain.CoffeeBreak((System.Convert.ToInt32(1000)))
                     Next
                 Else
-                    DataGridProducts.SelectAll()
+                    SelectAllRows(DataGridProducts)
                     WriteRecords(0)
                 End If
             End If

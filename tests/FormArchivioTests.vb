@@ -172,6 +172,8 @@ Public Class FormArchivioTests
 
             Key(archive, Keys.F6)
             Assert.True(archive.GrbCustomers.Visible AndAlso Not archive.GrbProducts.Visible)
+            ' The list shown fills the panel as the products' did.
+            Assert.Equal(archive.GrbProducts.Bounds, archive.GrbCustomers.Bounds)
             Assert.Equal(999, archive.DataGridCustomers.RowCount)
             Assert.Equal("Rossi", archive.DataGridCustomers("ColumnCustomerName", 2).Value)
             Press(archive.BtnDownCustomer)
@@ -475,17 +477,8 @@ Public Class FormArchivioTests
         End Sub
     End Class
 
-    <Fact>
-    Public Sub SelectedProductsGoToEveryScaleAndComeBackFromTheMaster()
-        ' The products as FormMain reads them at its start, then scales 1 (the master) and 2
-        ' switched on, on the network at the stand-in's addresses.
-        Call New SetEmptyDatabase().Initialize(True, True, True, True, True, False)
-        Dim products = Sub(d As DataSetMain, named As Boolean)
-                           Row(d.Products, 1)("Code") = If(named, "A1", "")
-                           Row(d.Products, 1)("Name") = If(named, "Mele", "")
-                           Row(d.Products, 999)("Name") = If(named, "Ultimo", "")
-                       End Sub
-        Store(Sub(d) products(d, True))
+    ''' <summary>Scales 1 (the master) and 2 switched on, on the network at the stand-in's addresses, and FormMain started with them connected.</summary>
+    Private Function StartScales() As FormMain
         Global.PC_Trace.My.Settings.TcpPort = devices.Port
         Dim table As New DataSetMain.DevicesDataTable
         Dim adapter As New DevicesTableAdapter
@@ -496,9 +489,26 @@ Public Class FormArchivioTests
         Next
         adapter.Update(table)
         Dim main As FormMain = StartMain()
+        Dim status = CType(GetType(FormMain).GetField("deviceStatus", Instance).GetValue(main), Integer())
+        Wait(20000, Function() status(0) > 2 AndAlso status(1) > 2)
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub SelectedProductsGoToEveryScaleAndComeBackFromTheMaster()
+        ' The products as FormMain reads them at its start, then the two scales.
+        Call New SetEmptyDatabase().Initialize(True, True, True, True, True, False)
+        Dim products = Sub(d As DataSetMain, named As Boolean)
+                           Row(d.Products, 1)("Code") = If(named, "A1", "")
+                           Row(d.Products, 1)("Name") = If(named, "Mele", "")
+                           Row(d.Products, 1)("Descriptions") = If(named, "Riga uno" & vbLf & "Riga due", "")
+                           Row(d.Products, 999)("Name") = If(named, "Ultimo", "")
+                       End Sub
+        Store(Sub(d) products(d, True))
+        ' With the descriptions, each product goes with its lines.
+        Global.PC_Trace.My.Settings.DescriptionsEnabled = True
+        Dim main As FormMain = StartScales()
         Try
-            Dim status = CType(GetType(FormMain).GetField("deviceStatus", Instance).GetValue(main), Integer())
-            Wait(20000, Function() status(0) > 2 AndAlso status(1) > 2)
             Dim archive As FormArchivio = OpenArchive(main)
             ' The rows picked by their headers, as with Ctrl+click.
             Dim pick = Sub()
@@ -515,6 +525,7 @@ Public Class FormArchivioTests
                 Dim shown As String = devices.Run("show", scale)
                 Assert.Contains("A.1=A1|Mele|", shown)
                 Assert.Contains("A.999=|Ultimo|", shown)
+                Assert.Contains("D.1.2=Riga due", shown)
                 Assert.DoesNotContain("A.2=", shown)
             Next
 
@@ -529,7 +540,49 @@ Public Class FormArchivioTests
             Wait(1000, Function() Not archive.Saved)
             archive.SaveToolStrip.PerformClick()
             Dim back = Stored().Products
-            Assert.Equal({"A1", "Mele", "Ultimo"}, {Row(back, 1)("Code"), Row(back, 1)("Name"), Row(back, 999)("Name")})
+            Assert.Equal({"A1", "Mele", "Riga uno" & vbLf & "Riga due", "Ultimo"},
+                         {Row(back, 1)("Code"), Row(back, 1)("Name"), Row(back, 1)("Descriptions"), Row(back, 999)("Name")})
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WholeArchivesGoToEveryScaleAndComeBackFromTheMaster()
+        ' The last free text and the last category named.
+        Call New SetEmptyDatabase().Initialize(True, True, True, True, True, False)
+        Dim named = Sub(d As DataSetMain, value As String)
+                        Row(d.Freetext, 10)("Head") = value
+                        Row(d.Categories, 99)("Name") = value
+                    End Sub
+        Store(Sub(d) named(d, "Ultimo"))
+        Dim main As FormMain = StartScales()
+        Try
+            Dim archive As FormArchivio = OpenArchive(main)
+            ' Trasmissione... > Testi liberi, then > Categorie: every row, to both scales.
+            archive.WriteFreetextToolStrip.PerformClick()
+            Wait(10000, Function() Not main.DataTransfer)
+            archive.WriteCategoriesToolStrip.PerformClick()
+            Wait(30000, Function() Not main.DataTransfer)
+            For Each scale In {"1", "2"}
+                Dim shown As String = devices.Run("show", scale)
+                Assert.Contains("T.10=Ultimo|", shown)
+                Assert.Contains("G.99=Ultimo", shown)
+            Next
+
+            ' Importazione... > Testi liberi, then > Categorie, into archives emptied meanwhile:
+            ' every row comes back from the master and is saved.
+            archive.Close()
+            Store(Sub(d) named(d, ""))
+            archive = OpenArchive(main)
+            archive.ReadFreetextToolStrip.PerformClick()
+            Wait(10000, Function() Not main.DataTransfer)
+            ' The free texts read are saved at the prompt before the next read.
+            Assert.Equal(0, Answering(Sub() archive.ReadCategoriesToolStrip.PerformClick(), Reply(DialogResult.Yes)))
+            Wait(30000, Function() Not main.DataTransfer)
+            archive.SaveToolStrip.PerformClick()
+            Dim back = Stored()
+            Assert.Equal({"Ultimo", "Ultimo"}, {Row(back.Freetext, 10)("Head"), Row(back.Categories, 99)("Name")})
         Finally
             CloseAll()
         End Try

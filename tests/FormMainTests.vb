@@ -417,10 +417,10 @@ Public Class FormMainTests
 
             Dim done As String = MyTranslationManager.tr("Sincronizzazione automatica archivi completata...")
             Assert.True(WaitFor(Function() form.LblStatus.Text = done, 90), form.LblStatus.Text)
-            ' The master's free text 1 (nothing written to it: empty) replaced "LOTTO" and went to both scales.
+            ' The master's free text 1 (nothing written to it: empty) replaced "LOTTO", and all ten went to both scales.
             freetexts.Fill(ds.Freetext)
             Assert.Equal(String.Empty, ds.Freetext.Rows(0)("Head"))
-            Assert.Contains("T.1=", devices.Run("show", "2"))
+            Assert.Contains("T.10=", devices.Run("show", "2"))
             Assert.False(form.DataTransfer)
         Finally
             settings.AutoSyncMode = 0
