@@ -9,7 +9,7 @@ Imports PC_Trace.DataSetMainTableAdapters
 
 <Collection("SqlServer")>
 Public Class FormMainTests
-    Implements IClassFixture(Of FormMainTests.StandIn), IDisposable
+    Implements IClassFixture(Of FormMainTests.StandIn)
 
     Private Const STX As Char = ChrW(2), ETX As Char = ChrW(3), EOT As Char = ChrW(4)
 
@@ -51,22 +51,11 @@ Public Class FormMainTests
     Private ReadOnly server As SqlServerStandIn
     Private ReadOnly devices As StandIn
     Private ReadOnly settings As Global.PC_Trace.My.MySettings = Global.PC_Trace.My.Settings
-    Private ReadOnly cultures As Globalization.CultureInfo() = {Globalization.CultureInfo.CurrentCulture, Globalization.CultureInfo.CurrentUICulture}
 
     Public Sub New(server As SqlServerStandIn, devices As StandIn)
         Me.server = server
         Me.devices = devices
-        ' The program's one thread runs in the culture of its language, as the translation manager
-        ' leaves it (the tests may come on another thread than the one it was applied on).
-        Dim language As New Globalization.CultureInfo(Global.PC_Trace.My.LanguagesProperties.Languages.Current.Code)
-        Threading.Thread.CurrentThread.CurrentCulture = language
-        Threading.Thread.CurrentThread.CurrentUICulture = language
         UseDatabase("FormMainTests")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Threading.Thread.CurrentThread.CurrentCulture = cultures(0)
-        Threading.Thread.CurrentThread.CurrentUICulture = cultures(1)
     End Sub
 
     ''' <summary>Points the program's own settings at a database of the stand-in and at the devices.</summary>

@@ -3,8 +3,10 @@ Imports PC_Trace
 
 ''' <summary>
 ''' The transfer window on a free-text transfer run by FormMain's own sending code; the scale's
-''' replies are handed to FormMain's receiving code as they would come from the link.
+''' replies are handed to FormMain's receiving code as they would come from the link. In the
+''' collection "SqlServer" for its culture, though it uses no database.
 ''' </summary>
+<Collection("SqlServer")>
 Public Class FormTrasmissioneTests
 
     Private Const STX As Char = ChrW(2), ACK As Char = ChrW(6), EOT As Char = ChrW(4)

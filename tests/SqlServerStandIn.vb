@@ -27,6 +27,13 @@ Public Class SqlServerStandIn
     End Function
 
     Public Sub New()
+        ' The program runs on one thread, in the culture of its language: every test thread takes it,
+        ' since the data sets read their filters' dates in the culture they were made in.
+        Dim language As New Globalization.CultureInfo(PC_Trace.My.LanguagesProperties.Languages.Current.Code)
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = language
+        Globalization.CultureInfo.DefaultThreadCurrentUICulture = language
+        Threading.Thread.CurrentThread.CurrentCulture = language
+        Threading.Thread.CurrentThread.CurrentUICulture = language
         dataDir = Path.Combine(Path.GetTempPath(), "pctrace-sql-" & Guid.NewGuid().ToString("N"))
         Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         free.Start()
