@@ -66,8 +66,10 @@ if [ ! -f "$config" ]; then
 </Settings>
 XML
 fi
-# The program writes all its settings back to Settings.config on exit: the run's values are set each time.
-sed -i -e "s#<ConnectionMode>[0-9]*<#<ConnectionMode>$mode<#" -e "s#<RemoteDatabaseEnabled>[a-z]*<#<RemoteDatabaseEnabled>true<#" \
+# The program writes all its settings back to Settings.config (an empty one as <Name />): the run's
+# values are set each time.
+sed -i -e "s#<\(RemoteServerSQL\|RemoteDatabaseName\|RemoteDatabaseUser\|RemoteDatabasePassword\) />#<\1></\1>#" \
+    -e "s#<ConnectionMode>[0-9]*<#<ConnectionMode>$mode<#" -e "s#<RemoteDatabaseEnabled>[a-z]*<#<RemoteDatabaseEnabled>true<#" \
     -e "s#<RemoteServerSQL>[^<]*<#<RemoteServerSQL>127.0.0.1,$port<#" -e "s#<RemoteDatabaseName>[^<]*<#<RemoteDatabaseName>PCTrace<#" \
     -e "s#<RemoteDatabaseUser>[^<]*<#<RemoteDatabaseUser>pctrace<#" -e "s#<RemoteDatabasePassword>[^<]*<#<RemoteDatabasePassword>pctrace<#" "$config"
 
