@@ -12,57 +12,12 @@ Public Class DevicesTests
 
     Private Const STX As Char = ChrW(2), ETX As Char = ChrW(3), EOT As Char = ChrW(4)
 
+    ''' <summary>Scale 1 and scanner 10, over TCP and over the serial ptys.</summary>
     Public Class StandIn
-        Implements IDisposable
-
-        Public ReadOnly Port As Integer
-        Public ReadOnly SerialDir As String
-        Private ReadOnly root As String
-        Private ReadOnly script As String
+        Inherits DevicesStandIn
 
         Public Sub New()
-            Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-            Do Until File.Exists(Path.Combine(dir.FullName, "stubs", "devices-standin.sh"))
-                dir = dir.Parent
-            Loop
-            script = Path.Combine(dir.FullName, "stubs", "devices-standin.sh")
-            root = Path.Combine(Path.GetTempPath(), "pctrace-devices-" & Guid.NewGuid().ToString("N"))
-            SerialDir = Path.Combine(root, "serial")
-            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            free.Start()
-            Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
-            free.Stop()
-            Run("start", "--port", Port.ToString(), "--scales", "1", "--scanners", "1", "--serial", SerialDir, "--owner", Process.GetCurrentProcess().Id.ToString())
-        End Sub
-
-        ''' <summary>Runs a command of the stand-in's script and returns what it printed.</summary>
-        Public Function Run(ParamArray args As String()) As String
-            Dim info As New ProcessStartInfo("sh", """" & script & """ """ & String.Join(""" """, args) & """") With {
-                .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
-            info.EnvironmentVariables("DEVICES_STATE") = Path.Combine(root, "state")
-            Dim output As New Text.StringBuilder
-            Using p As Process = Process.Start(info)
-                Dim collect As DataReceivedEventHandler = Sub(s, e)
-                                                              SyncLock output
-                                                                  If e.Data IsNot Nothing Then output.AppendLine(e.Data)
-                                                              End SyncLock
-                                                          End Sub
-                AddHandler p.OutputDataReceived, collect
-                AddHandler p.ErrorDataReceived, collect
-                p.BeginOutputReadLine()
-                p.BeginErrorReadLine()
-                Assert.True(p.WaitForExit(180000), "stand-in script did not end: " & String.Join(" ", args))
-                p.WaitForExit()
-                SyncLock output
-                    Assert.True(p.ExitCode = 0, "stand-in script " & String.Join(" ", args) & ": " & output.ToString())
-                    Return output.ToString()
-                End SyncLock
-            End Using
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Run("stop")
-            Directory.Delete(root, True)
+            MyBase.New(1, 1, True)
         End Sub
     End Class
 

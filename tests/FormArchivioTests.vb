@@ -10,13 +10,13 @@ Imports PC_Trace.DataSetMainTableAdapters
 
 <Collection("SqlServer")>
 Public Class FormArchivioTests
-    Implements IClassFixture(Of FormArchivioTests.Scales)
+    Implements IClassFixture(Of ScalesStandIn)
 
     Private Const Instance As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
-    Private ReadOnly devices As Scales
+    Private ReadOnly devices As ScalesStandIn
 
-    Public Sub New(server As SqlServerStandIn, scales As Scales)
+    Public Sub New(server As SqlServerStandIn, scales As ScalesStandIn)
         devices = scales
         Dim name As String = "FormArchivio" & Guid.NewGuid().ToString("N").Substring(0, 8)
         server.UseNewDatabase(name)
@@ -438,44 +438,6 @@ Public Class FormArchivioTests
             CloseAll()
         End Try
     End Sub
-
-    ''' <summary>
-    ''' The device stand-in (stubs/devices-standin.sh, as DevicesTests starts it) with two scales,
-    ''' devices 1 and 2 on 127.0.0.1 and 127.0.0.2, on a free port with a state folder of its own.
-    ''' </summary>
-    Public Class Scales
-        Implements IDisposable
-
-        Public ReadOnly Port As Integer
-        Private ReadOnly script As String = Path.Combine(SqlServerStandIn.Root, "stubs", "devices-standin.sh")
-        Private ReadOnly state As String = Path.Combine(Path.GetTempPath(), "pctrace-archive-scales-" & Guid.NewGuid().ToString("N"))
-
-        Public Sub New()
-            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            free.Start()
-            Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
-            free.Stop()
-            Run("start", "--port", Port.ToString(), "--scales", "2", "--scanners", "0", "--owner", Process.GetCurrentProcess().Id.ToString())
-        End Sub
-
-        ''' <summary>Runs a command of the stand-in's script and returns what it printed.</summary>
-        Public Function Run(ParamArray args As String()) As String
-            Dim info As New ProcessStartInfo("sh", """" & script & """ " & String.Join(" ", args)) With {
-                .UseShellExecute = False, .RedirectStandardOutput = True}
-            info.EnvironmentVariables("DEVICES_STATE") = state
-            Using p As Process = Process.Start(info)
-                Dim output As String = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                Assert.True(p.ExitCode = 0, "stand-in script " & String.Join(" ", args) & ": " & output)
-                Return output
-            End Using
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Run("stop")
-            Directory.Delete(state, True)
-        End Sub
-    End Class
 
     ''' <summary>Scales 1 (the master) and 2 switched on, on the network at the stand-in's addresses, and FormMain started with them connected.</summary>
     Private Function StartScales() As FormMain

@@ -1,6 +1,6 @@
 ' FormMain, the main window, from start to exit: its default instance, shown as the program shows it
 ' after the licence window, against the SQL Server stand-in (tests/SqlServerStandIn.vb) and the
-' device stand-in (stubs/devices-standin.sh, started here as tests/DevicesTests.vb does: scales 1
+' device stand-in (stubs/devices-standin.sh, through tests/DevicesStandIn.vb: scales 1
 ' and 2 and scanner 10, over TCP on 127.0.0.k and over serial through socat ptys named COMk).
 Imports System.IO
 Imports System.Reflection
@@ -13,38 +13,12 @@ Public Class FormMainTests
 
     Private Const STX As Char = ChrW(2), ETX As Char = ChrW(3), EOT As Char = ChrW(4)
 
-    ''' <summary>The device stand-in on a free port, with its own state and serial folders.</summary>
+    ''' <summary>Scales 1 and 2 and scanner 10, over TCP and over the serial ptys.</summary>
     Public Class StandIn
-        Implements IDisposable
-
-        Public ReadOnly Port As Integer
-        Public ReadOnly SerialDir As String
-        Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "pctrace-main-" & Guid.NewGuid().ToString("N"))
+        Inherits DevicesStandIn
 
         Public Sub New()
-            SerialDir = Path.Combine(root, "serial")
-            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            free.Start()
-            Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
-            free.Stop()
-            Run("start", "--port", Port.ToString(), "--scales", "2", "--scanners", "1", "--serial", SerialDir, "--owner", Process.GetCurrentProcess().Id.ToString())
-        End Sub
-
-        Public Function Run(ParamArray args As String()) As String
-            Dim info As New ProcessStartInfo("sh", """" & Path.Combine(SqlServerStandIn.Root, "stubs", "devices-standin.sh") & """ """ & String.Join(""" """, args) & """") With {
-                .UseShellExecute = False, .RedirectStandardOutput = True}
-            info.EnvironmentVariables("DEVICES_STATE") = Path.Combine(root, "state")
-            Using p As Process = Process.Start(info)
-                Dim output As String = p.StandardOutput.ReadToEnd()
-                Assert.True(p.WaitForExit(180000), "devices-standin.sh " & String.Join(" ", args))
-                Assert.True(p.ExitCode = 0, "devices-standin.sh " & String.Join(" ", args) & ": " & output)
-                Return output
-            End Using
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Run("stop")
-            Directory.Delete(root, True)
+            MyBase.New(2, 1, True)
         End Sub
     End Class
 

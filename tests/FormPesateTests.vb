@@ -7,43 +7,6 @@ Imports System.IO
 Imports PC_Trace
 Imports PC_Trace.DataSetMainTableAdapters
 
-''' <summary>Two scales of the device stand-in (devices 1 and 2 on 127.0.0.1/2), on a free port.</summary>
-Public Class ScalesStandIn
-    Implements IDisposable
-
-    Public ReadOnly Port As Integer
-    Private ReadOnly state As String = Path.Combine(Path.GetTempPath(), "pctrace-scales-" & Guid.NewGuid().ToString("N"))
-
-    Public Sub New()
-        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        free.Start()
-        Port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
-        free.Stop()
-        Run("start", "--port", Port.ToString(), "--scales", "2", "--scanners", "0", "--owner", Process.GetCurrentProcess().Id.ToString())
-    End Sub
-
-    Public Function Run(ParamArray args As String()) As String
-        Dim info As New ProcessStartInfo("sh", """" & Path.Combine(SqlServerStandIn.Root, "stubs", "devices-standin.sh") & """ " & String.Join(" ", args)) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
-        info.EnvironmentVariables("DEVICES_STATE") = state
-        Using p As Process = Process.Start(info)
-            Dim output As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Assert.True(p.ExitCode = 0, "devices-standin.sh " & String.Join(" ", args) & ": " & output)
-            Return output
-        End Using
-    End Function
-
-    Public Function Log() As String
-        Return File.ReadAllText(Path.Combine(state, "standin.log"))
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Run("stop")
-        Directory.Delete(state, True)
-    End Sub
-End Class
-
 Friend Module ListTestSupport
 
     ''' <summary>
