@@ -103,26 +103,6 @@ Public Class FormArchivioTests
         Assert.True(grid.EndEdit())
     End Sub
 
-    Private Shared Function Showing(Of T As Form)(answer As Action(Of T)) As Func(Of Form, Boolean)
-        Return Function(window)
-                   If Not TypeOf window Is T Then Return False
-                   answer(CType(window, T))
-                   If window.Visible Then window.Close()
-                   Return True
-               End Function
-    End Function
-
-    ''' <summary>A message box answered with result; its text is kept in said.</summary>
-    Private Shared Function Reply(result As DialogResult, Optional said As List(Of String) = Nothing) As Func(Of Form, Boolean)
-        Return Function(window)
-                   If window.GetType().Name <> "MessageBoxForm" Then Return False
-                   ' Mono's message box draws its text itself.
-                   If said IsNot Nothing Then said.Add(CStr(window.GetType().GetField("msgbox_text", Instance).GetValue(window)))
-                   window.DialogResult = result
-                   Return True
-               End Function
-    End Function
-
     ''' <summary>The four archives as they are in the database: filled through new adapters.</summary>
     Private Shared Function Stored() As DataSetMain
         Dim data As New DataSetMain

@@ -55,15 +55,6 @@ Public Class FormDettagliTests
                End Function
     End Function
 
-    Private Shared Function Showing(Of T As Form)(answer As Action(Of T)) As Func(Of Form, Boolean)
-        Return Function(window)
-                   If Not TypeOf window Is T Then Return False
-                   answer(CType(window, T))
-                   If window.Visible Then window.Close()
-                   Return True
-               End Function
-    End Function
-
     ''' <summary>
     ''' FormMain as the program shows it after the licence check, then Visualizza > Dettagli
     ''' Produzione answered with the filter; the details window is its default instance.

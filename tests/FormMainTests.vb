@@ -117,16 +117,6 @@ Public Class FormMainTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
-        Dim until As Date = Now.AddSeconds(seconds)
-        Do Until condition()
-            If Now > until Then Return False
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Return True
-    End Function
-
     Private Shared Function Field(Of T)(form As FormMain, name As String) As T
         Return CType(GetType(FormMain).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), T)
     End Function

@@ -2,7 +2,7 @@
 ' FormMain opens them, against the SQL Server stand-in (tests/SqlServerStandIn.vb) and the scale
 ' stand-in (stubs/devices-standin.sh). Weighings come from the scale through FormMain's own
 ' receiving path, or are added by hand with the list's own Add. The module below is shared with
-' FormGiacenzeTests.
+' the other form tests.
 Imports System.IO
 Imports PC_Trace
 Imports PC_Trace.DataSetMainTableAdapters
@@ -146,6 +146,16 @@ Friend Module ListTestSupport
                    If box.GetType().Name <> "MessageBoxForm" Then Return False
                    If said IsNot Nothing Then said.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
                    box.DialogResult = result
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>A window of type T handed to answer, then closed if answer left it open.</summary>
+    Function Showing(Of T As Form)(answer As Action(Of T)) As Func(Of Form, Boolean)
+        Return Function(window)
+                   If Not TypeOf window Is T Then Return False
+                   answer(CType(window, T))
+                   If window.Visible Then window.Close()
                    Return True
                End Function
     End Function
