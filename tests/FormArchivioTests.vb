@@ -21,11 +21,6 @@ Public Class FormArchivioTests
         Dim name As String = "FormArchivio" & Guid.NewGuid().ToString("N").Substring(0, 8)
         server.UseNewDatabase(name)
         Dim settings = Global.PC_Trace.My.Settings
-        settings.RemoteDatabaseEnabled = True
-        settings.RemoteServerSQL = "127.0.0.1," & server.Port
-        settings.RemoteDatabaseName = name
-        settings.RemoteDatabaseUser = "pctrace"
-        settings.RemoteDatabasePassword = "pctrace"
         settings.MemoryExpansion = False
         settings.MasterProgram = 0
         settings.DescriptionsEnabled = False

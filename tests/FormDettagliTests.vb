@@ -15,11 +15,6 @@ Public Class FormDettagliTests
         ' ...), pointed at as the program's settings do, and no weighings.
         server.UseNewDatabase("PCTraceDetails")
         Dim settings = Global.PC_Trace.My.Settings
-        settings.RemoteDatabaseEnabled = True
-        settings.RemoteServerSQL = "127.0.0.1," & server.Port
-        settings.RemoteDatabaseName = "PCTraceDetails"
-        settings.RemoteDatabaseUser = "pctrace"
-        settings.RemoteDatabasePassword = "pctrace"
         settings.MasterProgram = 0
         ' FormMain_Load skips CreateDatabase (integrated security on master) when its file is there.
         File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")

@@ -14,11 +14,6 @@ Public Class FormImpostazioniTests
     Public Sub New(server As SqlServerStandIn)
         server.UseNewDatabase(DATABASE_NAME)
         Dim settings = Global.PC_Trace.My.Settings
-        settings.RemoteDatabaseEnabled = True
-        settings.RemoteServerSQL = "127.0.0.1," & server.Port
-        settings.RemoteDatabaseName = DATABASE_NAME
-        settings.RemoteDatabaseUser = "pctrace"
-        settings.RemoteDatabasePassword = "pctrace"
         ' FormMain_Load skips CreateDatabase (integrated security on master) when the file it
         ' names is there, as at every start after the first.
         File.WriteAllText(Global.PC_Trace.My.Application.Info.DirectoryPath & "\IXDEZO_DB.mdf", "")

@@ -35,11 +35,6 @@ Public Class FormMainTests
     ''' <summary>Points the program's own settings at a database of the stand-in and at the devices.</summary>
     Private Sub UseDatabase(name As String)
         server.UseNewDatabase(name)
-        settings.RemoteDatabaseEnabled = True
-        settings.RemoteServerSQL = "127.0.0.1," & server.Port
-        settings.RemoteDatabaseName = name
-        settings.RemoteDatabaseUser = "pctrace"
-        settings.RemoteDatabasePassword = "pctrace"
         settings.ConnectionMode = 2
         settings.TcpPort = devices.Port
         settings.ScaleMaster = 0

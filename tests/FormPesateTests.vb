@@ -24,11 +24,6 @@ Friend Module ListTestSupport
             End Try
         Next
         server.UseNewDatabase(name)
-        settings.RemoteDatabaseEnabled = True
-        settings.RemoteServerSQL = "127.0.0.1," & server.Port
-        settings.RemoteDatabaseName = name
-        settings.RemoteDatabaseUser = "pctrace"
-        settings.RemoteDatabasePassword = "pctrace"
         settings.ConnectionMode = 2
         settings.TcpPort = scales.Port
         ' FormMain_Load skips CreateDatabase (integrated security on master) when its file is there.

@@ -50,9 +50,18 @@ Public Class SqlServerStandIn
         Assert.True(line IsNot Nothing, "the SQL Server stand-in did not start")
     End Sub
 
-    ''' <summary>Points the program at a new database of the stand-in, with the tables of DatabaseManagement.</summary>
+    ''' <summary>
+    ''' Points the program at a new database of the stand-in, with the tables of DatabaseManagement:
+    ''' its connection string for now, and its remote-database settings for FormMain's next start.
+    ''' </summary>
     Public Sub UseNewDatabase(name As String)
-        PC_Trace.My.Settings("DatabaseConnectionString") = "Data Source=127.0.0.1," & Port &
+        Dim settings = PC_Trace.My.Settings
+        settings.RemoteDatabaseEnabled = True
+        settings.RemoteServerSQL = "127.0.0.1," & Port
+        settings.RemoteDatabaseName = name
+        settings.RemoteDatabaseUser = "pctrace"
+        settings.RemoteDatabasePassword = "pctrace"
+        settings("DatabaseConnectionString") = "Data Source=127.0.0.1," & Port &
             ";Initial Catalog=" & name & ";User ID=pctrace;Password=pctrace"
         Dim database As New DatabaseManagement
         database.CreateTables()
