@@ -23,26 +23,15 @@ Public MustInherit Class DevicesStandIn
         Run(args.ToArray())
     End Sub
 
-    ''' <summary>Runs a command of the stand-in's script and returns what it printed.</summary>
+    ''' <summary>Runs a command of the stand-in's script and returns what it printed (its errors go to the test output).</summary>
     Public Function Run(ParamArray args As String()) As String
         Dim info As New ProcessStartInfo("sh", """" & Path.Combine(SqlServerStandIn.Root, "stubs", "devices-standin.sh") & """ """ & String.Join(""" """, args) & """") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            .UseShellExecute = False, .RedirectStandardOutput = True}
         info.EnvironmentVariables("DEVICES_STATE") = Path.Combine(root, "state")
-        Dim errors As New Text.StringBuilder
         Using p As Process = Process.Start(info)
-            ' The build the first start makes reports on standard error: it is read alongside.
-            AddHandler p.ErrorDataReceived, Sub(s, e)
-                                                SyncLock errors
-                                                    If e.Data IsNot Nothing Then errors.AppendLine(e.Data)
-                                                End SyncLock
-                                            End Sub
-            p.BeginErrorReadLine()
             Dim output As String = p.StandardOutput.ReadToEnd()
             Assert.True(p.WaitForExit(180000), "devices-standin.sh " & String.Join(" ", args) & " did not end")
-            p.WaitForExit()
-            SyncLock errors
-                Assert.True(p.ExitCode = 0, "devices-standin.sh " & String.Join(" ", args) & ": " & output & errors.ToString())
-            End SyncLock
+            Assert.True(p.ExitCode = 0, "devices-standin.sh " & String.Join(" ", args) & ": " & output)
             Return output
         End Using
     End Function
