@@ -187,7 +187,7 @@ Partial Public Class FormMain
             FormDettagli.PerUnitItem = FiltraForm.PerUnitItem
          End If
 
-         ' These four columns have no value filter, so Indeterminate is treated as Checked.
+         ' These six columns have no value filter, so Indeterminate is treated as Checked.
          If FiltraForm.ChbNet.CheckState = CheckState.Unchecked Then
             FormDettagli.visualNet = CheckState.Unchecked
          Else
@@ -200,10 +200,22 @@ Partial Public Class FormMain
             FormDettagli.visualTare = CheckState.Checked
          End If
 
+         If FiltraForm.ChbGross.CheckState = CheckState.Unchecked Then
+            FormDettagli.visualGross = CheckState.Unchecked
+         Else
+            FormDettagli.visualGross = CheckState.Checked
+         End If
+
          If FiltraForm.ChbQuantity.CheckState = CheckState.Unchecked Then
             FormDettagli.visualQuantity = CheckState.Unchecked
          Else
             FormDettagli.visualQuantity = CheckState.Checked
+         End If
+
+         If FiltraForm.ChbProgressive.CheckState = CheckState.Unchecked Then
+            FormDettagli.visualProgressive = CheckState.Unchecked
+         Else
+            FormDettagli.visualProgressive = CheckState.Checked
          End If
 
          If FiltraForm.ChbPriceAmount.CheckState = CheckState.Unchecked Then

@@ -499,11 +499,12 @@ Partial Public Class FormMain
             Me.Cursor = Cursors.WaitCursor
             TimerApplication.Stop()
 
+            Dim newMode As Integer
             If frmSettings.RdbNetwork.Checked Then
                 ' A network connection is mode 2, and any other choice is mode 1.
-                connectionMode = 2
+                newMode = 2
             Else
-                connectionMode = 1
+                newMode = 1
             End If
 
             If frmSettings.RdbMemoryPresent.Checked Then
@@ -522,7 +523,7 @@ Partial Public Class FormMain
             udpPort = CInt(frmSettings.NumPort.Value)
             scaleMaster = frmSettings.MasterScale
 
-            My.Settings.ConnectionMode = connectionMode
+            My.Settings.ConnectionMode = newMode
             My.Settings.TcpPort = udpPort
             My.Settings.ScaleMaster = scaleMaster
 
@@ -591,6 +592,8 @@ Partial Public Class FormMain
                     deviceStatuses.Add(DEVICE_OFF)
                 End If
             Next
+            ' The scales were closed on the ports of the mode they were opened in; they reopen below in the new one.
+            connectionMode = newMode
 
             DevicesTableAdapter.Fill(Me.DataSetMain.Devices)
 

@@ -95,10 +95,13 @@ Public Class FormDettagliTests
                                           dialog.ChbTare.CheckState = CheckState.Checked
                                           dialog.ChbQuantity.CheckState = CheckState.Checked
                                           dialog.ChbPriceAmount.CheckState = CheckState.Checked
+                                          dialog.ChbGross.CheckState = CheckState.Checked
+                                          dialog.ChbProgressive.CheckState = CheckState.Checked
                                       End Sub)
             ' Today's weighings of Mario only.
             Assert.Equal(3, details.DataGridTransactions.RowCount)
             Assert.True(details.ColumnUser.Visible AndAlso details.ColumnMode.Visible AndAlso Not details.ColumnCategory.Visible)
+            Assert.True(details.ColumnGross.Visible AndAlso details.ColumnProgressive.Visible)
             Assert.True(details.TlpTotalInput.Visible AndAlso details.TlpTotalOutput.Visible)
             Assert.Equal(130.5D, details.InputNet)
             Assert.Equal(12D, details.InputTare)

@@ -213,6 +213,8 @@ Public Class FormMainTests
             Assert.True(WaitFor(Function() form.DataSetMain.Transactions.Select("IdScale = 10").Length = readings + 1), "scanner reading not received")
             Dim reading As DataRow = Stored().Select("IdScale = 10", "ID DESC")(0)
             Assert.Equal({"Mele", "1.25"}, {reading("ProductName").ToString(), CSng(reading("Net")).ToString(Globalization.CultureInfo.InvariantCulture)})
+            ' Its progressive is the number the new row took before the update, counted up as the server counts.
+            Assert.True(CInt(reading("Progressive")) > 0, reading("Progressive").ToString())
 
             ' The close button of the current scale: link closed, device free and off.
             form.BtnCloseScale.PerformClick()
@@ -223,6 +225,31 @@ Public Class FormMainTests
             Assert.Equal({"OFF", UtilityFunctions.NESSUNO}, {ds.Devices.Rows(0)("Status").ToString(), ds.Devices.Rows(0)("User").ToString()})
         Finally
             CloseMain()
+            Environment.CurrentDirectory = folder
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SwitchingToSerialInTheSettingsClosesTheScaleOverTcpAndReopensItOnItsPort()
+        Prepare(1)
+        Dim folder As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = devices.SerialDir
+        Try
+            Dim form As FormMain = Open()
+            Dim tcp As NetworkConnection = Field(Of NetworkConnection())(form, "networkPort")(0)
+            Assert.True(WaitFor(Function() Field(Of Integer())(form, "deviceStatus")(0) > 2 AndAlso tcp.Status > 0), "scale 1 not linked over TCP")
+            Answering(Sub() form.SettingsToolStripMenuItem.PerformClick(),
+                      Showing(Of FormImpostazioni)(Sub(dialog)
+                                                       dialog.RdbSerial.Checked = True
+                                                       dialog.BtnOk.PerformClick()
+                                                   End Sub))
+            Assert.Equal(0, tcp.Status)
+            devices.Run("set", "1", "net=0.420", "tare=0")
+            Assert.True(WaitFor(Function() form.LblNetScale1.Text = AsShown(0.42D, 3)), form.LblNetScale1.Text)
+            Assert.True(Field(Of SerialConnection())(form, "serialPort")(0).Status > 0)
+        Finally
+            CloseMain()
+            settings.ConnectionMode = 2
             Environment.CurrentDirectory = folder
         End Try
     End Sub
