@@ -8,8 +8,8 @@
 # It builds the program, starts both stand-ins, and gives the program its settings for this run
 # through its own Settings.config (remote database 127.0.0.1,$PCTRACE_SQL_PORT with an SQL login;
 # ConnectionMode 2 (network), or 1 (serial, through socat ptys named COM1..COM13 in the program's
-# folder) with --serial). Once the program has made its database, the Devices rows' Network column
-# is pointed at the stand-in's addresses (127.0.0.k for device k). The program then starts under
+# folder) with --serial). The Devices rows' Network column is pointed at the stand-in's addresses
+# (127.0.0.k for device k), on a fresh state before the first start. The program then starts under
 # the current DISPLAY (its licence window comes first). Closing it stops the stand-ins.
 # State (database, weighing counters) stays in $PCTRACE_STATE (default stubs/state).
 set -euo pipefail
@@ -74,8 +74,20 @@ sed -i -e "s#<\(RemoteServerSQL\|RemoteDatabaseName\|RemoteDatabaseUser\|RemoteD
     -e "s#<RemoteDatabaseUser>[^<]*<#<RemoteDatabaseUser>pctrace<#" -e "s#<RemoteDatabasePassword>[^<]*<#<RemoteDatabasePassword>pctrace<#" "$config"
 
 database=$state/sql/$(grep -o '<RemoteDatabaseName>[^<]*' "$config" | cut -d'>' -f2).sqlite
-if [ -f "$database" ] && command -v sqlite3 > /dev/null; then
+if command -v sqlite3 > /dev/null; then
+    # The program reads its Devices rows once, at start, and a new database gets rows at addresses
+    # of its own: on a fresh state the 13 rows its first start makes are laid before it starts, as the
+    # stand-in declares the program's Devices table, with Network at the stand-in.
+    [ -f "$database" ] || sqlite3 "$database" "CREATE TABLE [Devices] ([ID] INTEGER NOT NULL,
+        [Name] NVARCHAR (20) COLLATE NOCASE NULL, [Serial] NVARCHAR (5) COLLATE NOCASE NULL,
+        [Network] NVARCHAR (15) COLLATE NOCASE NULL, [Mode] NVARCHAR (24) COLLATE NOCASE NULL,
+        [Status] NVARCHAR (3) COLLATE NOCASE NULL, [User] NVARCHAR (50) COLLATE NOCASE NULL, [Connection] INT NULL, PRIMARY KEY ([ID]));
+        WITH RECURSIVE k(n) AS (SELECT 1 UNION ALL SELECT n + 1 FROM k WHERE n < 13)
+        INSERT INTO Devices SELECT n, CASE WHEN n <= 9 THEN 'Bilancia ' || n ELSE 'Lettore ' || (n - 9) END, 'COM' || n,
+            '127.0.0.' || n, '<nessuno>', 'OFF', '<nessuno>', 1 FROM k"
     sqlite3 "$database" "UPDATE Devices SET Network = '127.0.0.' || ID WHERE Network <> '127.0.0.' || ID"
+else
+    echo "sqlite3 is not installed: the Devices rows keep the addresses the program gives them" >&2
 fi
 
 cd "$app"
