@@ -315,9 +315,16 @@ Public Class ReportManagement
     ''' countPrintingLine while they fit; HasMorePages continues on the next page.
     ''' </summary>
     Private Sub PrintReport_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintReport.PrintPage
-        Dim w As Single = e.MarginBounds.Width
-        Dim l As Single = e.MarginBounds.Left
-        Dim nCurrentTop As Single = e.MarginBounds.Top
+        ' Mono's printer places and measures text in points whatever the page unit: there the page
+        ' is drawn in points, 0.72 to a hundredth of an inch.
+        Dim unit As Single = 1
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not Me.PrintReport.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            unit = 0.72F
+        End If
+        Dim w As Single = e.MarginBounds.Width * unit
+        Dim l As Single = e.MarginBounds.Left * unit
+        Dim nCurrentTop As Single = e.MarginBounds.Top * unit
         Dim lineHeight As Single = Me.SBodyPrint.GetHeight(e.Graphics) + LineLeading * 2
 
         If Me.countPage = 0 Then Call Me.SetColumnsCoord(e.Graphics, l, w)
@@ -338,7 +345,7 @@ Public Class ReportManagement
 
         ' At least one line per page, so a page too small still ends.
         Dim linesOnPage As Integer = 0
-        Do While Me.countPrintingLine < Me.ReportLines.Count AndAlso (linesOnPage = 0 OrElse nCurrentTop + lineHeight <= e.MarginBounds.Bottom)
+        Do While Me.countPrintingLine < Me.ReportLines.Count AndAlso (linesOnPage = 0 OrElse nCurrentTop + lineHeight <= e.MarginBounds.Bottom * unit)
             Dim line As ReportLine = Me.ReportLines(Me.countPrintingLine)
             If line.Kind = LINE_TYPE.ROW Then
                 Me.DrawTexts(e.Graphics, line.Texts, Me.SBodyPrint, nCurrentTop + LineLeading)

@@ -182,6 +182,30 @@ Friend Module ListTestSupport
         Return report.ReportLines
     End Function
 
+    ''' <summary>
+    ''' Runs act and returns the text (pdftotext -layout) of the first PDF holding marker that the
+    ''' default printer (cups-pdf) writes meanwhile or within a minute in the user's PDF folder;
+    ''' an empty text when none does.
+    ''' </summary>
+    Function PrintedPdf(act As Action, marker As String) As String
+        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As String() = If(Directory.Exists(folder), Directory.GetFiles(folder), {})
+        act()
+        Dim text As String = ""
+        WaitFor(Function()
+                    For Each pdf In If(Directory.Exists(folder), Directory.GetFiles(folder), {}).Except(before)
+                        Using reader = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {
+                                                         .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
+                            text = reader.StandardOutput.ReadToEnd()
+                        End Using
+                        If text.Contains(marker) Then Return True
+                    Next
+                    text = ""
+                    Return False
+                End Function, 60)
+        Return text
+    End Function
+
     ''' <summary>The weighings stored in the database, oldest first.</summary>
     Function Stored() As DataRow()
         Dim ds As New DataSetMain
@@ -389,6 +413,24 @@ Public Class FormPesateTests
             Assert.Contains(shown(List.ColumnNet, 12.5D + 4.25D + 3D), total.Texts)
             Assert.Contains(shown(List.ColumnTare, 0.75D), total.Texts)
             Assert.Contains(shown(List.ColumnAmount, 25D + 8.5D + 4.5D), total.Texts)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ThePrintedListHoldsTheHeadersEveryRowTheTotalsAndThePageNumber()
+        Try
+            OpenMain()
+            WeighTwice()
+            List.DateTimeDate.Value = Now.Date.AddDays(-1)
+            Dim text As String = PrintedPdf(Sub() List.PrintToolStrip.PerformClick(), tr("Transazioni"))
+            Dim shown = Function(column As DataGridViewColumn, value As Decimal) value.ToString(column.InheritedStyle.Format, column.InheritedStyle.FormatProvider)
+            For Each expected In {List.ColumnNet.HeaderText, List.ColumnProduct.HeaderText, "Mele", "Pere", "Mario", "Luigi",
+                                  shown(List.ColumnNet, 12.5D), shown(List.ColumnNet, 4.25D), tr("Totale generale"), shown(List.ColumnNet, 16.75D),
+                                  shown(List.ColumnAmount, 25D + 8.5D), tr("Pagina") & " 1"}
+                Assert.Contains(expected, text)
+            Next
         Finally
             CloseAll()
         End Try
