@@ -274,8 +274,10 @@ Public Class ReportManagement
             Dim longest As String = Me.ReportLines.Select(Function(line) line.Texts(position)).OrderByDescending(Function(text) text.Length).FirstOrDefault()
             widths(i) = Math.Max(g.MeasureString(Me.printColumns(i).HeaderText, Me.SKeyPrint).Width, _
                                  g.MeasureString(If(longest, String.Empty), Me.SKeyPrint).Width) + ColumnGap
-            ' Numbers stay right aligned as in the grid.
-            Me.columnFormat(i) = New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
+            ' Numbers stay right aligned as in the grid. A text too wide ends in "...": Mono trims
+            ' only a text that may wrap (a cell is one line high), and draws a right-aligned text
+            ' up to the cell's edge, where the clip would take a piece of its last letter.
+            Me.columnFormat(i) = New StringFormat(StringFormatFlags.NoClip) With {.Trimming = StringTrimming.EllipsisCharacter}
             Select Case Me.printColumns(i).InheritedStyle.Alignment
                 Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
                     Me.columnFormat(i).Alignment = StringAlignment.Far

@@ -437,6 +437,24 @@ Public Class FormPesateTests
     End Sub
 
     <Fact>
+    Public Sub ANumberTooWideForItsPrintedColumnShowsItsFirstFiguresAndAnEllipsis()
+        Try
+            OpenMain()
+            WeighTwice()
+            List.DateTimeDate.Value = Now.Date.AddDays(-1)
+            ' An A6 sheet, portrait: the columns are narrower than their numbers.
+            Global.PC_Trace.My.Settings.TransactionsLandscape_Local = False
+            Global.PC_Trace.My.Settings.TransactionsSizeIndex_Local = 4
+            Dim text As String = PrintedPdf(Sub() List.PrintToolStrip.PerformClick(), tr("Transazioni"))
+            Dim totals As String() = text.Split({vbLf}, StringSplitOptions.None).First(Function(line) line.StartsWith(tr("Totale generale"))).Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim net As String = (12.5D + 4.25D).ToString(List.ColumnNet.InheritedStyle.Format, List.ColumnNet.InheritedStyle.FormatProvider)
+            Assert.Contains(totals, Function(shown) shown = net OrElse (shown.EndsWith("…") AndAlso net.StartsWith(shown.TrimEnd("…"c))))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheSearchButtonOpensTheDetailsWithTheFilterChosenAndKeepsItForNextTime()
         Try
             Dim main = OpenMain()
