@@ -718,12 +718,15 @@ Partial Public Class FormArchivio
             PreviewDialog.PrintPreviewControl.Zoom = 1
             PreviewDialog.PrintPreviewControl.StartPage = 0
             PreviewDialog.PrintPreviewControl.Document = PrtDoc
+            Dim controller As PrintController = PrtDoc.PrintController
             Try
                 PreviewDialog.ShowDialog()
             Catch ex As Exception
                 ' Errors raised while the preview renders are shown to the user and not passed on.
                 MessageBox.Show(ex.Message)
             End Try
+            ' Mono's preview leaves its own controller on the document: the next print would go there.
+            PrtDoc.PrintController = controller
 
         End If
 

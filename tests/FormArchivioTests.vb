@@ -409,6 +409,9 @@ Public Class FormArchivioTests
                                                                      End Sub)))
             Assert.Same(archive.PrintCategories, previewed)
             Assert.Equal(3, RowsDrawn(pages))
+
+            ' Stampa after the preview: the job reaches the printer, not what the preview left on the document.
+            Assert.Contains("Categoria 99", PrintedPdf(Sub() archive.PrintToolStrip.PerformClick(), "Categoria 1"))
         Finally
             CloseAll()
         End Try
