@@ -308,6 +308,8 @@ Partial Public Class FormArchivio
         ' Validate commits the cell being edited and EndEdit commits the pending row. Without both
         ' steps the last edit would not reach the DataTable before Update.
         Me.Validate()
+        ' Mono's Validate does nothing, so each grid also ends its own cell edit.
+        Me.DataGridProducts.EndEdit()
         Me.ProductsBindingSource.EndEdit()
         ' Update writes only the rows marked as added, changed or deleted. FormMain then reloads
         ' its own copy of the table so other screens see the saved data.
@@ -317,6 +319,7 @@ Partial Public Class FormArchivio
 
     Private Sub SaveCustomers()
         Me.Validate()
+        Me.DataGridCustomers.EndEdit()
         Me.CustomersBindingSource.EndEdit()
         Me.CustomersTableAdapter.Update(Me.DataSetMain.Customers)
         FormMain.CustomersTableAdapter.Fill(FormMain.DataSetMain.Customers)
@@ -324,6 +327,7 @@ Partial Public Class FormArchivio
 
     Private Sub SaveCategories()
         Me.Validate()
+        Me.DataGridCategories.EndEdit()
         Me.CategoriesBindingSource.EndEdit()
         Me.CategoriesTableAdapter.Update(Me.DataSetMain.Categories)
         FormMain.CategoriesTableAdapter.Fill(FormMain.DataSetMain.Categories)
@@ -331,6 +335,7 @@ Partial Public Class FormArchivio
 
     Private Sub SaveFreetext()
         Me.Validate()
+        Me.DataGridFreetext.EndEdit()
         Me.FreetextBindingSource.EndEdit()
         Me.FreetextTableAdapter.Update(Me.DataSetMain.Freetext)
         FormMain.FreetextTableAdapter.Fill(FormMain.DataSetMain.Freetext)

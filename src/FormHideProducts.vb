@@ -55,8 +55,9 @@ Public Class FormHideProducts
         'Evita errori di save database tipo "saving NULL to not null"
         Me.Validate()
 
-        ' EndEdit commits a checkbox still being edited. Without it, Update would miss that
-        ' change.
+        ' The grid's EndEdit commits a checkbox still being edited (Mono's Validate does nothing)
+        ' and the binding source's EndEdit its row. Without them, Update would miss that change.
+        DataGridProducts.EndEdit()
         ProductsBindingSource.EndEdit()
         ProductsTableAdapter.Update(DataSetMain.Products)
 

@@ -267,6 +267,8 @@ Public Class FormPesate
             Me.BringToFront()
             ' Validate and EndEdit commit the cell or row still being edited, so Update sends it.
             Me.Validate()
+            ' Mono's Validate does nothing, so the grid also ends its own cell edit.
+            Me.DataGridTransactions.EndEdit()
             Me.TransactionsBindingSource.EndEdit()
             ' The position is saved and restored by index, not by row identity.
             Dim selected As Integer = Me.TransactionsBindingSource.Position

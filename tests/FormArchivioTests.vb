@@ -352,6 +352,23 @@ Public Class FormArchivioTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ANameTypedAndSavedAtOnceIsStored()
+        Dim main As FormMain = StartMain()
+        Try
+            Dim archive As FormArchivio = OpenArchive(main)
+            Dim grid As DataGridView = archive.DataGridProducts
+            ' Save is clicked while the cell is still being edited.
+            grid.CurrentCell = grid("ColumnProductName", 0)
+            Assert.True(grid.BeginEdit(True))
+            grid.EditingControl.Text = "Mele"
+            archive.SaveToolStrip.PerformClick()
+            Assert.Equal("Mele", Row(Stored().Products, 1)("Name"))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Rows drawn on the pages of a print job: PreviewPrintController draws each page as an image,
     ''' and every row (and the column header) is underlined across the whole page width.

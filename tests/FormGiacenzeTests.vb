@@ -176,8 +176,12 @@ Public Class FormGiacenzeTests
                                           Dim dialog = TryCast(window, FormHideProducts)
                                           If dialog Is Nothing Then Return False
                                           Dim grid = dialog.DataGridProducts
-                                          Dim pere = grid.Rows.Cast(Of DataGridViewRow)().First(Function(row) CStr(row.Cells(dialog.NameDataGridViewTextBoxColumn.Index).Value) = "Pere")
-                                          pere.Cells(dialog.HideInStockDataGridViewCheckBoxColumn.Index).Value = True
+                                          ' Pere found with the search box, ticked as a click does, and the window closed at once.
+                                          dialog.ActiveControl = dialog.TxbSearchProduct
+                                          dialog.TxbSearchProduct.Text = "Pere"
+                                          Dim tick = grid(dialog.HideInStockDataGridViewCheckBoxColumn.Index, 0)
+                                          grid.CurrentCell = tick
+                                          GetType(DataGridViewCell).GetMethod("OnContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tick, {New DataGridViewCellEventArgs(tick.ColumnIndex, 0)})
                                           dialog.BtnClose.PerformClick()
                                           Return True
                                       End Function))

@@ -332,6 +332,24 @@ Public Class FormPesateTests
     End Sub
 
     <Fact>
+    Public Sub ACellTypedAndSavedAtOnceIsStored()
+        Try
+            OpenMain()
+            EnableEdit()
+            AddByHand()
+            ' Save is clicked while the price is still being edited.
+            Dim grid = List.DataGridTransactions
+            grid.CurrentCell = grid.Rows(List.TransactionsBindingSource.Position).Cells(List.ColumnPrice.Index)
+            Assert.True(grid.BeginEdit(True))
+            grid.EditingControl.Text = 2D.ToString()
+            Assert.Equal(0, Answering(Sub() List.SaveToolStrip.PerformClick(), Reply(DialogResult.OK)))
+            Assert.Equal(2D, CDec(Stored().Single()("Price")))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DeletingAScaleWeighingIsUndoneOrSaved()
         Try
             OpenMain()
