@@ -322,7 +322,7 @@ Partial Public Class FormArchivio
 
             Else
 
-                Dim cellsSelected As Integer = dataGrid.GetCellCount(DataGridViewElementStates.Selected)
+                Dim cellsSelected As Integer = dataGrid.SelectedCells.Count
                 If cellsSelected > 0 Then
 
                     Cursor = Cursors.WaitCursor
@@ -339,7 +339,7 @@ Partial Public Class FormArchivio
                     Next
 
                     Dim listIndex As New List(Of Integer)
-                    For i As Integer = 0 To dataGrid.GetCellCount(DataGridViewElementStates.Selected) - 1
+                    For i As Integer = 0 To dataGrid.SelectedCells.Count - 1
                         Dim rowIndex As Integer = dataGrid.SelectedCells.Item(i).RowIndex
                         If Not listIndex.Contains(rowIndex) Then listIndex.Add(rowIndex)
                     Next
@@ -452,7 +452,7 @@ Partial Public Class FormArchivio
             Else
 
                 ' new version
-                If dataGrid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
+                If dataGrid.SelectedCells.Count > 0 Then
 
                     Cursor = Cursors.WaitCursor
                     Dim resultClip As String = String.Empty
@@ -465,7 +465,7 @@ Partial Public Class FormArchivio
                     Next
 
                     Dim listIndex As New List(Of Integer)
-                    For i As Integer = 0 To dataGrid.GetCellCount(DataGridViewElementStates.Selected) - 1
+                    For i As Integer = 0 To dataGrid.SelectedCells.Count - 1
                         Dim rowIndex As Integer = dataGrid.SelectedCells.Item(i).RowIndex
                         If Not listIndex.Contains(rowIndex) Then listIndex.Add(rowIndex)
                     Next
@@ -530,11 +530,11 @@ Partial Public Class FormArchivio
             Else
 
                 ' new version
-                If dataGrid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
+                If dataGrid.SelectedCells.Count > 0 Then
 
                     Cursor = Cursors.WaitCursor
 
-                    resultClip = Clipboard.GetText(TextDataFormat.Text)
+                    resultClip = Clipboard.GetText(TextDataFormat.UnicodeText)
                     ' Text without an Lf has no data row, so nothing is pasted.
                     If resultClip.Contains(ControlChars.Lf) Then
 
@@ -554,7 +554,7 @@ Partial Public Class FormArchivio
                         If rowTest = clipRows(0) Then
 
                             Dim listIndex As New List(Of Integer)
-                            For i As Integer = 0 To dataGrid.GetCellCount(DataGridViewElementStates.Selected) - 1
+                            For i As Integer = 0 To dataGrid.SelectedCells.Count - 1
                                 Dim rowIndex As Integer = dataGrid.SelectedCells.Item(i).RowIndex
                                 If Not listIndex.Contains(rowIndex) Then listIndex.Add(rowIndex)
                             Next

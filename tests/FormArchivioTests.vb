@@ -369,6 +369,27 @@ Public Class FormArchivioTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RowsSelectedByTheirHeadersAreCopiedPastedAndCutInProductsAndCustomers()
+        Dim main As FormMain = StartMain()
+        Try
+            Dim archive As FormArchivio = OpenArchive(main)
+            For Each grid In {archive.DataGridProducts, archive.DataGridCustomers}
+                If grid Is archive.DataGridCustomers Then Key(archive, Keys.F6)
+                ' The name of the first row goes to the fifth and leaves the first.
+                grid(2, 0).Value = "Rossi"
+                For Each job In {Tuple.Create(0, archive.CopyToolStrip), Tuple.Create(4, archive.PasteToolStrip), Tuple.Create(0, archive.CutToolStrip)}
+                    grid.ClearSelection()
+                    grid.Rows(job.Item1).Selected = True
+                    job.Item2.PerformClick()
+                Next
+                Assert.Equal({"", "Rossi"}, {grid(2, 0).Value, grid(2, 4).Value})
+            Next
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Rows drawn on the pages of a print job: PreviewPrintController draws each page as an image,
     ''' and every row (and the column header) is underlined across the whole page width.
