@@ -95,6 +95,10 @@ Partial Public Class FormArchivio
                 ' The free text grid is not listed, so its cells accept any character.
                 AddHandler cell.KeyPress, AddressOf DataGridCell_KeyPress
             End If
+            ' Mono's combo cells open on the first item of their list: they open on the cell's
+            ' own, as on .NET.
+            Dim combo As ComboBox = TryCast(e.Control, ComboBox)
+            If combo IsNot Nothing AndAlso combo.DataSource IsNot Nothing Then combo.SelectedValue = CType(sender, DataGridView).CurrentCell.Value
         Catch
         End Try
     End Sub
@@ -105,6 +109,19 @@ Partial Public Class FormArchivio
             e.Handled = True
             Beep()
         End If
+    End Sub
+
+    Private Sub DataGridProducts_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DataGridProducts.CellFormatting
+        ' Mono's combo cells show the ID they hold: the item of their list with that ID gives its
+        ' name, as .NET shows it.
+        Dim column As DataGridViewComboBoxColumn = TryCast(DataGridProducts.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+        If column Is Nothing OrElse column.DataSource Is Nothing Then Exit Sub
+        For Each item As DataRowView In CType(BindingContext(column.DataSource), CurrencyManager).List
+            If item(column.ValueMember).Equals(e.Value) Then
+                e.Value = item(column.DisplayMember)
+                e.FormattingApplied = True
+            End If
+        Next
     End Sub
 
 #End Region
@@ -119,6 +136,14 @@ Partial Public Class FormArchivio
             ' Errors raised while scrolling, deleting rows or measuring preferred size are
             ' ignored.
             If e.Context <> DataGridViewDataErrorContexts.Scroll And e.Context <> DataGridViewDataErrorContexts.RowDeletion And e.Context <> DataGridViewDataErrorContexts.PreferredSize Then
+                ' Mono's combo cells commit the name shown, which their ID column refuses: the ID
+                ' of the item chosen is stored and the edit ends, as the commit does on .NET.
+                Dim combo As ComboBox = TryCast(DataGridProducts.EditingControl, ComboBox)
+                If e.Context = DataGridViewDataErrorContexts.Commit And combo IsNot Nothing Then
+                    DataGridProducts.Item(e.ColumnIndex, e.RowIndex).Value = combo.SelectedValue
+                    DataGridProducts.CancelEdit()
+                    Exit Sub
+                End If
                 ' A value that fails to commit in a numeric or ID column is replaced by 0 rather
                 ' than reported.
                 If e.Context = DataGridViewDataErrorContexts.Commit And (e.ColumnIndex = DataGridProducts.Columns("ColumnProductTare").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductPrice").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductExpiry").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductUnitWeight").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductEan").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCategoryId").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCustomerId").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCategoryIdName").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCustomerIdName").Index) Then

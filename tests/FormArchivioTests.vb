@@ -370,6 +370,38 @@ Public Class FormArchivioTests
     End Sub
 
     <Fact>
+    Public Sub AProductTakesItsCategoryCustomerAndTypeChosenByName()
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d) Row(d.Categories, 2)("Name") = "Verdura")
+            Store(Sub(d) Row(d.Customers, 3)("Name") = "Rossi")
+            Dim archive As FormArchivio = OpenArchive(main)
+            Dim grid As DataGridView = archive.DataGridProducts
+            ' The type of a new product is shown by name, and so is each item chosen.
+            Assert.Equal(UtilityFunctions.PESO, grid("ColumnProductMode", 0).FormattedValue)
+            For Each chosen In {Tuple.Create("ColumnProductCategoryIdName", "Verdura"), Tuple.Create("ColumnProductCustomerIdName", "Rossi"), Tuple.Create("ColumnProductMode", UtilityFunctions.CORPO)}
+                grid.CurrentCell = grid(chosen.Item1, 0)
+                Assert.True(grid.BeginEdit(False))
+                Dim combo = CType(grid.EditingControl, ComboBox)
+                combo.SelectedIndex = combo.FindStringExact(chosen.Item2)
+                grid.EndEdit()
+                Assert.False(grid.IsCurrentCellInEditMode)
+                Assert.Equal(chosen.Item2, grid(chosen.Item1, 0).FormattedValue)
+            Next
+            ' The next product's type, opened and left without a choice, keeps its own.
+            grid.CurrentCell = grid("ColumnProductMode", 1)
+            Assert.True(grid.BeginEdit(False))
+            grid.EndEdit()
+            Assert.Equal(UtilityFunctions.PESO, grid("ColumnProductMode", 1).FormattedValue)
+            archive.SaveToolStrip.PerformClick()
+            Dim product = Row(Stored().Products, 1)
+            Assert.Equal({2, 3, FormArchivio.MODE_PERUNIT_OR_PCS}, {CInt(product("CategoryId")), CInt(product("CustomerId")), CInt(product("Mode"))})
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RowsSelectedByTheirHeadersAreCopiedPastedAndCutInProductsAndCustomers()
         Dim main As FormMain = StartMain()
         Try
