@@ -100,7 +100,8 @@ Public Class DataLayerTests
             row("Net") = n + 0.5F
             row("Amount") = 2.5D * n
             ds.Transactions.Rows.Add(row)
-            Assert.True(CInt(row("ID")) < 0)
+            ' Numbered up from the rows held, as the server numbers them: FormMain's scanner path takes it as the progressive.
+            Assert.Equal(n, CInt(row("ID")))
         Next
         adapter.Update(ds.Transactions)
         Dim ids As Integer() = ds.Transactions.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID"))).ToArray()
