@@ -120,6 +120,7 @@ Partial Public Class FormArchivio
             If item(column.ValueMember).Equals(e.Value) Then
                 e.Value = item(column.DisplayMember)
                 e.FormattingApplied = True
+                Exit For
             End If
         Next
     End Sub
