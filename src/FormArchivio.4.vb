@@ -1,4 +1,4 @@
-Partial Public Class FormArchivio
+﻿Partial Public Class FormArchivio
     Inherits System.Windows.Forms.Form
 
 #Region "Private Sub/Function - Functions"
@@ -203,9 +203,13 @@ Partial Public Class FormArchivio
     Private Sub SaveManagement()
 
         ' A dirty current row in any of the four grids counts as unsaved, and so does an edit
-        ' already written to the tables (Mono's grid never reports a dirty row). This routine never
-        ' sets FileSaved back to True, so the buttons stay enabled until other code resets it.
+        ' already written to the tables. Mono's grid never reports a dirty row, so there a cell
+        ' being typed into counts through its editing control. This routine never sets FileSaved
+        ' back to True, so the buttons stay enabled until other code resets it.
         If DataGridProducts.IsCurrentRowDirty() Or DataGridCustomers.IsCurrentRowDirty() Or DataGridCategories.IsCurrentRowDirty() Or DataGridFreetext.IsCurrentRowDirty Or DataSetMain.HasChanges Then FileSaved = False
+        For Each editor In {DataGridProducts.EditingControl, DataGridCustomers.EditingControl, DataGridCategories.EditingControl, DataGridFreetext.EditingControl}.OfType(Of IDataGridViewEditingControl)()
+            If editor.EditingControlValueChanged Then FileSaved = False
+        Next
 
         If FileSaved = True Then
             SaveToolStrip.Enabled = False

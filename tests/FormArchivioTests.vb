@@ -353,17 +353,29 @@ Public Class FormArchivioTests
     End Sub
 
     <Fact>
-    Public Sub ANameTypedAndSavedAtOnceIsStored()
+    Public Sub ANameStillBeingTypedEnablesSaveIsStoredAndIsAskedForOnClose()
         Dim main As FormMain = StartMain()
         Try
             Dim archive As FormArchivio = OpenArchive(main)
             Dim grid As DataGridView = archive.DataGridProducts
-            ' Save is clicked while the cell is still being edited.
+            ' The first edit since the archive opened: Save is clicked while the cell is still being edited.
             grid.CurrentCell = grid("ColumnProductName", 0)
             Assert.True(grid.BeginEdit(True))
             grid.EditingControl.Text = "Mele"
+            Wait(1000, Function() archive.SaveToolStrip.Enabled)
+            Assert.True(archive.SaveToolStrip.Enabled)
             archive.SaveToolStrip.PerformClick()
             Assert.Equal("Mele", Row(Stored().Products, 1)("Name"))
+            Wait(300)
+            Assert.False(archive.SaveToolStrip.Enabled)
+
+            ' The first edit since the save, still in its cell when the archive closes: Yes saves it.
+            grid.CurrentCell = grid("ColumnProductName", 1)
+            Assert.True(grid.BeginEdit(True))
+            grid.EditingControl.Text = "Pere"
+            Wait(1000, Function() Not archive.Saved)
+            Assert.Equal(0, Answering(Sub() archive.Close(), Reply(DialogResult.Yes)))
+            Assert.Equal("Pere", Row(Stored().Products, 2)("Name"))
         Finally
             CloseAll()
         End Try
