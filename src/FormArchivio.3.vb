@@ -361,6 +361,11 @@ Partial Public Class FormArchivio
         f = FreetextBindingSource.Position
         ' Commits the cell being edited before the reload.
         Me.Validate()
+        ' Mono's Validate does nothing, so each grid also ends its own cell edit; one left open
+        ' would lose its rows in the reload and fail the move back to the row shown.
+        For Each grid As DataGridView In {DataGridProducts, DataGridCustomers, DataGridCategories, DataGridFreetext}
+            grid.EndEdit()
+        Next
         Me.FreetextTableAdapter.Fill(Me.DataSetMain.Freetext)
         Me.CategoriesTableAdapter.Fill(Me.DataSetMain.Categories)
         Me.CustomersTableAdapter.Fill(Me.DataSetMain.Customers)

@@ -52,9 +52,12 @@ Public Class FormArchivioTests
         Return archive
     End Function
 
-    ''' <summary>Closes FormMain and so the archive; a save prompt left by a failed test is answered No.</summary>
+    ''' <summary>
+    ''' Closes FormMain and so the archive; a save prompt left by a failed test is answered No, and
+    ''' Yes if it comes back (an undo that fails to reload asks again at every close).
+    ''' </summary>
     Private Shared Sub CloseAll()
-        Answering(Sub() Global.PC_Trace.My.Forms.FormMain.Close(), Reply(DialogResult.No))
+        Answering(Sub() Global.PC_Trace.My.Forms.FormMain.Close(), Reply(DialogResult.No), Reply(DialogResult.Yes))
         Application.DoEvents()
     End Sub
 
@@ -369,7 +372,16 @@ Public Class FormArchivioTests
             Wait(300)
             Assert.False(archive.SaveToolStrip.Enabled)
 
-            ' The first edit since the save, still in its cell when the archive closes: Yes saves it.
+            ' Undone while still in its cell: the reload puts the stored name back.
+            grid.CurrentCell = grid("ColumnProductName", 1)
+            Assert.True(grid.BeginEdit(True))
+            grid.EditingControl.Text = "Uva"
+            Wait(1000, Function() archive.UndoToolStrip.Enabled)
+            Assert.Equal(0, Answering(Sub() archive.UndoToolStrip.PerformClick(), Reply(DialogResult.Yes)))
+            Assert.False(grid.IsCurrentCellInEditMode)
+            Assert.Equal("", grid("ColumnProductName", 1).Value)
+
+            ' The first edit since the undo, still in its cell when the archive closes: Yes saves it.
             grid.CurrentCell = grid("ColumnProductName", 1)
             Assert.True(grid.BeginEdit(True))
             grid.EditingControl.Text = "Pere"
