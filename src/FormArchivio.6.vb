@@ -677,6 +677,7 @@ Partial Public Class FormArchivio
         If currentTable = 0 Then
             ' Products and customers print landscape; categories and free texts print portrait.
             PrintProducts.DefaultPageSettings.Landscape = True
+            ReportManagement.SetMonoPage(PrintProducts)
             PrintProducts.DocumentName = tr("Archivio Prodotti")
             ' Both buttons share this handler, and sender decides between printing at once and
             ' preview. Any table other than 0 to 2 prints free texts.
@@ -688,6 +689,7 @@ Partial Public Class FormArchivio
             End If
         ElseIf currentTable = 1 Then
             PrintCustomers.DefaultPageSettings.Landscape = True
+            ReportManagement.SetMonoPage(PrintCustomers)
             PrintCustomers.DocumentName = tr("Archivio Clienti")
             If sender Is PrintToolStrip Then
                 PrintCustomers.Print()
@@ -696,6 +698,7 @@ Partial Public Class FormArchivio
             End If
         ElseIf currentTable = 2 Then
             PrintCategories.DefaultPageSettings.Landscape = False
+            ReportManagement.SetMonoPage(PrintCategories)
             PrintCategories.DocumentName = tr("Archivio Categorie")
             If sender Is PrintToolStrip Then
                 PrintCategories.Print()
@@ -704,6 +707,7 @@ Partial Public Class FormArchivio
             End If
         Else
             PrintFreetext.DefaultPageSettings.Landscape = False
+            ReportManagement.SetMonoPage(PrintFreetext)
             PrintFreetext.DocumentName = tr("Archivio Testi Liberi")
             If sender Is PrintToolStrip Then
                 PrintFreetext.Print()

@@ -11,6 +11,7 @@ Partial Public Class FormArchivio
     ''' </summary>
     Private Sub PrintProducts_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintProducts.PrintPage
 
+        ReportManagement.SetMonoPageUnit(PrintProducts, e.Graphics)
         ' This is the print logic for the Products.
 
         Dim STitlePrint As Drawing.Font
@@ -201,6 +202,7 @@ Partial Public Class FormArchivio
     ''' </summary>
     Private Sub PrintCustomers_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintCustomers.PrintPage
 
+        ReportManagement.SetMonoPageUnit(PrintCustomers, e.Graphics)
         Dim STitlePrint As Drawing.Font
         Dim SKeyPrint As Drawing.Font
         Dim SBodyPrint As Drawing.Font
@@ -271,6 +273,7 @@ Partial Public Class FormArchivio
     ''' </summary>
     Private Sub PrintCategories_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintCategories.PrintPage
 
+        ReportManagement.SetMonoPageUnit(PrintCategories, e.Graphics)
         Dim STitlePrint As Drawing.Font
         Dim SKeyPrint As Drawing.Font
         Dim SBodyPrint As Drawing.Font
@@ -337,6 +340,7 @@ Partial Public Class FormArchivio
     ''' </summary>
     Private Sub PrintFreetext_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintFreetext.PrintPage
 
+        ReportManagement.SetMonoPageUnit(PrintFreetext, e.Graphics)
         Dim STitlePrint As Drawing.Font
         Dim SKeyPrint As Drawing.Font
         Dim SBodyPrint As Drawing.Font

@@ -166,15 +166,33 @@ Public Class ReportManagement
                     If printerPaper.Kind.ToString() = paper.PaperName Then paper = printerPaper
                 Next
             End If
-            ' Mono draws every page in the paper's portrait shape: there a landscape page is a paper
-            ' as wide as the sheet is tall.
-            If pageSettings.Landscape AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
-                paper = New Printing.PaperSize(paper.PaperName, paper.Height, paper.Width)
-                Me.PrintReport.DefaultPageSettings.Landscape = False
-            End If
             Me.PrintReport.DefaultPageSettings.PaperSize = paper
+            Call SetMonoPage(Me.PrintReport)
             Me.fontZoom = pageSettings.FontZoom
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Mono draws every page in the paper's portrait shape: there a landscape page is a paper as
+    ''' wide as the sheet is tall. Its printer draws lines in the page unit, but places text in
+    ''' points and sizes it at 96 dots to the inch, whatever the unit: at 72 dots to the inch, set
+    ''' before the job starts, pixels scaled by 0.72 (SetMonoPageUnit) put both in the hundredths
+    ''' of an inch that a page is laid out in, as the preview draws them. Both do nothing on .NET.
+    ''' </summary>
+    Friend Shared Sub SetMonoPage(ByVal document As Printing.PrintDocument)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        Dim page As Printing.PageSettings = document.DefaultPageSettings
+        If page.Landscape AndAlso page.PaperSize.Width < page.PaperSize.Height Then page.PaperSize = New Printing.PaperSize(page.PaperSize.PaperName, page.PaperSize.Height, page.PaperSize.Width)
+        page.Landscape = False
+        page.PrinterResolution = New Printing.PrinterResolution With {.Kind = Printing.PrinterResolutionKind.Custom, .X = 72, .Y = 72}
+    End Sub
+
+    ''' <summary>The printer keeps its graphics from page to page, so the scale is set, not multiplied.</summary>
+    Friend Shared Sub SetMonoPageUnit(ByVal document As Printing.PrintDocument, ByVal g As Graphics)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not document.PrintController.IsPreview Then
+            g.PageUnit = GraphicsUnit.Pixel
+            g.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+        End If
     End Sub
 
     ''' <summary>
@@ -317,16 +335,10 @@ Public Class ReportManagement
     ''' countPrintingLine while they fit; HasMorePages continues on the next page.
     ''' </summary>
     Private Sub PrintReport_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintReport.PrintPage
-        ' Mono's printer places and measures text in points whatever the page unit: there the page
-        ' is drawn in points, 0.72 to a hundredth of an inch.
-        Dim unit As Single = 1
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not Me.PrintReport.PrintController.IsPreview Then
-            e.Graphics.PageUnit = GraphicsUnit.Point
-            unit = 0.72F
-        End If
-        Dim w As Single = e.MarginBounds.Width * unit
-        Dim l As Single = e.MarginBounds.Left * unit
-        Dim nCurrentTop As Single = e.MarginBounds.Top * unit
+        Call SetMonoPageUnit(Me.PrintReport, e.Graphics)
+        Dim w As Single = e.MarginBounds.Width
+        Dim l As Single = e.MarginBounds.Left
+        Dim nCurrentTop As Single = e.MarginBounds.Top
         Dim lineHeight As Single = Me.SBodyPrint.GetHeight(e.Graphics) + LineLeading * 2
 
         If Me.countPage = 0 Then Call Me.SetColumnsCoord(e.Graphics, l, w)
@@ -347,7 +359,7 @@ Public Class ReportManagement
 
         ' At least one line per page, so a page too small still ends.
         Dim linesOnPage As Integer = 0
-        Do While Me.countPrintingLine < Me.ReportLines.Count AndAlso (linesOnPage = 0 OrElse nCurrentTop + lineHeight <= e.MarginBounds.Bottom * unit)
+        Do While Me.countPrintingLine < Me.ReportLines.Count AndAlso (linesOnPage = 0 OrElse nCurrentTop + lineHeight <= e.MarginBounds.Bottom)
             Dim line As ReportLine = Me.ReportLines(Me.countPrintingLine)
             If line.Kind = LINE_TYPE.ROW Then
                 Me.DrawTexts(e.Graphics, line.Texts, Me.SBodyPrint, nCurrentTop + LineLeading)

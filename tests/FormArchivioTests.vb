@@ -488,7 +488,8 @@ Public Class FormArchivioTests
             Dim pages As New Printing.PreviewPrintController
             archive.PrintProducts.PrintController = pages
             archive.PrintToolStrip.PerformClick()
-            Assert.True(archive.PrintProducts.DefaultPageSettings.Landscape)
+            Dim page As Rectangle = archive.PrintProducts.DefaultPageSettings.Bounds
+            Assert.True(page.Width > page.Height)
             Assert.Equal(3, RowsDrawn(pages))
 
             ' Anteprima di stampa, on the categories.
@@ -506,6 +507,35 @@ Public Class FormArchivioTests
 
             ' Stampa after the preview: the job reaches the printer, not what the preview left on the document.
             Assert.Contains("Categoria 99", PrintedPdf(Sub() archive.PrintToolStrip.PerformClick(), "Categoria 1"))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintedProductsAndCustomersHoldEveryRowAndColumnOnEveryPage()
+        Dim main As FormMain = StartMain()
+        Try
+            Store(Sub(d)
+                      For id As Integer = 1 To 300
+                          Row(d.Products, id)("Name") = "Prodotto " & id
+                      Next
+                      For id As Integer = 1 To 40
+                          Row(d.Customers, id)("Name") = "Cliente " & id
+                      Next
+                  End Sub)
+            Dim archive As FormArchivio = OpenArchive(main)
+            Dim numbers = Function(printed As String, name As String) Text.RegularExpressions.Regex.Matches(printed, name & " (\d+)").Cast(Of Text.RegularExpressions.Match)().Select(Function(found) CInt(found.Groups(1).Value)).Distinct().Count()
+            Dim pages = Function(printed As String) printed.Split({ControlChars.FormFeed}, StringSplitOptions.RemoveEmptyEntries).Where(Function(page) page.Trim() <> "").ToArray()
+
+            Dim products As String = PrintedPdf(Sub() archive.PrintToolStrip.PerformClick(), tr("Archivio Prodotti"))
+            Assert.Equal(300, numbers(products, "Prodotto"))
+            Assert.All(pages(products), Sub(page) Assert.Contains(archive.ColumnProductCustomerIdName.HeaderText, page))
+
+            Key(archive, Keys.F6)
+            Dim customers As String = PrintedPdf(Sub() archive.PrintToolStrip.PerformClick(), tr("Archivio Clienti"))
+            Assert.Equal(40, numbers(customers, "Cliente"))
+            Assert.All(pages(customers), Sub(page) Assert.Contains(archive.ColumnCustomerIva.HeaderText, page))
         Finally
             CloseAll()
         End Try

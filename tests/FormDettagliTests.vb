@@ -211,6 +211,37 @@ Public Class FormDettagliTests
     End Sub
 
     <Fact>
+    Public Sub APrintHasThePagesOfItsPreviewAndItsTotalsWhole()
+        Assert.True(Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0, "Mono draws pages only for an installed printer")
+        For minute As Integer = 1 To 40
+            Weigh(Now.Date.AddMinutes(minute), UtilityFunctions.INPUT, UtilityFunctions.PESO, 1, 325.125F, 0.125F, 2, 650.25D, "Mario")
+        Next
+        Try
+            ' Every column, on the page settings of a new installation.
+            Dim details = OpenDetails(Sub(dialog)
+                                          For Each box In {dialog.ChbDevice, dialog.ChbInOut, dialog.ChbCategory, dialog.ChbNet, dialog.ChbPerUnit, dialog.ChbUser, dialog.ChbCustomer,
+                                                           dialog.ChbProduct, dialog.ChbTare, dialog.ChbPriceAmount, dialog.ChbQuantity, dialog.ChbGross, dialog.ChbProgressive}
+                                              box.CheckState = CheckState.Checked
+                                          Next
+                                      End Sub)
+            Dim previewed As Integer = 0
+            Assert.Equal(0, Answering(Sub() details.BtnPreview.PerformClick(),
+                                      Showing(Of PrintPreviewDialog)(Sub(dialog)
+                                                                         Dim pages As New Drawing.Printing.PreviewPrintController
+                                                                         dialog.Document.PrintController = pages
+                                                                         dialog.Document.Print()
+                                                                         previewed = pages.GetPreviewPageInfo().Length
+                                                                     End Sub)))
+            Dim printed As String = PrintedPdf(Sub() details.BtnPrint.PerformClick(), tr("Dettagli produzione"))
+            Assert.Equal(previewed, printed.Split({ControlChars.FormFeed}, StringSplitOptions.RemoveEmptyEntries).Count(Function(page) page.Trim() <> ""))
+            Dim style = details.ColumnNet.InheritedStyle
+            Assert.Contains((325.125D * 40).ToString(style.Format, style.FormatProvider), printed)
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheCertificateTemplateIsFilledWithTheCurrentWeighing()
         File.Copy(Path.Combine(SqlServerStandIn.Root, "src", "Certificato.rtf"), Global.PC_Trace.My.Application.Info.DirectoryPath & "\Certificato.rtf", True)
         Dim filled As String = Global.PC_Trace.My.Application.Info.DirectoryPath & "\Temporary.rtf"
