@@ -1,4 +1,4 @@
-﻿Partial Public Class FormArchivio
+Partial Public Class FormArchivio
     Inherits System.Windows.Forms.Form
 
 #Region "Private Sub/Function - Functions"
