@@ -496,7 +496,8 @@ Public Class FormRicerca
                         TxbSearchProduct.Focus()
                         ' Focus makes this box the active control when it can take focus. Clearing
                         ' the text therefore raises TxbSearch_TextChanged, which reruns
-                        ' SearchRecords with the old currentParameter before it is updated below.
+                        ' SearchRecords with currentParameter, so it is set to the new one first.
+                        currentParameter = parameter
                         TxbSearchProduct.Text = String.Empty
 
                         ' Azzera elenco suggerimenti
@@ -733,7 +734,8 @@ Public Class FormRicerca
                         ' Azzera il testo di ricerca
                         TxbSearchCustomer.Focus()
                         ' As for products, clearing the text with this box focused reenters
-                        ' SearchRecords with the old parameter.
+                        ' SearchRecords with currentParameter, so it is set to the new one first.
+                        currentParameter = parameter
                         TxbSearchCustomer.Text = String.Empty
 
                         ' Impostazione visibilità colonne datagrid clienti

@@ -246,7 +246,7 @@ Public Class FormArchivioTests
     End Sub
 
     <Fact>
-    Public Sub ProductSearchByBodyOrWeightUsesTheModeAndShowsTheColumnOfTheChosenField()
+    Public Sub ProductSearchStartsOnTheNameItMarksAndByBodyOrWeightUsesTheModeAndShowsTheColumnOfTheChosenField()
         Dim main As FormMain = StartMain()
         Try
             Store(Sub(d)
@@ -257,6 +257,12 @@ Public Class FormArchivioTests
             Dim archive As FormArchivio = OpenArchive(main)
             Assert.Equal(0, Answering(Sub() Click(archive.BtnSearchProduct),
                                       Showing(Of FormRicerca)(Sub(search)
+                                                                  ' No field clicked: the one marked and named is the one searched.
+                                                                  Assert.Equal(search.LinkLabel1.Text & " :", search.LblSearchParameter.Text)
+                                                                  Assert.Equal({False, True}, {search.LinkLabel0.Font.Bold, search.LinkLabel1.Font.Bold})
+                                                                  search.ActiveControl = search.TxbSearchProduct
+                                                                  search.TxbSearchProduct.Text = "Pane"
+                                                                  Assert.Equal(1, search.DataGridProducts.RowCount)
                                                                   Click(search.LinkLabel5)
                                                                   search.ActiveControl = search.TxbSearchProduct
                                                                   search.TxbSearchProduct.Text = "c"
