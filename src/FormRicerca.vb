@@ -497,6 +497,7 @@ Public Class FormRicerca
                         ' Focus makes this box the active control when it can take focus. Clearing
                         ' the text therefore raises TxbSearch_TextChanged, which reruns
                         ' SearchRecords with currentParameter, so it is set to the new one first.
+                        ' Imposta parametro corrente articoli
                         currentParameter = parameter
                         TxbSearchProduct.Text = String.Empty
 
@@ -605,9 +606,6 @@ Public Class FormRicerca
                         Next
 
                     End If
-
-                    ' Imposta parametro corrente articoli
-                    currentParameter = parameter
 
                     Dim parameterText As String = String.Empty              ' Conversione parametro di ricerca in stringa
                     Dim memoryExpansion As String = String.Empty            ' Conversione memoryExpansion in stringa
@@ -735,6 +733,7 @@ Public Class FormRicerca
                         TxbSearchCustomer.Focus()
                         ' As for products, clearing the text with this box focused reenters
                         ' SearchRecords with currentParameter, so it is set to the new one first.
+                        ' Imposta parametro corrente clienti
                         currentParameter = parameter
                         TxbSearchCustomer.Text = String.Empty
 
@@ -772,9 +771,6 @@ Public Class FormRicerca
                         Next
 
                     End If
-
-                    ' Imposta parametro corrente clienti
-                    currentParameter = parameter
 
                     Dim parameterText As String
 
