@@ -442,10 +442,7 @@ Namespace DataSetMainTableAdapters
             Me._commandCollection(15).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(16) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(16).Connection = Me.Connection
-            Me._commandCollection(16).CommandText = "SELECT Amount, CategoryName, CustomerCode, CustomerName, DateTime, Freetext01, Fr"& _ 
-                "eetext02, Freetext03, Freetext04, Freetext05, Freetext06, Freetext07, Freetext08"& _ 
-                ", Freetext09, Freetext10, ID, IdScale, Managed, Mode, Net, PerUnit, Price, Produc"& _ 
-                "tCode, ProductName, Progressive, Quantity, ScaleUser, Tare FROM Transactions GRO"& _ 
+            Me._commandCollection(16).CommandText = "SELECT Mode, ProductCode, ProductName FROM Transactions GRO"& _ 
                 "UP BY Mode, ProductCode, ProductName"
             Me._commandCollection(16).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(17) = New Global.System.Data.SqlClient.SqlCommand()
