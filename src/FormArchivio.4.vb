@@ -291,6 +291,7 @@ Partial Public Class FormArchivio
         ' Form feeds are turned back into Lf, so the stored value holds only Lf breaks whatever
         ' the editor returns.
         DataGridProducts.CurrentCell.Value = formDesc.TxbDescriptions.Text.Replace(vbFormFeed, vbLf)
+        formDesc.Dispose()
         ' value was captured before the dialog, so the record is marked unsaved only when the text
         ' actually changed.
         If Not value.ToString = DataGridProducts.CurrentCell.Value.ToString Then FileSaved = False
@@ -423,8 +424,9 @@ Partial Public Class FormArchivio
             ' This is set even when no cell was selected.
             FileSaved = False
 
-        Catch
-
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -500,8 +502,9 @@ Partial Public Class FormArchivio
 
             End If
 
-        Catch
-
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -525,7 +528,7 @@ Partial Public Class FormArchivio
             End Select
 
             ' In edit mode the editor's own text paste is used. The cast expects a text box
-            ' editor; any other editor throws into the empty Catch.
+            ' editor; any other editor throws into the Catch.
             If dataGrid.IsCurrentCellInEditMode Then
 
                 ' old version
@@ -576,7 +579,7 @@ Partial Public Class FormArchivio
                                 Dim arrClip As String() = clipRows(idxRow + 1).Replace(ControlChars.Lf, "").Split(ControlChars.Tab)
                                 Dim idxCol As Integer = 0
                                 ' Fields are matched by position, skipping the same columns as the
-                                ' copy. A row with fewer fields than columns throws into the empty
+                                ' copy. A row with fewer fields than columns throws into the
                                 ' Catch, and cells already written keep their new values.
                                 For i As Integer = 1 To dataGrid.ColumnCount - 1
                                     'new 4.9.041
@@ -609,8 +612,9 @@ Partial Public Class FormArchivio
             ' This is set even when nothing was pasted or the grid was in edit mode.
             FileSaved = False
 
-        Catch
-
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
