@@ -93,6 +93,7 @@ Partial Public Class FormArchivio
             If cell IsNot Nothing Then
                 ' Only text cells of the products, customers and categories grids get this filter.
                 ' The free text grid is not listed, so its cells accept any character.
+                RemoveHandler cell.KeyPress, AddressOf DataGridCell_KeyPress
                 AddHandler cell.KeyPress, AddressOf DataGridCell_KeyPress
             End If
             ' Mono's combo cells open on the first item of their list: they open on the cell's
@@ -310,6 +311,8 @@ Partial Public Class FormArchivio
                                 grid.CancelEdit()
                                 grid.BeginEdit(True)
                             End If
+                        Else
+                            bindingSourceTest.Dispose()
                         End If
                     End If
                 End If
@@ -462,7 +465,7 @@ Partial Public Class FormArchivio
 
         Select Case currentTable
             Case 0
-                If DataGridProducts.CurrentRow.Index >= 0 Then
+                If DataGridProducts.CurrentRow IsNot Nothing AndAlso DataGridProducts.CurrentRow.Index >= 0 Then
                     WriteRecordToolStrip.Enabled = True
                     ReadRecordToolStrip.Enabled = True
                     ' Labels use the singular for zero or one selected row and the plural for
@@ -481,7 +484,7 @@ Partial Public Class FormArchivio
                     ReadRecordToolStrip.Enabled = False
                 End If
             Case 1
-                If DataGridCustomers.CurrentRow.Index >= 0 Then
+                If DataGridCustomers.CurrentRow IsNot Nothing AndAlso DataGridCustomers.CurrentRow.Index >= 0 Then
                     WriteRecordToolStrip.Enabled = True
                     ReadRecordToolStrip.Enabled = True
                     If DataGridCustomers.SelectedRows.Count <= 1 Then
@@ -498,7 +501,7 @@ Partial Public Class FormArchivio
                     ReadRecordToolStrip.Enabled = False
                 End If
             Case 2
-                If DataGridCategories.CurrentRow.Index >= 0 Then
+                If DataGridCategories.CurrentRow IsNot Nothing AndAlso DataGridCategories.CurrentRow.Index >= 0 Then
                     WriteRecordToolStrip.Enabled = True
                     ReadRecordToolStrip.Enabled = True
                     If DataGridCategories.SelectedRows.Count <= 1 Then
@@ -515,7 +518,7 @@ Partial Public Class FormArchivio
                     ReadRecordToolStrip.Enabled = False
                 End If
             Case Else
-                If DataGridFreetext.CurrentRow.Index >= 0 Then
+                If DataGridFreetext.CurrentRow IsNot Nothing AndAlso DataGridFreetext.CurrentRow.Index >= 0 Then
                     WriteRecordToolStrip.Enabled = True
                     ReadRecordToolStrip.Enabled = True
                     If DataGridFreetext.SelectedRows.Count <= 1 Then
@@ -539,7 +542,7 @@ Partial Public Class FormArchivio
     Private Sub DataGridContextMenu_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DataGridContextMenu.Opening
         Select Case currentTable
             Case 0
-                If DataGridProducts.CurrentRow.Index >= 0 Then
+                If DataGridProducts.CurrentRow IsNot Nothing AndAlso DataGridProducts.CurrentRow.Index >= 0 Then
                     WriteRecordContextMenu.Enabled = True
                     ' In the context menu, import is switched on only for admin users.
                     If FormMain.UserAdmin = True Then
@@ -559,7 +562,7 @@ Partial Public Class FormArchivio
                     ReadRecordContextMenu.Enabled = False
                 End If
             Case 1
-                If DataGridCustomers.CurrentRow.Index >= 0 Then
+                If DataGridCustomers.CurrentRow IsNot Nothing AndAlso DataGridCustomers.CurrentRow.Index >= 0 Then
                     WriteRecordContextMenu.Enabled = True
                     If FormMain.UserAdmin = True Then
                         ReadRecordContextMenu.Enabled = True
@@ -578,7 +581,7 @@ Partial Public Class FormArchivio
                     ReadRecordContextMenu.Enabled = False
                 End If
             Case 2
-                If DataGridCategories.CurrentRow.Index >= 0 Then
+                If DataGridCategories.CurrentRow IsNot Nothing AndAlso DataGridCategories.CurrentRow.Index >= 0 Then
                     WriteRecordContextMenu.Enabled = True
                     If FormMain.UserAdmin = True Then
                         ReadRecordContextMenu.Enabled = True
@@ -597,7 +600,7 @@ Partial Public Class FormArchivio
                     ReadRecordContextMenu.Enabled = False
                 End If
             Case Else
-                If DataGridFreetext.CurrentRow.Index >= 0 Then
+                If DataGridFreetext.CurrentRow IsNot Nothing AndAlso DataGridFreetext.CurrentRow.Index >= 0 Then
                     WriteRecordContextMenu.Enabled = True
                     If FormMain.UserAdmin = True Then
                         ReadRecordContextMenu.Enabled = True
