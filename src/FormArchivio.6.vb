@@ -456,14 +456,14 @@ Partial Public Class FormArchivio
             Dim item As DataRowView = DirectCast(ProductsBindingSource.Item(idx), DataRowView)
             item.Item("Code") = valori(1)
             item.Item("Name") = valori(2)
-            ' CDbl follows the current culture. The dot is turned into a comma so the decimal part
-            ' is read where the comma is the separator.
-            item.Item("Tare") = CDbl(valori(3).Replace(".", ","))
-            item.Item("Price") = CDbl(valori(4).Replace(".", ","))
-            item.Item("Expiry") = CDbl(valori(5).Replace(".", ","))
+            ' Numbers are read with the invariant culture. The comma is turned into a dot so the
+            ' decimal part is read whatever separator arrives.
+            item.Item("Tare") = Double.Parse(valori(3).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
+            item.Item("Price") = Double.Parse(valori(4).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
+            item.Item("Expiry") = Double.Parse(valori(5).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
             ' Only "P" gives Mode 0; any other value, including an empty field, gives 1.
             If valori(6) <> "P" Then item.Item("Mode") = 1 Else item.Item("Mode") = 0
-            item.Item("UnitWeight") = CDbl(valori(7).Replace(".", ","))
+            item.Item("UnitWeight") = Double.Parse(valori(7).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
             item.Item("Ean") = CInt(valori(8))
             ' "0" is stored as the "Std" format; any other value is stored as it is.
             If valori(9) = "0" Then item.Item("PrintFormat") = "Std" Else item.Item("PrintFormat") = valori(9)
