@@ -190,6 +190,10 @@ Partial Public Class FormArchivio
             countPrintingRecord = 0
         End If
 
+        SBodyPrint.Dispose()
+        SKeyPrint.Dispose()
+        STitlePrint.Dispose()
+
     End Sub
 
 #End Region
@@ -262,6 +266,10 @@ Partial Public Class FormArchivio
             countPrintingRecord = 0
         End If
 
+        SBodyPrint.Dispose()
+        SKeyPrint.Dispose()
+        STitlePrint.Dispose()
+
     End Sub
 
 #End Region
@@ -328,6 +336,9 @@ Partial Public Class FormArchivio
             e.HasMorePages = False
             countPrintingRecord = 0
         End If
+        SBodyPrint.Dispose()
+        SKeyPrint.Dispose()
+        STitlePrint.Dispose()
     End Sub
 
 #End Region
@@ -381,6 +392,9 @@ Partial Public Class FormArchivio
         ' This handler does not use the counter, but resetting it keeps the next list print
         ' starting from row 0.
         countPrintingRecord = 0
+        SBodyPrint.Dispose()
+        SKeyPrint.Dispose()
+        STitlePrint.Dispose()
     End Sub
 
 #End Region
