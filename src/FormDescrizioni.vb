@@ -52,10 +52,11 @@ Public Class FormDescrizioni
                             TxbDescriptions.Hide()
                             Dim SelStart As Integer = TxbDescriptions.SelectionStart
                             Dim SelLen As Integer = TxbDescriptions.SelectionLength
-                            TxbDescriptions.Text = TxbDescriptions.Text.Remove(SelStart, 1) : SelStart -= 1
-                            If CharToRemove = vbFormFeed Then : TxbDescriptions.Text = TxbDescriptions.Text.Remove(SelStart, 1) : SelStart -= 1 : End If
+                            SelStart -= 1 : TxbDescriptions.Text = TxbDescriptions.Text.Remove(SelStart, 1)
+                            If CharToRemove = vbFormFeed Then : SelStart -= 1 : TxbDescriptions.Text = TxbDescriptions.Text.Remove(SelStart, 1) : End If
                             TxbDescriptions.SelectionLength = SelLen : TxbDescriptions.SelectionStart = SelStart
-                            TxbDescriptions.Show() : TxbDescriptions.Focus() : e.Handled = True
+                            ' The key press is suppressed as well, or the box's own Backspace removes one more character.
+                            TxbDescriptions.Show() : TxbDescriptions.Focus() : e.SuppressKeyPress = True
                         End If
                     Catch
                     End Try
@@ -86,7 +87,7 @@ Public Class FormDescrizioni
                             TxbDescriptions.Hide()
                             Dim SelStart As Integer = TxbDescriptions.SelectionStart
                             Dim SelLen As Integer = TxbDescriptions.SelectionLength
-                            TxbDescriptions.Text = TxbDescriptions.Text.Remove(SelStart, 2)
+                            TxbDescriptions.Text = TxbDescriptions.Text.Remove(SelStart, If(CharToRemove = vbFormFeed, 2, 1))
                             TxbDescriptions.SelectionLength = SelLen : TxbDescriptions.SelectionStart = SelStart
                             TxbDescriptions.Show() : TxbDescriptions.Focus() : e.Handled = True
                         End If
