@@ -771,6 +771,8 @@ Partial Public Class FormDettagli
             itemFreetext(9) = FormFilters.FreetextItem(9)
         End If
 
+        FormFilters.Dispose()
+
         'Start the function again only with the values of columns modified by user.
         Call SetColumns()
 
