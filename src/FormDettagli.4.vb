@@ -430,7 +430,8 @@ Partial Public Class FormDettagli
                         If textToAdd <> String.Empty Then
                             ' Values are written in the system ANSI code page. Numbers use the
                             ' current culture, so a net of 12.5 becomes "12.5" or "12,5".
-                            bufNew.AddRange(System.Text.Encoding.Default.GetBytes(textToAdd))
+                            ' Backslashes and braces are escaped so the value stays plain text.
+                            bufNew.AddRange(System.Text.Encoding.Default.GetBytes(textToAdd.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")))
                         End If
                         ' Skips the other three bytes of the window. With the loop's own
                         ' increment, four bytes are consumed whether or not a tag matched.
