@@ -361,6 +361,7 @@ Partial Public Class FormGiacenze
         ' The wait cursor stays while the dialog is open. The lists are reloaded however the
         ' dialog was closed.
         hideProductsForm.ShowDialog()
+        hideProductsForm.Dispose()
 
         'REFRESH DATAGRID
         FillTransactions()
