@@ -103,7 +103,8 @@ Public Class FormHideProducts
             ' Input made only of spaces counts as no search.
             If Not TxbSearchProduct.Text.Replace(Chr(32), String.Empty) = String.Empty Then
                 ' Quotes are doubled so they stay inside the filter string literal.
-                Dim searchedParameter As String = TxbSearchProduct.Text.TrimStart(Chr(32)).Replace("'", "''")
+                ' Wildcard and bracket characters are wrapped in brackets so they match literally.
+                Dim searchedParameter As String = System.Text.RegularExpressions.Regex.Replace(TxbSearchProduct.Text.TrimStart(Chr(32)), "[\[\]\*%]", "[$0]").Replace("'", "''")
                 filterString &= " AND ((Code LIKE '%" & searchedParameter & "%') OR (Name LIKE '%" & searchedParameter & "%'))"
             End If
 
