@@ -336,7 +336,8 @@ Partial Public Class FormMain
 
                                 End If
 
-                            Catch
+                            Catch ex As Exception
+                                showS = ex.Message
                             End Try
 
                         Else
@@ -721,6 +722,7 @@ Partial Public Class FormMain
                                     FormDettagli.FillTransactions()
                                 End If
                             Catch ex As Exception
+                                Throw
                             End Try
 
                             showTransaction(scanner) = CInt(700 / TimerApplication.Interval)
