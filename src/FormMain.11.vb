@@ -809,7 +809,7 @@ Partial Public Class FormMain
                 ProductsTableAdapter.Fill(DataSetMain.Products)
             End If
         Catch ex As Exception
-            LblStatus.Text = MyTranslationManager.tr("Impossibile accedere al database") & " !"
+            BeginInvoke(New MethodInvoker(Sub() LblStatus.Text = MyTranslationManager.tr("Impossibile accedere al database") & " !"))
         End Try
 
     End Sub
