@@ -358,6 +358,7 @@ Partial Public Class FormMain
             FormDettagli.FreetextItem(9) = FiltraForm.FreetextItem(9)
          End If
 
+         FiltraForm.Dispose()
          FormDettagli.FormState = FormWindowState.Maximized
          FormDettagli.MdiParent = Me
          FormDettagli.Show()
