@@ -665,6 +665,8 @@ Partial Public Class FormMain
             TimerApplication.Start()
             Me.Cursor = Cursors.Default
         End If
+
+        frmSettings.Dispose()
     End Sub
 
 #End Region
