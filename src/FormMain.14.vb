@@ -179,6 +179,7 @@ Partial Public Class FormMain
             'End of F.Archivio
             My.Settings.Save()
         End If
+        opz.Dispose()
 
     End Sub
 
@@ -315,8 +316,8 @@ Partial Public Class FormMain
                 Dim da As New System.Data.SqlClient.SqlDataAdapter
                 da.SelectCommand = New System.Data.SqlClient.SqlCommand(sql, cn)
                 Dim dt As New DataTable
-                cn.Open()
                 da.Fill(dt)
+                cn.Open()
                 If dt.Rows.Count > 0 Then
                     'Si richiede la copia della tabella bilance
                     For Each row As DataRow In dt.Rows
@@ -600,9 +601,9 @@ Partial Public Class FormMain
             cambiate = True
         End If
 
-        rowCustomer = DirectCast(CustomersBindingSource.Item(0), DataRowView)
-        If rowCustomer("Name").ToString = UtilityFunctions.NESSUNO Then
-            rowCustomer("Name") = UtilityFunctions.NESSUNO
+        Dim rowCategory = DirectCast(CategoriesBindingSource.Item(0), DataRowView)
+        If rowCategory("Name").ToString = UtilityFunctions.NESSUNO Then
+            rowCategory("Name") = UtilityFunctions.NESSUNO
             cambiate = True
         End If
 
