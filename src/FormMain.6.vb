@@ -192,8 +192,8 @@ Partial Public Class FormMain
                 Dim deviceRecord As DataRowView
 
                 ' Reads exactly 13 device rows, indexes 0 to 12. With fewer rows the indexer
-                ' throws, the inner Catch swallows it, and deviceParameters, the port handlers and
-                ' SetScaleProgramParameters are all left unset.
+                ' throws, and the inner Catch passes it on to the outer handler, which reports
+                ' and logs it.
                 For scaleIndex = 0 To 12
                     deviceRecord = DevicesBindingSource(scaleIndex)
                     ' Get device information separating them by commas ","
@@ -232,6 +232,7 @@ Partial Public Class FormMain
                 SetScaleProgramParameters(My.Settings.MasterProgram)
             Catch
                 ' Device table is empty
+                Throw
             End Try
 
         Catch ex As Exception
