@@ -71,13 +71,8 @@ Partial Public Class FormMain
 
             If deviceParameters(4)(currentScale) = DEVICE_ON Then
                startPoint = New Point((TlpMain.Location.X + TlpScale.Location.X + FlpScaleList.Location.X + tempPnl.Location.X), (TlpMain.Location.Y + TlpScale.Location.Y + FlpScaleList.Location.Y + tempPnl.Location.Y))
-               finalPoint = New Point((TlpMain.Location.X + TlpScale.Location.X + PnlCurrentScale.Location.X + CInt(PnlCurrentScale.Width / 2) - CInt(tempPnl.Width / 2)), _
-                                 (TlpMain.Location.Y + TlpScale.Location.Y + PnlCurrentScale.Location.Y + CInt(PnlCurrentScale.Height / 2) - CInt(tempPnl.Height / 2)))
-
-               ' Horizontal pixels moved per loop, taken as the X distance divided by the Y
-               ' distance and rounded. For example, start (20,300) and final (420,100) give -400 /
-               ' -200 = 2, so Left grows by 2 on each step while Top shrinks.
-               lastTemp = CInt(Math.Round(((startPoint.X - finalPoint.X) / (finalPoint.Y - startPoint.Y)), 0))
+               finalPoint = New Point((TlpMain.Location.X + TlpScale.Location.X + TlpCurrentScale.Location.X + PnlCurrentScale.Location.X + CInt(PnlCurrentScale.Width / 2) - CInt(tempPnl.Width / 2)), _
+                                 (TlpMain.Location.Y + TlpScale.Location.Y + TlpCurrentScale.Location.Y + PnlCurrentScale.Location.Y + CInt(PnlCurrentScale.Height / 2) - CInt(tempPnl.Height / 2)))
 
                ' The former scale returns from the centre of PnlCurrentScale up to its slot in the
                ' list, so the animation starts at finalPoint and ends at startPoint.
@@ -92,6 +87,12 @@ Partial Public Class FormMain
                      countScaleVisible += 1
                   End If
                Next
+
+               ' Horizontal pixels moved per loop, taken as the X distance times the vertical step
+               ' divided by the Y distance and rounded. For example, start (20,300), final (420,100)
+               ' and a step of 15 give -400 * 15 / -200 = 30, so Left grows by 30 on each step while
+               ' Top shrinks by 15.
+               lastTemp = CInt(Math.Round(((startPoint.X - finalPoint.X) * (countScaleVisible * 3) / (finalPoint.Y - startPoint.Y)), 0))
 
                'Moving current scale piece
                While PnlAnimationScale.Location.Y > startPoint.Y
@@ -154,7 +155,7 @@ Partial Public Class FormMain
          If tempPnl.Visible Then
             startPoint = New Point((TlpMain.Location.X + TlpScale.Location.X + FlpScaleList.Location.X + tempPnl.Location.X), (TlpMain.Location.Y + TlpScale.Location.Y + FlpScaleList.Location.Y + tempPnl.Location.Y))
          Else
-            startPoint = PointToScreen(TlpMain.Location)
+            startPoint = TlpMain.Location
             startPoint = New Point(startPoint.X + TlpMain.Width - tempPnl.Width, TlpMain.Top)
          End If
 
@@ -186,7 +187,7 @@ Partial Public Class FormMain
 
          ' Nothing is animated when the same scale is selected again.
          If (Not startPoint.Equals(finalPoint)) And (scale <> currentScale) Then
-            lastTemp = CInt(Math.Round(((startPoint.X - finalPoint.X) / (finalPoint.Y - startPoint.Y)), 0))
+            lastTemp = CInt(Math.Round(((startPoint.X - finalPoint.X) * (countScaleVisible * 3) / (finalPoint.Y - startPoint.Y)), 0))
 
             PnlAnimationScale.Location = startPoint
             currentTemp = PnlAnimationScale.Left
@@ -225,6 +226,7 @@ Partial Public Class FormMain
 
       formoWait.MilliSeconds = milliSeconds
       formoWait.ShowDialog()
+      formoWait.Dispose()
    End Sub
 
    Private Sub SetTransaction(ByVal scale As Integer)
@@ -274,7 +276,9 @@ Partial Public Class FormMain
 
          ElseIf modeFromFreetext >= 0 Then
             ' Columns 10 to 19 of transactionData hold freetext fields 1 to 10.
-            If transactionData(scale, modeFromFreetext + 10).ToUpper() = inputModeValue.ToUpper Then
+            If transactionData(scale, modeFromFreetext + 10) Is Nothing Then
+               newRow.Item("Mode") = NESSUNO
+            ElseIf transactionData(scale, modeFromFreetext + 10).ToUpper() = inputModeValue.ToUpper Then
                newRow.Item("Mode") = INPUT
             ElseIf transactionData(scale, modeFromFreetext + 10).ToUpper() = outputModeValue.ToUpper Then
                newRow.Item("Mode") = OUTPUT
@@ -345,8 +349,8 @@ Partial Public Class FormMain
                newRow.Item(freetextName) = String.Empty
             End If
          Next
-         ' The catch is empty, so a failed save leaves no trace, and the steps after the block run
-         ' either way.
+         ' If the save fails, the new row is dropped and the steps after the block are skipped, so
+         ' the same progressive is read and saved again on a later call.
          Try
             Me.Validate()
             ' EndEdit commits the current row: the new one, last in the list.
@@ -361,9 +365,12 @@ Partial Public Class FormMain
             End If
 
          Catch ex As Exception
+            newRow.Delete()
+            tempBindingSource.Dispose()
+            Exit Sub
          End Try
 
-         ' The progressive is recorded even if the save failed.
+         ' The progressive is recorded only once the save has succeeded.
          scaleProgressive(scale) = newProgressive(scale)
          ' This is a countdown in timer ticks lasting about 700 ms. With a 100 ms interval it is 7
          ' ticks.
