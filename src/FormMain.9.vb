@@ -598,8 +598,9 @@ Partial Public Class FormMain
                     End If
                     ' Removes only the first frame, or nothing while no EOT has arrived, so a
                     ' partial frame waits for more data. A second complete frame already in the
-                    ' buffer is parsed only when the next data arrives.
+                    ' buffer is parsed right away by the call below.
                     rxBuffer(deviceId) = rxBuffer(deviceId).Remove(0, stringSize)
+                    If stringSize > 0 AndAlso rxBuffer(deviceId).Contains(Chr(4)) Then ConnectionDataReceived(devicePort, String.Empty)
                 End If
             End If
         End If
