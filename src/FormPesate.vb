@@ -892,6 +892,7 @@ Public Class FormPesate
             FormDettagli.visualFreetext10 = DettagliFilterOptions.NEGATIVO_FILTER
             FormDettagli.FreetextItem(9) = dialogForm.FreetextItem(9)
         End If
+        dialogForm.Dispose()
 
         ' A new details window opens maximized as an MDI child of FormMain. An open one only
         ' re-applies its columns.
