@@ -1179,6 +1179,10 @@ Namespace My
         Private Shared Sub LocalSettings_SettingsLoaded(sender As Object, e As System.Configuration.SettingsLoadedEventArgs) Handles Me.SettingsLoaded
             Try
                 LoadGlobalSettings()
+            Catch ex As Exception
+                WriteLogSettings(ex)
+            End Try
+            Try
                 CheckNewVersion()
             Catch ex As Exception
                 WriteLogSettings(ex)
