@@ -24,6 +24,7 @@ Public Class NetworkConnection
     Private intPort As Integer
     Private connectionStatus As Integer
     Private sendData As String
+    Private ReadOnly sendLock As New Object
     Private endChar As Char
 
     Public Event DataReceived(ByVal address As String, ByVal data As String)
@@ -44,10 +45,10 @@ Public Class NetworkConnection
             connectionStatus = CONNECTING
             RaiseEvent ConnectionChange(address, connectionStatus)
             Try
-                If Not tcpServer Is Nothing AndAlso tcpServer.Connected Then tcpServer.Close()
+                If Not tcpServer Is Nothing Then tcpServer.Close()
             Catch : End Try
             Try
-                If Not udpServer Is Nothing AndAlso udpServer.Client.Connected Then udpServer.Close()
+                If Not udpServer Is Nothing Then udpServer.Close()
             Catch : End Try
             strAddress = address
             intPort = port
@@ -62,7 +63,7 @@ Public Class NetworkConnection
         sendData = String.Empty
         Try
             ' If no reader thread exists yet, the exception path below still reports DISCONNECTED.
-            If readThread.IsAlive Then
+            If readThread.IsAlive AndAlso Not Thread.CurrentThread Is readThread Then
                 connectionStatus = DISCONNECTED
                 RaiseEvent ConnectionChange(strAddress, connectionStatus)
                 readThread.Abort()
@@ -71,8 +72,8 @@ Public Class NetworkConnection
                 RaiseEvent ConnectionChange(strAddress, connectionStatus)
             End If
 
-            If Not tcpServer Is Nothing AndAlso tcpServer.Connected Then tcpServer.Close()
-            If Not udpServer Is Nothing AndAlso udpServer.Client.Connected Then udpServer.Close()
+            If Not tcpServer Is Nothing Then tcpServer.Close()
+            If Not udpServer Is Nothing Then udpServer.Close()
         Catch ex As Exception
             connectionStatus = DISCONNECTED
             RaiseEvent ConnectionChange(strAddress, connectionStatus)
@@ -223,10 +224,12 @@ Public Class NetworkConnection
 
     Private Sub SendCommand(ByVal str As Object)
         ' The command is only stored; the reader loop sends it. A second Write before the loop
-        ' runs replaces the first.
+        ' runs is appended after the first.
         If connectionStatus > CONNECTING Then
             Thread.Sleep(100)
-            sendData = CStr(str)
+            SyncLock sendLock
+                sendData &= CStr(str)
+            End SyncLock
         Else
             RaiseEvent ErrorMessage(strAddress, MyTranslationManager.tr("Porta chiusa") & ". " & MyTranslationManager.tr("Impossibile trasmettere sulla porta") & "...")
         End If
@@ -243,10 +246,13 @@ Public Class NetworkConnection
             Thread.Sleep(1)
 
             ' Sending and receiving both use the system ANSI code page.
-            Dim data As Byte() = System.Text.Encoding.Default.GetBytes(sendData)
-            If data.Length > 0 Then
+            Dim data As Byte()
+            SyncLock sendLock
+                data = System.Text.Encoding.Default.GetBytes(sendData)
                 ' Cleared before sending, so a failed send is not retried.
-                sendData = String.Empty
+                If data.Length > 0 Then sendData = String.Empty
+            End SyncLock
+            If data.Length > 0 Then
                 Try
                     If connectionMode = TCP Then
                         tcpServer.Client.Send(data)
@@ -273,12 +279,16 @@ Public Class NetworkConnection
                 ElseIf connectionMode = UDP Then
                     Dim rcv(udpServer.Client.Available - 1) As Byte
                     If rcv.Length > 0 Then
-                        udpServer.Client.Receive(rcv)
+                        Dim count As Integer = udpServer.Client.Receive(rcv)
+                        ReDim Preserve rcv(count - 1)
                         timeOnConnection = Now
                         rcvArray = rcv
                     End If
                 End If
-            Catch : End Try
+            Catch ex As Exception
+                RaiseEvent ErrorMessage(strAddress, ex.Message)
+                Exit While
+            End Try
 
             If Not rcvArray Is Nothing Then strData &= System.Text.Encoding.Default.GetString(rcvArray, 0, rcvArray.Length)
 
@@ -305,12 +315,12 @@ Public Class NetworkConnection
                     Try
                         If connectionMode = TCP Then
                             tcpServer.Client.Send((New Byte() {0}))
-                            ' Poll waits 10 microseconds; a readable result ends the loop as a
-                            ' lost connection.
-                            isDisconnect = tcpServer.Client.Poll(10, SelectMode.SelectRead)
+                            ' Poll waits 10 microseconds; a readable result with no data pending
+                            ' ends the loop as a lost connection.
+                            isDisconnect = tcpServer.Client.Poll(10, SelectMode.SelectRead) AndAlso tcpServer.Client.Available = 0
                         Else
                             udpServer.Client.Send((New Byte() {0}))
-                            isDisconnect = udpServer.Client.Poll(10, SelectMode.SelectRead)
+                            isDisconnect = udpServer.Client.Poll(10, SelectMode.SelectRead) AndAlso udpServer.Client.Available = 0
                         End If
                         If isDisconnect Then
                             RaiseEvent ErrorMessage(strAddress, MyTranslationManager.tr("Connessione interrotta") & " !  " & MyTranslationManager.tr("Impossibile trovare l'indirizzo specificato") & "...")
