@@ -613,9 +613,9 @@ Public Class FormRicerca
                     ' Se si sta selezionando il parametro codice (0) o nome (1)
                     If parameter < 2 Then
                         ' Doubling the quote keeps a name like O'Neil inside the string literal of
-                        ' the filter. Only the quote is escaped, so * or % typed by the user act
-                        ' as LIKE wildcards.
-                        parameterText = TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" ").Replace("'", "''")
+                        ' the filter, and wildcard and bracket characters are wrapped in brackets
+                        ' so they match literally.
+                        parameterText = System.Text.RegularExpressions.Regex.Replace(TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" "), "[\[\]\*%]", "[$0]").Replace("'", "''")
 
                         ' Se si sta impostando modo corpo peso
                     ElseIf parameter = 5 Then
@@ -775,7 +775,7 @@ Public Class FormRicerca
                     Dim parameterText As String
 
                     ' Recupera il parametro di ricerca
-                    parameterText = TxbSearchCustomer.Text.TrimStart(" ").TrimEnd(" ").Replace("'", "''")
+                    parameterText = System.Text.RegularExpressions.Regex.Replace(TxbSearchCustomer.Text.TrimStart(" ").TrimEnd(" "), "[\[\]\*%]", "[$0]").Replace("'", "''")
 
                     ' Impostazione filtro righe tabella clienti
                     Select Case parameter
@@ -809,7 +809,7 @@ Public Class FormRicerca
                     currentParameter = 0
 
                     ' Recupera il parametro di ricerca
-                    Dim parameterText As String = TxbSearchCategory.Text.TrimStart(" ").TrimEnd(" ").Replace("'", "''")
+                    Dim parameterText As String = System.Text.RegularExpressions.Regex.Replace(TxbSearchCategory.Text.TrimStart(" ").TrimEnd(" "), "[\[\]\*%]", "[$0]").Replace("'", "''")
 
                     CategoriesBindingSource.Filter = "(Name LIKE '%" & parameterText & "%') AND (ID > 0)"
 
