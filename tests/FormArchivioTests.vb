@@ -253,6 +253,8 @@ Public Class FormArchivioTests
                       Row(d.Products, 2)("Name") = "Pane"
                       Row(d.Products, 2)("Mode") = FormArchivio.MODE_PERUNIT_OR_PCS
                       Row(d.Products, 3)("Ean") = 123456
+                      Row(d.Products, 4)("Name") = "Yogurt 10%"
+                      Row(d.Products, 5)("Name") = "Latte 100"
                   End Sub)
             Dim archive As FormArchivio = OpenArchive(main)
             Assert.Equal(0, Answering(Sub() Click(archive.BtnSearchProduct),
@@ -263,6 +265,9 @@ Public Class FormArchivioTests
                                                                   search.ActiveControl = search.TxbSearchProduct
                                                                   search.TxbSearchProduct.Text = "Pane"
                                                                   Assert.Equal(1, search.DataGridProducts.RowCount)
+                                                                  ' A percent sign is searched as it is written.
+                                                                  search.TxbSearchProduct.Text = "10%"
+                                                                  Assert.Equal({"Yogurt 10%"}, search.DataGridProducts.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("ColumnProductName").Value))
                                                                   Click(search.LinkLabel5)
                                                                   search.ActiveControl = search.TxbSearchProduct
                                                                   search.TxbSearchProduct.Text = "c"
@@ -298,16 +303,28 @@ Public Class FormArchivioTests
             Assert.True(Global.PC_Trace.My.Settings.DescriptionsEnabled)
 
             Dim shown As String = Nothing
+            Dim joined As String = Nothing
+            Dim backspace As New KeyEventArgs(Keys.Back)
             Assert.Equal(0, Answering(Sub()
                                           grid.CurrentCell = grid("ColumnProductDescriptions", 0)
                                           grid.BeginEdit(True)
                                       End Sub,
                                       Showing(Of FormDescrizioni)(Sub(editor)
                                                                       shown = editor.LblProduct.Text
+                                                                      ' Delete before a line break and Backspace after it join the lines and keep every letter.
+                                                                      For Each keyAndCaret In {(New KeyEventArgs(Keys.Delete), 6), (backspace, 7)}
+                                                                          editor.TxbDescriptions.Text = "Golden" & vbLf & "Delicious"
+                                                                          editor.TxbDescriptions.SelectionStart = keyAndCaret.Item2
+                                                                          Raise(editor.TxbDescriptions, "OnKeyDown", keyAndCaret.Item1)
+                                                                          joined &= editor.TxbDescriptions.Text & "|"
+                                                                      Next
                                                                       editor.TxbDescriptions.Text = "Golden" & vbLf & New String("x"c, 70)
                                                                       editor.BtnClose.PerformClick()
                                                                   End Sub)))
             Assert.Equal("Mele", shown)
+            Assert.Equal("GoldenDelicious|GoldenDelicious|", joined)
+            ' The box deletes on Backspace's key press too: the editor keeps it from taking one more letter.
+            Assert.True(backspace.SuppressKeyPress)
             ' Lines longer than 60 characters go on as a new line.
             Dim lines As String = "Golden" & vbLf & New String("x"c, 60) & vbLf & New String("x"c, 10)
             Assert.Equal(lines, grid("ColumnProductDescriptions", 0).Value)

@@ -236,6 +236,15 @@ Public Class FormGiacenzeTests
             Weigh(scales, 1, 1.5D, 0D, 2D, 1, 1, "Mario")
             Dim row = Stored().Single()
             Assert.Equal({UtilityFunctions.OUTPUT, "L7", ""}, {row("Mode"), row("Freetext02"), row("Freetext03")})
+
+            ' Heading 3 is emptied later on: from the next start the scale is no longer asked for free text 3,
+            ' and the weighing is stored without a mode.
+            ds.Freetext.Select("ID = 3")(0)("Head") = ""
+            freetext.Update(ds.Freetext)
+            CloseMain()
+            OpenMain()
+            Weigh(scales, 1, 2.5D, 0D, 2D, 1, 1, "Mario")
+            Assert.Equal({UtilityFunctions.OUTPUT, UtilityFunctions.NESSUNO}, Stored().Select(Function(r) r("Mode")))
         Finally
             CloseAll()
         End Try
