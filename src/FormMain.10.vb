@@ -366,7 +366,7 @@ Partial Public Class FormMain
                         Dim nameC As String = NESSUNO
 
                         ' NEW FRIENDLY (GS1-128)
-                        If (idxA >= 16 And bmgBuffer.Substring(0, 2) = "01" AndAlso EvaluateCheckDigit(bmgBuffer.Substring(2, DESCRIPTION_SENDING))) Then
+                        If (idxA >= 16 And bmgBuffer.Substring(0, 2) = "01" AndAlso EvaluateCheckDigit(bmgBuffer.Substring(2, 14))) Then
 
                             ' Characters 0-1 are "01". A 9 at position 2 means a weighed item
                             ' (PESO), anything else a counted one (CORPO). Characters 3-11 are the
@@ -595,7 +595,7 @@ Partial Public Class FormMain
                             End If
                             validated = True
 
-                        ElseIf idxA = PRODUCT_GOT AndAlso (bmgBuffer.Substring(0, 2) = "OL" And IsNumeric(bmgBuffer.Substring(CUSTOMER_SENT, 6))) Then
+                        ElseIf idxA = 23 AndAlso (bmgBuffer.Substring(0, 2) = "OL" And IsNumeric(bmgBuffer.Substring(17, 6))) Then
 
                             ' "OL" barcodes need a customer already selected. Without one, a
                             ' warning is shown and scA stays 1, so the scanner signals rejection.
@@ -621,14 +621,14 @@ Partial Public Class FormMain
 
                                 ' Everything before the weight digits, including "OL", is stored
                                 ' as the batch text.
-                                freeT = bmgBuffer.Substring(0, CUSTOMER_SENT)
+                                freeT = bmgBuffer.Substring(0, 17)
 
                                 ' CUSTOMER FROM the LAST CUSTOMER SETTED STATICALLY
                                 codeC = LastBarcode(scanner - 9).CodeCustomer
                                 nameC = LastBarcode(scanner - 9).NameCustomer
 
                                 ' NET
-                                scaleN = CDec(bmgBuffer.Substring(CUSTOMER_SENT, 6)) / 1000
+                                scaleN = CDec(bmgBuffer.Substring(17, 6)) / 1000
                                 ' The six weight digits are read as grams. A zero weight records
                                 ' the item as counted.
                                 If scaleN = 0 Then

@@ -107,8 +107,8 @@ Partial Public Class FormMain
 
         If index >= 0 And index <= 12 Then
 
-            ' Statuses above 5 mark an exchange in progress, such as 6, 7, 9, 10, 11 or
-            ' BARCODE_SENDING, so a connection event does not overwrite them.
+            ' Statuses above 5 mark an exchange in progress, such as 6, 7, 9, 10, 11 or 33, so a
+            ' connection event does not overwrite them.
             If deviceStatus(index) <= 5 Then
                 deviceStatus(index) = connection
             End If
@@ -141,7 +141,7 @@ Partial Public Class FormMain
         ' The XOR of all character codes becomes two ASCII hex digits, high nibble first. Adding
         ' 48 maps 0-9 to '0'-'9', and the extra 7 maps 10-15 to 'A'-'F'. An empty string gives a
         ' sum of 0.
-        Dim bytLeft As Integer = CInt(sum And DESCRIPTION_SENT) + 48
+        Dim bytLeft As Integer = CInt(sum And &HF) + 48
         If bytLeft > 57 Then
             bytLeft += 7
         End If

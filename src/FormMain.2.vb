@@ -122,10 +122,9 @@ Partial Public Class FormMain
 #End Region
 
     ''' <summary>
-    ''' The second upper bound is FREETXT_SENDING - 1 = 19, so each of the nine scale rows has
-    ''' columns 0 to 19.
+    ''' Each of the nine scale rows has columns 0 to 19.
     ''' </summary>
-    Private transactionData(8, FREETXT_SENDING - 1) As String
+    Private transactionData(8, 19) As String
     ''' <summary>
     ''' This array has 13 entries, one per port index, unlike the nine-entry scale arrays. A value
     ''' of -1 is the unset default.
@@ -147,59 +146,59 @@ Partial Public Class FormMain
     ''' Used to synchronize identifer - description for scales and printers
     ''' </summary>
     ''' <remarks>Add in the checkForAIs</remarks>
-    Private AIList(,) As Object = {{"10", PRODUCT_GETTING}, _
+    Private AIList(,) As Object = {{"10", 22}, _
     {"11", 8}, _
     {"12", 8}, _
     {"13", 8}, _
     {"15", 8}, _
     {"17", 8}, _
     {"20", 4}, _
-    {"21", PRODUCT_GETTING}, _
-    {"22", FREETXT_GOT}, _
-    {"240", BARCODE_SENDING}, _
-    {"241", BARCODE_SENDING}, _
+    {"21", 22}, _
+    {"22", 31}, _
+    {"240", 33}, _
+    {"241", 33}, _
     {"242", 9}, _
-    {"250", BARCODE_SENDING}, _
-    {"251", BARCODE_SENDING}, _
-    {"253", BARCODE_SENDING}, _
-    {"254", PRODUCT_GOT}, _
+    {"250", 33}, _
+    {"251", 33}, _
+    {"253", 33}, _
+    {"254", 23}, _
     {"30", 10}, _
-    {"393", PRODUCT_GETTING}, _
-    {"392", CATEGORY_SENT}, _
-    {"391", PRODUCT_GETTING}, _
-    {"390", CATEGORY_SENT}, _
+    {"393", 22}, _
+    {"392", 19}, _
+    {"391", 22}, _
+    {"390", 19}, _
     {"37", 10}, _
     {"3", 10}, _
-    {"400", BARCODE_SENDING}, _
-    {"401", BARCODE_SENDING}, _
-    {"402", FREETXT_SENDING}, _
-    {"403", BARCODE_SENDING}, _
+    {"400", 33}, _
+    {"401", 33}, _
+    {"402", 20}, _
+    {"403", 33}, _
     {"41", 16}, _
-    {"420", PRODUCT_GOT}, _
-    {"421", DESCRIPTION_SENT}, _
+    {"420", 23}, _
+    {"421", 15}, _
     {"422", 6}, _
-    {"423", CATEGORY_SENDING}, _
+    {"423", 18}, _
     {"424", 6}, _
     {"425", 6}, _
     {"426", 6}, _
-    {"7001", CUSTOMER_SENT}, _
-    {"7002", BARCODE_SENT}, _
-    {"7003", DESCRIPTION_SENDING}, _
-    {"703", BARCODE_SENT}, _
-    {"8001", CATEGORY_SENDING}, _
-    {"8002", DESCRIPTION_GETTING}, _
-    {"8003", BARCODE_SENT}, _
-    {"8004", BARCODE_SENT}, _
+    {"7001", 17}, _
+    {"7002", 34}, _
+    {"7003", 14}, _
+    {"703", 34}, _
+    {"8001", 18}, _
+    {"8002", 24}, _
+    {"8003", 34}, _
+    {"8004", 34}, _
     {"8005", 10}, _
-    {"8006", PRODUCT_GETTING}, _
-    {"8007", BARCODE_SENT}, _
+    {"8006", 22}, _
+    {"8007", 34}, _
     {"8008", 16}, _
-    {"8018", PRODUCT_GETTING}, _
-    {"8020", CATEGORY_GOT}, _
+    {"8018", 22}, _
+    {"8020", 29}, _
     {"8100", 10}, _
-    {"8101", DESCRIPTION_SENDING}, _
+    {"8101", 14}, _
     {"8102", 6}, _
-    {"9", BARCODE_GOT}}
+    {"9", 32}}
 
     ''' <summary>
     ''' The field initializers above, including the port arrays, have already run when

@@ -233,10 +233,10 @@ Partial Public Class FormMain
 
       Dim searchDateTime As DateTime
 
-      ' The search window is FREETXT_GETTING days when scannerProgressiveRange is 0, and one year
+      ' The search window is 30 days when scannerProgressiveRange is 0, and one year
       ' otherwise.
       If scannerProgressiveRange = 0 Then
-         searchDateTime = Now.Subtract(New TimeSpan(FREETXT_GETTING, 0, 0, 0))
+         searchDateTime = Now.Subtract(New TimeSpan(30, 0, 0, 0))
       Else
          searchDateTime = Now.Subtract(New TimeSpan(365, 0, 0, 0))
       End If

@@ -443,7 +443,7 @@ Partial Class FormMain
         Me.UndoToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
         Me.UndoToolStripMenuItem.Name = "UndoToolStripMenuItem"
         Me.UndoToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Z), System.Windows.Forms.Keys)
-        Me.UndoToolStripMenuItem.Size = New System.Drawing.Size(210, FREETXT_GETTING)
+        Me.UndoToolStripMenuItem.Size = New System.Drawing.Size(210, 30)
         Me.UndoToolStripMenuItem.Text = "&Annulla"
         '
         'RedoToolStripMenuItem
@@ -452,7 +452,7 @@ Partial Class FormMain
         Me.RedoToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
         Me.RedoToolStripMenuItem.Name = "RedoToolStripMenuItem"
         Me.RedoToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y), System.Windows.Forms.Keys)
-        Me.RedoToolStripMenuItem.Size = New System.Drawing.Size(210, FREETXT_GETTING)
+        Me.RedoToolStripMenuItem.Size = New System.Drawing.Size(210, 30)
         Me.RedoToolStripMenuItem.Text = "&Ripristina"
         '
         'ToolStripSeparator6
@@ -466,7 +466,7 @@ Partial Class FormMain
         Me.CutToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
         Me.CutToolStripMenuItem.Name = "CutToolStripMenuItem"
         Me.CutToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
-        Me.CutToolStripMenuItem.Size = New System.Drawing.Size(210, FREETXT_GETTING)
+        Me.CutToolStripMenuItem.Size = New System.Drawing.Size(210, 30)
         Me.CutToolStripMenuItem.Text = "&Taglia"
         '
         'CopyToolStripMenuItem
@@ -475,7 +475,7 @@ Partial Class FormMain
         Me.CopyToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
         Me.CopyToolStripMenuItem.Name = "CopyToolStripMenuItem"
         Me.CopyToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.CopyToolStripMenuItem.Size = New System.Drawing.Size(210, FREETXT_GETTING)
+        Me.CopyToolStripMenuItem.Size = New System.Drawing.Size(210, 30)
         Me.CopyToolStripMenuItem.Text = "&Copia"
         '
         'PasteToolStripMenuItem
@@ -484,7 +484,7 @@ Partial Class FormMain
         Me.PasteToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
         Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
         Me.PasteToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(210, FREETXT_GETTING)
+        Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(210, 30)
         Me.PasteToolStripMenuItem.Text = "&Incolla"
         '
         'ToolStripSeparator7
@@ -496,7 +496,7 @@ Partial Class FormMain
         '
         Me.SelectAllToolStripMenuItem.Name = "SelectAllToolStripMenuItem"
         Me.SelectAllToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
-        Me.SelectAllToolStripMenuItem.Size = New System.Drawing.Size(210, FREETXT_GETTING)
+        Me.SelectAllToolStripMenuItem.Size = New System.Drawing.Size(210, 30)
         Me.SelectAllToolStripMenuItem.Text = "Seleziona &tutto"
         '
         'ViewMenu
@@ -513,7 +513,7 @@ Partial Class FormMain
         Me.ToolBarToolStripMenuItem.CheckOnClick = True
         Me.ToolBarToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
         Me.ToolBarToolStripMenuItem.Name = "ToolBarToolStripMenuItem"
-        Me.ToolBarToolStripMenuItem.Size = New System.Drawing.Size(195, FREETXT_GETTING)
+        Me.ToolBarToolStripMenuItem.Size = New System.Drawing.Size(195, 30)
         Me.ToolBarToolStripMenuItem.Text = "&Barra degli strumenti"
         Me.ToolBarToolStripMenuItem.Visible = False
         '
@@ -523,7 +523,7 @@ Partial Class FormMain
         Me.StatusBarToolStripMenuItem.CheckOnClick = True
         Me.StatusBarToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
         Me.StatusBarToolStripMenuItem.Name = "StatusBarToolStripMenuItem"
-        Me.StatusBarToolStripMenuItem.Size = New System.Drawing.Size(195, FREETXT_GETTING)
+        Me.StatusBarToolStripMenuItem.Size = New System.Drawing.Size(195, 30)
         Me.StatusBarToolStripMenuItem.Text = "Barra di &stato"
         Me.StatusBarToolStripMenuItem.Visible = False
         '
@@ -531,28 +531,28 @@ Partial Class FormMain
         '
         Me.ArchivioBilanciaToolStripMenuItem.Image = CType(resources.GetObject("ArchivioBilanciaToolStripMenuItem.Image"), System.Drawing.Image)
         Me.ArchivioBilanciaToolStripMenuItem.Name = "ArchivioBilanciaToolStripMenuItem"
-        Me.ArchivioBilanciaToolStripMenuItem.Size = New System.Drawing.Size(195, FREETXT_GETTING)
+        Me.ArchivioBilanciaToolStripMenuItem.Size = New System.Drawing.Size(195, 30)
         Me.ArchivioBilanciaToolStripMenuItem.Text = "Archivio Bilancia"
         '
         'ListaPesateToolStripMenuItem
         '
         Me.ListaPesateToolStripMenuItem.Image = CType(resources.GetObject("ListaPesateToolStripMenuItem.Image"), System.Drawing.Image)
         Me.ListaPesateToolStripMenuItem.Name = "ListaPesateToolStripMenuItem"
-        Me.ListaPesateToolStripMenuItem.Size = New System.Drawing.Size(195, FREETXT_GETTING)
+        Me.ListaPesateToolStripMenuItem.Size = New System.Drawing.Size(195, 30)
         Me.ListaPesateToolStripMenuItem.Text = "Lista Pesate"
         '
         'DettagliProduzioneToolStripMenuItem
         '
         Me.DettagliProduzioneToolStripMenuItem.Image = CType(resources.GetObject("DettagliProduzioneToolStripMenuItem.Image"), System.Drawing.Image)
         Me.DettagliProduzioneToolStripMenuItem.Name = "DettagliProduzioneToolStripMenuItem"
-        Me.DettagliProduzioneToolStripMenuItem.Size = New System.Drawing.Size(195, FREETXT_GETTING)
+        Me.DettagliProduzioneToolStripMenuItem.Size = New System.Drawing.Size(195, 30)
         Me.DettagliProduzioneToolStripMenuItem.Text = "Dettagli Produzione"
         '
         'GiacenzaToolStripMenuItem
         '
         Me.GiacenzaToolStripMenuItem.Image = CType(resources.GetObject("GiacenzaToolStripMenuItem.Image"), System.Drawing.Image)
         Me.GiacenzaToolStripMenuItem.Name = "GiacenzaToolStripMenuItem"
-        Me.GiacenzaToolStripMenuItem.Size = New System.Drawing.Size(195, FREETXT_GETTING)
+        Me.GiacenzaToolStripMenuItem.Size = New System.Drawing.Size(195, 30)
         Me.GiacenzaToolStripMenuItem.Text = "Carico/Scarico Merce"
         '
         'ToolsMenu
@@ -567,7 +567,7 @@ Partial Class FormMain
         '
         Me.OptionsToolStripMenuItem.Image = CType(resources.GetObject("OptionsToolStripMenuItem.Image"), System.Drawing.Image)
         Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
-        Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(188, FREETXT_GETTING)
+        Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(188, 30)
         Me.OptionsToolStripMenuItem.Text = "&Opzioni"
         '
         'ToolStripSeparator1
@@ -579,7 +579,7 @@ Partial Class FormMain
         '
         Me.SettingsToolStripMenuItem.Image = CType(resources.GetObject("SettingsToolStripMenuItem.Image"), System.Drawing.Image)
         Me.SettingsToolStripMenuItem.Name = "SettingsToolStripMenuItem"
-        Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(188, FREETXT_GETTING)
+        Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(188, 30)
         Me.SettingsToolStripMenuItem.Text = "Impostazioni"
         '
         'WindowsMenu
@@ -587,13 +587,13 @@ Partial Class FormMain
         Me.WindowsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewWindowToolStripMenuItem, Me.CascadeToolStripMenuItem, Me.TileVerticalToolStripMenuItem, Me.TileHorizontalToolStripMenuItem, Me.CloseAllToolStripMenuItem, Me.ArrangeIconsToolStripMenuItem})
         Me.WindowsMenu.ForeColor = System.Drawing.SystemColors.ControlText
         Me.WindowsMenu.Name = "WindowsMenu"
-        Me.WindowsMenu.Size = New System.Drawing.Size(MAX_DESCRIPTION_ROW_LEN, 22)
+        Me.WindowsMenu.Size = New System.Drawing.Size(60, 22)
         Me.WindowsMenu.Text = "&Finestre"
         '
         'NewWindowToolStripMenuItem
         '
         Me.NewWindowToolStripMenuItem.Name = "NewWindowToolStripMenuItem"
-        Me.NewWindowToolStripMenuItem.Size = New System.Drawing.Size(214, FREETXT_GETTING)
+        Me.NewWindowToolStripMenuItem.Size = New System.Drawing.Size(214, 30)
         Me.NewWindowToolStripMenuItem.Text = "&Nuova finestra"
         Me.NewWindowToolStripMenuItem.Visible = False
         '
@@ -601,33 +601,33 @@ Partial Class FormMain
         '
         Me.CascadeToolStripMenuItem.Image = CType(resources.GetObject("CascadeToolStripMenuItem.Image"), System.Drawing.Image)
         Me.CascadeToolStripMenuItem.Name = "CascadeToolStripMenuItem"
-        Me.CascadeToolStripMenuItem.Size = New System.Drawing.Size(214, FREETXT_GETTING)
+        Me.CascadeToolStripMenuItem.Size = New System.Drawing.Size(214, 30)
         Me.CascadeToolStripMenuItem.Text = "&Sovrapponi"
         '
         'TileVerticalToolStripMenuItem
         '
         Me.TileVerticalToolStripMenuItem.Image = CType(resources.GetObject("TileVerticalToolStripMenuItem.Image"), System.Drawing.Image)
         Me.TileVerticalToolStripMenuItem.Name = "TileVerticalToolStripMenuItem"
-        Me.TileVerticalToolStripMenuItem.Size = New System.Drawing.Size(214, FREETXT_GETTING)
+        Me.TileVerticalToolStripMenuItem.Size = New System.Drawing.Size(214, 30)
         Me.TileVerticalToolStripMenuItem.Text = "Affianca &verticalmente"
         '
         'TileHorizontalToolStripMenuItem
         '
         Me.TileHorizontalToolStripMenuItem.Image = CType(resources.GetObject("TileHorizontalToolStripMenuItem.Image"), System.Drawing.Image)
         Me.TileHorizontalToolStripMenuItem.Name = "TileHorizontalToolStripMenuItem"
-        Me.TileHorizontalToolStripMenuItem.Size = New System.Drawing.Size(214, FREETXT_GETTING)
+        Me.TileHorizontalToolStripMenuItem.Size = New System.Drawing.Size(214, 30)
         Me.TileHorizontalToolStripMenuItem.Text = "Affianca &orizzontalmente"
         '
         'CloseAllToolStripMenuItem
         '
         Me.CloseAllToolStripMenuItem.Name = "CloseAllToolStripMenuItem"
-        Me.CloseAllToolStripMenuItem.Size = New System.Drawing.Size(214, FREETXT_GETTING)
+        Me.CloseAllToolStripMenuItem.Size = New System.Drawing.Size(214, 30)
         Me.CloseAllToolStripMenuItem.Text = "C&hiudi tutte"
         '
         'ArrangeIconsToolStripMenuItem
         '
         Me.ArrangeIconsToolStripMenuItem.Name = "ArrangeIconsToolStripMenuItem"
-        Me.ArrangeIconsToolStripMenuItem.Size = New System.Drawing.Size(214, FREETXT_GETTING)
+        Me.ArrangeIconsToolStripMenuItem.Size = New System.Drawing.Size(214, 30)
         Me.ArrangeIconsToolStripMenuItem.Text = "&Disponi icone"
         '
         'HelpMenu
@@ -762,7 +762,7 @@ Partial Class FormMain
         'StatusStrip
         '
         Me.StatusStrip.BackColor = System.Drawing.Color.DimGray
-        Me.StatusStrip.ImageScalingSize = New System.Drawing.Size(BARCODE_GOT, BARCODE_GOT)
+        Me.StatusStrip.ImageScalingSize = New System.Drawing.Size(32, 32)
         Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LblStatus})
         Me.StatusStrip.Location = New System.Drawing.Point(0, 548)
         Me.StatusStrip.Name = "StatusStrip"
@@ -894,7 +894,7 @@ Partial Class FormMain
         Me.LblNetScale1.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale1.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale1.Name = "LblNetScale1"
-        Me.LblNetScale1.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale1.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale1.TabIndex = 0
         Me.LblNetScale1.Text = "OFF "
         Me.LblNetScale1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -906,7 +906,7 @@ Partial Class FormMain
         Me.LblUmScale1.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale1.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale1.Name = "LblUmScale1"
-        Me.LblUmScale1.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale1.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale1.TabIndex = 15
         Me.LblUmScale1.Text = "kg"
         Me.LblUmScale1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -975,7 +975,7 @@ Partial Class FormMain
         Me.LblNetScale2.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale2.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale2.Name = "LblNetScale2"
-        Me.LblNetScale2.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale2.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale2.TabIndex = 0
         Me.LblNetScale2.Text = "OFF "
         Me.LblNetScale2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -987,7 +987,7 @@ Partial Class FormMain
         Me.LblUmScale2.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale2.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale2.Name = "LblUmScale2"
-        Me.LblUmScale2.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale2.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale2.TabIndex = 15
         Me.LblUmScale2.Text = "kg"
         Me.LblUmScale2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1056,7 +1056,7 @@ Partial Class FormMain
         Me.LblNetScale3.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale3.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale3.Name = "LblNetScale3"
-        Me.LblNetScale3.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale3.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale3.TabIndex = 0
         Me.LblNetScale3.Text = "OFF "
         Me.LblNetScale3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1068,7 +1068,7 @@ Partial Class FormMain
         Me.LblUmScale3.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale3.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale3.Name = "LblUmScale3"
-        Me.LblUmScale3.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale3.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale3.TabIndex = 15
         Me.LblUmScale3.Text = "kg"
         Me.LblUmScale3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1137,7 +1137,7 @@ Partial Class FormMain
         Me.LblNetScale4.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale4.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale4.Name = "LblNetScale4"
-        Me.LblNetScale4.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale4.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale4.TabIndex = 0
         Me.LblNetScale4.Text = "OFF "
         Me.LblNetScale4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1149,7 +1149,7 @@ Partial Class FormMain
         Me.LblUmScale4.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale4.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale4.Name = "LblUmScale4"
-        Me.LblUmScale4.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale4.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale4.TabIndex = 15
         Me.LblUmScale4.Text = "kg"
         Me.LblUmScale4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1218,7 +1218,7 @@ Partial Class FormMain
         Me.LblNetScale5.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale5.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale5.Name = "LblNetScale5"
-        Me.LblNetScale5.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale5.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale5.TabIndex = 0
         Me.LblNetScale5.Text = "OFF "
         Me.LblNetScale5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1230,7 +1230,7 @@ Partial Class FormMain
         Me.LblUmScale5.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale5.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale5.Name = "LblUmScale5"
-        Me.LblUmScale5.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale5.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale5.TabIndex = 15
         Me.LblUmScale5.Text = "kg"
         Me.LblUmScale5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1299,7 +1299,7 @@ Partial Class FormMain
         Me.LblNetScale6.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale6.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale6.Name = "LblNetScale6"
-        Me.LblNetScale6.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale6.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale6.TabIndex = 0
         Me.LblNetScale6.Text = "OFF "
         Me.LblNetScale6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1311,7 +1311,7 @@ Partial Class FormMain
         Me.LblUmScale6.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale6.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale6.Name = "LblUmScale6"
-        Me.LblUmScale6.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale6.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale6.TabIndex = 15
         Me.LblUmScale6.Text = "kg"
         Me.LblUmScale6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1380,7 +1380,7 @@ Partial Class FormMain
         Me.LblNetScale7.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale7.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale7.Name = "LblNetScale7"
-        Me.LblNetScale7.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale7.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale7.TabIndex = 0
         Me.LblNetScale7.Text = "OFF "
         Me.LblNetScale7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1392,7 +1392,7 @@ Partial Class FormMain
         Me.LblUmScale7.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale7.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale7.Name = "LblUmScale7"
-        Me.LblUmScale7.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale7.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale7.TabIndex = 15
         Me.LblUmScale7.Text = "kg"
         Me.LblUmScale7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1461,7 +1461,7 @@ Partial Class FormMain
         Me.LblNetScale8.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale8.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale8.Name = "LblNetScale8"
-        Me.LblNetScale8.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale8.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale8.TabIndex = 0
         Me.LblNetScale8.Text = "OFF "
         Me.LblNetScale8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1473,7 +1473,7 @@ Partial Class FormMain
         Me.LblUmScale8.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale8.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale8.Name = "LblUmScale8"
-        Me.LblUmScale8.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale8.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale8.TabIndex = 15
         Me.LblUmScale8.Text = "kg"
         Me.LblUmScale8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1542,7 +1542,7 @@ Partial Class FormMain
         Me.LblNetScale9.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblNetScale9.Location = New System.Drawing.Point(2, 24)
         Me.LblNetScale9.Name = "LblNetScale9"
-        Me.LblNetScale9.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblNetScale9.Size = New System.Drawing.Size(100, 30)
         Me.LblNetScale9.TabIndex = 0
         Me.LblNetScale9.Text = "OFF "
         Me.LblNetScale9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1554,7 +1554,7 @@ Partial Class FormMain
         Me.LblUmScale9.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblUmScale9.Location = New System.Drawing.Point(95, 25)
         Me.LblUmScale9.Name = "LblUmScale9"
-        Me.LblUmScale9.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblUmScale9.Size = New System.Drawing.Size(35, 30)
         Me.LblUmScale9.TabIndex = 15
         Me.LblUmScale9.Text = "kg"
         Me.LblUmScale9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1571,7 +1571,7 @@ Partial Class FormMain
         Me.TlpCurrentScale.Name = "TlpCurrentScale"
         Me.TlpCurrentScale.RowCount = 1
         Me.TlpCurrentScale.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TlpCurrentScale.Size = New System.Drawing.Size(453, CATEGORY_GOT)
+        Me.TlpCurrentScale.Size = New System.Drawing.Size(453, 29)
         Me.TlpCurrentScale.TabIndex = 1
         '
         'PnlCurrentScale
@@ -1642,7 +1642,7 @@ Partial Class FormMain
         Me.TlpAmountScale.Name = "TlpAmountScale"
         Me.TlpAmountScale.RowCount = 1
         Me.TlpAmountScale.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TlpAmountScale.Size = New System.Drawing.Size(180, FREETXT_GETTING)
+        Me.TlpAmountScale.Size = New System.Drawing.Size(180, 30)
         Me.TlpAmountScale.TabIndex = 23
         '
         'LblAmountScale
@@ -1686,7 +1686,7 @@ Partial Class FormMain
         Me.TlpTareScale.Name = "TlpTareScale"
         Me.TlpTareScale.RowCount = 1
         Me.TlpTareScale.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TlpTareScale.Size = New System.Drawing.Size(131, FREETXT_GETTING)
+        Me.TlpTareScale.Size = New System.Drawing.Size(131, 30)
         Me.TlpTareScale.TabIndex = 14
         '
         'LblTareScale
@@ -1698,7 +1698,7 @@ Partial Class FormMain
         Me.LblTareScale.Location = New System.Drawing.Point(0, 0)
         Me.LblTareScale.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTareScale.Name = "LblTareScale"
-        Me.LblTareScale.Size = New System.Drawing.Size(97, FREETXT_GETTING)
+        Me.LblTareScale.Size = New System.Drawing.Size(97, 30)
         Me.LblTareScale.TabIndex = 14
         Me.LblTareScale.Text = "- - - -"
         Me.LblTareScale.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1712,7 +1712,7 @@ Partial Class FormMain
         Me.LblUmTareScale.Location = New System.Drawing.Point(97, 0)
         Me.LblUmTareScale.Margin = New System.Windows.Forms.Padding(0)
         Me.LblUmTareScale.Name = "LblUmTareScale"
-        Me.LblUmTareScale.Size = New System.Drawing.Size(BARCODE_SENT, FREETXT_GETTING)
+        Me.LblUmTareScale.Size = New System.Drawing.Size(34, 30)
         Me.LblUmTareScale.TabIndex = 16
         Me.LblUmTareScale.Text = "kg"
         Me.LblUmTareScale.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1745,7 +1745,7 @@ Partial Class FormMain
         Me.TlpPriceScale.Name = "TlpPriceScale"
         Me.TlpPriceScale.RowCount = 1
         Me.TlpPriceScale.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TlpPriceScale.Size = New System.Drawing.Size(136, FREETXT_GETTING)
+        Me.TlpPriceScale.Size = New System.Drawing.Size(136, 30)
         Me.TlpPriceScale.TabIndex = 21
         '
         'LblPriceScale
@@ -1821,7 +1821,7 @@ Partial Class FormMain
         Me.LblDescrCustomerScale.AutoSize = True
         Me.LblDescrCustomerScale.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDescrCustomerScale.ForeColor = System.Drawing.Color.CornflowerBlue
-        Me.LblDescrCustomerScale.Location = New System.Drawing.Point(BARCODE_SENDING, 92)
+        Me.LblDescrCustomerScale.Location = New System.Drawing.Point(33, 92)
         Me.LblDescrCustomerScale.Margin = New System.Windows.Forms.Padding(0)
         Me.LblDescrCustomerScale.Name = "LblDescrCustomerScale"
         Me.LblDescrCustomerScale.Size = New System.Drawing.Size(69, 22)
@@ -1897,7 +1897,7 @@ Partial Class FormMain
         Me.LblUmScale.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.LblUmScale.Font = New System.Drawing.Font("Arial", 27.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblUmScale.ForeColor = System.Drawing.Color.CornflowerBlue
-        Me.LblUmScale.Location = New System.Drawing.Point(373, BARCODE_SENDING)
+        Me.LblUmScale.Location = New System.Drawing.Point(373, 33)
         Me.LblUmScale.Name = "LblUmScale"
         Me.LblUmScale.Size = New System.Drawing.Size(59, 50)
         Me.LblUmScale.TabIndex = 15
@@ -1911,7 +1911,7 @@ Partial Class FormMain
         Me.LblDescrTareScale.AutoEllipsis = True
         Me.LblDescrTareScale.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDescrTareScale.ForeColor = System.Drawing.Color.CornflowerBlue
-        Me.LblDescrTareScale.Location = New System.Drawing.Point(5, CATEGORY_GOT)
+        Me.LblDescrTareScale.Location = New System.Drawing.Point(5, 29)
         Me.LblDescrTareScale.Name = "LblDescrTareScale"
         Me.LblDescrTareScale.Size = New System.Drawing.Size(125, 22)
         Me.LblDescrTareScale.TabIndex = 16
@@ -3088,7 +3088,7 @@ Partial Class FormMain
         Me.LblAnimationScaleNet.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblAnimationScaleNet.Location = New System.Drawing.Point(2, 24)
         Me.LblAnimationScaleNet.Name = "LblAnimationScaleNet"
-        Me.LblAnimationScaleNet.Size = New System.Drawing.Size(100, FREETXT_GETTING)
+        Me.LblAnimationScaleNet.Size = New System.Drawing.Size(100, 30)
         Me.LblAnimationScaleNet.TabIndex = 0
         Me.LblAnimationScaleNet.Text = "500.000"
         Me.LblAnimationScaleNet.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -3101,7 +3101,7 @@ Partial Class FormMain
         Me.LblAnimationScaleUm.ForeColor = System.Drawing.Color.CornflowerBlue
         Me.LblAnimationScaleUm.Location = New System.Drawing.Point(95, 25)
         Me.LblAnimationScaleUm.Name = "LblAnimationScaleUm"
-        Me.LblAnimationScaleUm.Size = New System.Drawing.Size(35, FREETXT_GETTING)
+        Me.LblAnimationScaleUm.Size = New System.Drawing.Size(35, 30)
         Me.LblAnimationScaleUm.TabIndex = 15
         Me.LblAnimationScaleUm.Text = "kg"
         Me.LblAnimationScaleUm.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
