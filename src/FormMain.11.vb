@@ -109,7 +109,7 @@ Partial Public Class FormMain
 
             ' Statuses above 5 mark an exchange in progress, such as 6, 7, 9, 10, 11 or 33, so a
             ' connection event does not overwrite them.
-            If deviceStatus(index) <= 5 Then
+            If deviceStatus(index) <= WEIGHT_GOT Then
                 deviceStatus(index) = connection
             End If
 
@@ -207,13 +207,13 @@ Partial Public Class FormMain
     Private Sub GetTransaction(ByVal scale As Integer)
 
         ' If Send throws, the status stays at 6 instead of reaching 7.
-        deviceStatus(scale) = 6
+        deviceStatus(scale) = TRANSACTION_SENDING
         If MemoryExpansion Then
             Send(scale, "m", False)
         Else
             Send(scale, "M", False)
         End If
-        deviceStatus(scale) = 7
+        deviceStatus(scale) = TRANSACTION_GETTING
 
     End Sub
 
@@ -228,15 +228,15 @@ Partial Public Class FormMain
         ' If no freetext Head is filled, the RTALL request is skipped and the weight is read
         ' straight away.
         If lastVisibleFreetext >= 0 Then
-            deviceStatus(scale) = 9
+            deviceStatus(scale) = DATA_TRANSACTION_SENDING
             Dim s As String = "RTALL"
             Send(scale, s, True)
             ' Timeouts count timer ticks. 2000 ms at a 100 ms interval gives 20 ticks.
             readTimeout(scale) = CType(2000 / TimerApplication.Interval, Integer)
-            deviceStatus(scale) = 10
+            deviceStatus(scale) = DATA_TRANSACTION_GETTING
         Else
 
-            deviceStatus(scale) = 11
+            deviceStatus(scale) = DATA_TRANSACTION_GOT
             SetTransaction(scale)
             GetWeight(scale)
         End If
@@ -354,7 +354,7 @@ Partial Public Class FormMain
         End If
 
         If Not continuesToReadHead Then 'set weight data
-            deviceStatus(scale) = 5
+            deviceStatus(scale) = WEIGHT_GOT
             GetWeight(scale)
         End If
 
@@ -384,7 +384,7 @@ Partial Public Class FormMain
             ' Remembers which freetext was sent last.
             idForTimeOut(scale) = id
         Else
-            deviceStatus(scale) = 5
+            deviceStatus(scale) = WEIGHT_GOT
             GetWeight(scale)
         End If
 
@@ -694,7 +694,7 @@ Partial Public Class FormMain
                 LblNameScale.Text = MyTranslationManager.tr("Bilancia") & " " & (currentScale + 1)
             End If
 
-            If deviceStatus(currentScale) > 2 Then
+            If deviceStatus(currentScale) > CONNECTED Then
                 LblNetScale.Text = scaleNet(currentScale).ToString("N" & scaleDecimals(currentScale), info)
                 LblTareScale.Text = scaleTare(currentScale).ToString("N" & scaleDecimals(currentScale), info)
                 If ScaleProgram = 1 Then

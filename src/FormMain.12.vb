@@ -467,7 +467,7 @@ Partial Public Class FormMain
          End If
          cmd = cmd & row("CategoryId").ToString.PadLeft(3, "0"c) & vbTab
          cmd = cmd & row("CustomerId").ToString.PadLeft(3, "0"c) & vbTab
-         deviceStatus(scale) = 12
+         deviceStatus(scale) = PRODUCT_SENDING
          Send(scale, cmd, True)
          ' The displayed ID is always padded to 3 digits, whatever MemoryExpansion says.
          FormTrasmissione.TextRecord(scale) = MyTranslationManager.tr("Prodotto") & "  " & row("ID").ToString.PadLeft(3, "0"c) & "  " & row("Name").ToString & "  (" & MyTranslationManager.tr("dati") & ")   " & MyTranslationManager.tr("trasmissione")
@@ -488,7 +488,7 @@ Partial Public Class FormMain
          ' No selected row is left, so MaxRecords + 1 puts this scale's counter past the end and
          ' the scale goes back to weight reading.
          FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-         deviceStatus(scale) = 5
+         deviceStatus(scale) = WEIGHT_GOT
          GetWeight(scale)
       End If
 
@@ -575,7 +575,7 @@ Partial Public Class FormMain
          cmd = cmd & row("Address").ToString & vbTab
          cmd = cmd & row("City").ToString & vbTab
          cmd = cmd & row("Iva").ToString & vbTab
-         deviceStatus(scale) = 16
+         deviceStatus(scale) = CUSTOMER_SENDING
          Send(scale, cmd, True)
          FormTrasmissione.TextRecord(scale) = MyTranslationManager.tr("Cliente") & "  " & row("ID").ToString.PadLeft(3, "0"c) & "  " & row("Name").ToString & "  (" & MyTranslationManager.tr("dati") & ")   " & MyTranslationManager.tr("trasmissione")
          FormTrasmissione.SubRecordCounter(scale) = 0
@@ -590,7 +590,7 @@ Partial Public Class FormMain
          idForTimeOut(scale) = idRecord
       Else
          FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-         deviceStatus(scale) = 5
+         deviceStatus(scale) = WEIGHT_GOT
          GetWeight(scale)
       End If
 
@@ -649,7 +649,7 @@ Partial Public Class FormMain
          idForTimeOut(scale) = idRecord
       Else
          FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-         deviceStatus(scale) = 5
+         deviceStatus(scale) = WEIGHT_GOT
          GetWeight(scale)
       End If
 

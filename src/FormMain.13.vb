@@ -74,7 +74,7 @@ Partial Public Class FormMain
             ' Setting the counter past MaxRecords marks this scale's list as finished on the
             ' transfer form, before the scale is set to status 5 and asked for weight.
             FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-            deviceStatus(scale) = 5
+            deviceStatus(scale) = WEIGHT_GOT
 
             GetWeight(scale)
         End If
@@ -87,7 +87,7 @@ Partial Public Class FormMain
     Public Sub GetProductList()
         ' A fetch needs the master scale switched on and with a status above 2. Fetching only ever
         ' talks to the master.
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > 2 Then
+        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetProduct(scaleMaster, 1)
             Dim s As Integer = 1
             If FormArchivio.Descriptions Then s = maxDescriptionRows
@@ -142,7 +142,7 @@ Partial Public Class FormMain
             idForTimeOut(scale) = idRecord
         Else 'no other records to be selected
             FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-            deviceStatus(scale) = 5
+            deviceStatus(scale) = WEIGHT_GOT
 
             GetWeight(scale)
         End If
@@ -170,7 +170,7 @@ Partial Public Class FormMain
 #Region " CUSTOMER COMMANDS "
 
     Public Sub GetCustomerList()
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > 2 Then
+        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetCustomer(scaleMaster, 1)
             OpenDataTransfer(UtilityFunctions.INPUT, FormArchivio.DataGridCustomers.SelectedRows.Count)
         Else
@@ -208,7 +208,7 @@ Partial Public Class FormMain
             idForTimeOut(scale) = idRecord
         Else 'no other records to be selected
             FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-            deviceStatus(scale) = 5
+            deviceStatus(scale) = WEIGHT_GOT
 
             GetWeight(scale)
         End If
@@ -219,7 +219,7 @@ Partial Public Class FormMain
 #Region " CATEGORY COMMANDS "
 
     Public Sub GetCategoryList()
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > 2 Then
+        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetCategory(scaleMaster, 1)
             OpenDataTransfer(UtilityFunctions.INPUT, FormArchivio.DataGridCategories.SelectedRows.Count)
         Else
@@ -247,14 +247,13 @@ Partial Public Class FormMain
                 st += idRecord.ToString.PadLeft(3, "0"c)
             End If
 
-            ' 28 is the category fetch state, alongside the named states 20 to 30.
-            deviceStatus(scale) = 28
+            deviceStatus(scale) = CATEGORY_GETTING
             Send(scale, st, True)
 
             idForTimeOut(scale) = idRecord
         Else 'no other records to be selected
             FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-            deviceStatus(scale) = 5
+            deviceStatus(scale) = WEIGHT_GOT
 
             GetWeight(scale)
         End If
@@ -265,7 +264,7 @@ Partial Public Class FormMain
 #Region " FREETEXT COMMANDS "
 
     Public Sub GetFreetextList()
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > 2 Then
+        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetFreetext(scaleMaster, 1)
             OpenDataTransfer(UtilityFunctions.INPUT, FormArchivio.DataGridFreetext.SelectedRows.Count)
         Else
@@ -299,7 +298,7 @@ Partial Public Class FormMain
             idForTimeOut(scale) = idRecord
         Else 'no other records to be selected
             FormTrasmissione.RecordCounter(scale) = FormTrasmissione.MaxRecords + 1
-            deviceStatus(scale) = 5
+            deviceStatus(scale) = WEIGHT_GOT
 
             GetWeight(scale)
         End If
@@ -397,8 +396,8 @@ Partial Public Class FormMain
                 If deviceParameters(4)(scale) = DEVICE_ON Then
                     ' A status above 5 means the scale is still in a transfer state, so it is set
                     ' to 4 and asked for weight. Scales that are switched off are left alone.
-                    If deviceStatus(scale) > 5 Then
-                        deviceStatus(scale) = 4
+                    If deviceStatus(scale) > WEIGHT_GOT Then
+                        deviceStatus(scale) = WEIGHT_GETTING
 
                         GetWeight(scale)
                     End If
@@ -613,7 +612,7 @@ Partial Public Class FormMain
                 If device >= 9 Then deviceStatuses.Add(dr.Item("Status").ToString)
 
                 ' Every device, the scales and the four extra ones alike, restarts at status 0.
-                deviceStatus(device) = 0
+                deviceStatus(device) = DISCONNECTED
 
                 If device <= 8 Then
                     scaleProgressive(device) = -1

@@ -25,18 +25,18 @@ Partial Public Class FormMain
             ' If the scale is enabled
             If deviceParameters(4)(scale) = DEVICE_ON Then
                 ' If the scale is not in transaction, verifies status
-                If deviceStatus(scale) <= 4 Then
+                If deviceStatus(scale) <= WEIGHT_GETTING Then
                     ' If is time for first weight acquisition
                     If readTimeout(scale) <= 0 Then
                         ' Any value from 0 to 4 falls back to 0 here. Status 5 drops to 4 below,
                         ' so two unanswered polls in a row bring a scale back to 0.
-                        deviceStatus(scale) = 0
+                        deviceStatus(scale) = DISCONNECTED
                         Me.GetWeight(scale)
                     End If
-                ElseIf deviceStatus(scale) <= 5 Then
+                ElseIf deviceStatus(scale) <= WEIGHT_GOT Then
                     ' If is time to ask whether self-inizialization is completed
                     If readTimeout(scale) <= 0 Then
-                        deviceStatus(scale) = 4
+                        deviceStatus(scale) = WEIGHT_GETTING
                         Me.GetWeight(scale)
                     End If
                 Else
@@ -44,26 +44,26 @@ Partial Public Class FormMain
                     If readTimeout(scale) <= 0 Then
                         ' On timeout the transfer branches below pass idForTimeOut, so the same
                         ' record is sent or requested again rather than the next one.
-                        If deviceStatus(scale) <= 7 Then
+                        If deviceStatus(scale) <= TRANSACTION_GETTING Then
                             ' If must acquire a new weight
                             Me.GetWeight(scale)
-                        ElseIf deviceStatus(scale) <= 8 Then
+                        ElseIf deviceStatus(scale) <= TRANSACTION_GOT Then
                             ' If must send header
                             Me.GetWeight(scale)
-                        ElseIf deviceStatus(scale) <= 10 Then
+                        ElseIf deviceStatus(scale) <= DATA_TRANSACTION_GETTING Then
                             ' If must receive confirmation header sent
                             Me.GetWeight(scale)
-                        ElseIf deviceStatus(scale) <= 11 Then
+                        ElseIf deviceStatus(scale) <= DATA_TRANSACTION_GOT Then
                             ' If must send detail
                             Me.GetWeight(scale)
                         ElseIf deviceStatus(scale) = BARCODE_GOT Then
                             ' If a code read by the code reader has been received
                             Me.GetWeight(scale)
-                        ElseIf If(deviceStatus(scale) = 12 Or deviceStatus(scale) = DESCRIPTION_SENDING _
-                                        Or deviceStatus(scale) = 13 Or deviceStatus(scale) = DESCRIPTION_SENT, True, False) Then
+                        ElseIf If(deviceStatus(scale) = PRODUCT_SENDING Or deviceStatus(scale) = DESCRIPTION_SENDING _
+                                        Or deviceStatus(scale) = PRODUCT_SENT Or deviceStatus(scale) = DESCRIPTION_SENT, True, False) Then
                             ' If must send product or product description
                             Me.WriteProduct(scale, idForTimeOut(scale))
-                        ElseIf If(deviceStatus(scale) = 16 Or deviceStatus(scale) = CUSTOMER_SENT, True, False) Then
+                        ElseIf If(deviceStatus(scale) = CUSTOMER_SENDING Or deviceStatus(scale) = CUSTOMER_SENT, True, False) Then
                             ' If must send customer
                             Me.WriteCustomer(scale, idForTimeOut(scale))
                         ElseIf If(deviceStatus(scale) = CATEGORY_SENDING Or deviceStatus(scale) = CATEGORY_SENT, True, False) Then
@@ -82,7 +82,7 @@ Partial Public Class FormMain
                         ElseIf If(deviceStatus(scale) = CUSTOMER_GETTING Or deviceStatus(scale) = CUSTOMER_GOT, True, False) Then
                             ' If must get the customer
                             Me.GetCustomer(scale, idForTimeOut(scale))
-                        ElseIf If(deviceStatus(scale) = 28 Or deviceStatus(scale) = CATEGORY_GOT, True, False) Then
+                        ElseIf If(deviceStatus(scale) = CATEGORY_GETTING Or deviceStatus(scale) = CATEGORY_GOT, True, False) Then
                             ' If must get the category
                             Me.GetCategory(scale, idForTimeOut(scale))
                         ElseIf If(deviceStatus(scale) = FREETXT_GETTING Or deviceStatus(scale) = FREETXT_GOT, True, False) Then
@@ -112,7 +112,7 @@ Partial Public Class FormMain
         ' If the device is disabled, closes communication port and skips the diagnosis
         If deviceParameters(4)(scanner) = DEVICE_ON Then
             ' If device is in a connection phase
-            If deviceStatus(scanner) < 1 Then
+            If deviceStatus(scanner) < CONNECTING Then
                 ' connectionMode 1 is serial and 2 is network; with any other value nothing is
                 ' connected.
                 If connectionMode = 2 Then
@@ -152,7 +152,7 @@ Partial Public Class FormMain
                 If serialPort(scanner).Status > 0 Then serialPort(scanner).Disconnect()
             End If
             ' With status 0, a scanner that is enabled again starts from the connection phase.
-            deviceStatus(scanner) = 0
+            deviceStatus(scanner) = DISCONNECTED
         End If
     End Sub
 
@@ -340,7 +340,7 @@ Partial Public Class FormMain
                                 Dim idTransfered As Integer = CInt(readDataString.Substring(3, 3 + memoryExpansionValue))
                                 If readDataString.Chars(2) = "A" Then
                                     ' Product send ACK (WA)
-                                    deviceStatus(deviceId) = 13
+                                    deviceStatus(deviceId) = PRODUCT_SENT
                                     ' If requested, the description is sent, else directly calls for next product registration
                                     If FormArchivio.Descriptions Then
                                         WriteDescription(deviceId, idTransfered, 0)
@@ -386,10 +386,10 @@ Partial Public Class FormMain
                             ' Error response
                             If DataTransfer And readDataString.Chars(1) = "W" Then
                                 ' Write error command (WA, WD, WC, WG, WT)
-                                If deviceStatus(deviceId) = 12 Or deviceStatus(deviceId) = DESCRIPTION_SENDING Then
-                                    deviceStatus(deviceId) = 13
+                                If deviceStatus(deviceId) = PRODUCT_SENDING Or deviceStatus(deviceId) = DESCRIPTION_SENDING Then
+                                    deviceStatus(deviceId) = PRODUCT_SENT
                                     WriteProduct(deviceId, idForTimeOut(deviceId))
-                                ElseIf deviceStatus(deviceId) = 16 Then
+                                ElseIf deviceStatus(deviceId) = CUSTOMER_SENDING Then
                                     deviceStatus(deviceId) = CUSTOMER_SENT
                                     WriteCustomer(deviceId, idForTimeOut(deviceId))
                                 ElseIf deviceStatus(deviceId) = CATEGORY_SENDING Then
@@ -407,7 +407,7 @@ Partial Public Class FormMain
                                 ElseIf deviceStatus(deviceId) = CUSTOMER_GETTING Then
                                     deviceStatus(deviceId) = CUSTOMER_GOT
                                     GetCustomer(deviceId, idForTimeOut(deviceId))
-                                ElseIf deviceStatus(deviceId) = 28 Then
+                                ElseIf deviceStatus(deviceId) = CATEGORY_GETTING Then
                                     deviceStatus(deviceId) = CATEGORY_GOT
                                     GetCategory(deviceId, idForTimeOut(deviceId))
                                 ElseIf deviceStatus(deviceId) = FREETXT_GETTING Then
@@ -472,7 +472,7 @@ Partial Public Class FormMain
                                         ' detail. It goes to SetDataTransaction without
                                         ' SetGettingChars, so "|" and "~" reach it untranslated.
                                         If SetDataTransaction(deviceId, readDataString.Substring(3, stringSize - 7)) Then
-                                            deviceStatus(deviceId) = 11
+                                            deviceStatus(deviceId) = DATA_TRANSACTION_GOT
                                             SetTransaction(deviceId)
                                             GetWeight(deviceId)
                                         Else
@@ -480,12 +480,12 @@ Partial Public Class FormMain
                                             ' ConnectionManagement calls GetWeight again after
                                             ' about 2 seconds.
                                             readTimeout(deviceId) = 2000 / TimerApplication.Interval
-                                            deviceStatus(deviceId) = 10
+                                            deviceStatus(deviceId) = DATA_TRANSACTION_GETTING
                                         End If
                                     End If
                                 End If
                             End If
-                        ElseIf readDataString.Length > 6 + memoryExpansionValue And deviceStatus(deviceId) <= 11 Then
+                        ElseIf readDataString.Length > 6 + memoryExpansionValue And deviceStatus(deviceId) <= DATA_TRANSACTION_GOT Then
                             If readDataString.Substring(readDataString.Length - 3, 2) = CheckSum(readDataString.Substring(1, readDataString.Length - 5)) Then
                                 Dim ActualCommand As String = readDataString.Substring(1, 1)
                                 If (ActualCommand = "N" Or ActualCommand = "n" Or _
@@ -552,7 +552,7 @@ Partial Public Class FormMain
                                     ActualCommand = readDataString.Substring(1, 1)
                                     If ActualCommand = "N" Or ActualCommand = "n" Then
                                         'Standalone data response
-                                        deviceStatus(deviceId) = 5
+                                        deviceStatus(deviceId) = WEIGHT_GOT
                                         ' The marker at index 42 (43 with memory expansion) is
                                         ' used only when the six-digit counter after it is fully
                                         ' present.
@@ -567,8 +567,8 @@ Partial Public Class FormMain
                                                 If scaleProgressive(deviceId) < 0 Then scaleProgressive(deviceId) = newProgressive(deviceId)
                                                 ' If a new transaction happens, starts recording data
                                                 If newProgressive(deviceId) > scaleProgressive(deviceId) Then
-                                                    If deviceStatus(deviceId) < 6 Or _
-                                                       deviceStatus(deviceId) >= 11 Then
+                                                    If deviceStatus(deviceId) < TRANSACTION_SENDING Or _
+                                                       deviceStatus(deviceId) >= DATA_TRANSACTION_GOT Then
                                                         GetTransaction(deviceId)
                                                     End If
                                                 Else
@@ -578,11 +578,11 @@ Partial Public Class FormMain
                                         End If
                                     ElseIf ActualCommand = "M" Or ActualCommand = "m" Then
                                         'Memory data response
-                                        deviceStatus(deviceId) = 8
+                                        deviceStatus(deviceId) = TRANSACTION_GOT
                                         GetDataTransaction(deviceId)
                                     End If
                                 ElseIf readDataString.Chars(1) = "H" And readDataString.Length > 10 Then
-                                    deviceStatus(deviceId) = 5
+                                    deviceStatus(deviceId) = WEIGHT_GOT
                                     Dim programValue As String = readDataString.Substring(7, 2)
                                     If IsNumeric(programValue) Then
                                         ' The two digits at index 7 set the program, which is applied
