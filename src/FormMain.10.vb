@@ -331,7 +331,7 @@ Partial Public Class FormMain
 
                                     ' Shows the transaction for about 700 ms expressed in timer
                                     ' ticks; a 100 ms interval gives 7 ticks.
-                                    showTransaction(scanner) = CInt(700 / TimerApplication.Interval)
+                                    showTransaction(scanner) = CInt(SHOW_TRANSACTION_INTERVAL / TimerApplication.Interval)
                                     scA = 0
 
                                 End If
@@ -725,7 +725,7 @@ Partial Public Class FormMain
                                 Throw
                             End Try
 
-                            showTransaction(scanner) = CInt(700 / TimerApplication.Interval)
+                            showTransaction(scanner) = CInt(SHOW_TRANSACTION_INTERVAL / TimerApplication.Interval)
                             scA = 0
 
                             ' A recorded weighing renews both five-minute selection timers.

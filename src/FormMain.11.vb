@@ -232,7 +232,7 @@ Partial Public Class FormMain
             Dim s As String = "RTALL"
             Send(scale, s, True)
             ' Timeouts count timer ticks. 2000 ms at a 100 ms interval gives 20 ticks.
-            readTimeout(scale) = CType(2000 / TimerApplication.Interval, Integer)
+            readTimeout(scale) = CType(READ_INTERVAL / TimerApplication.Interval, Integer)
             deviceStatus(scale) = DATA_TRANSACTION_GETTING
         Else
 
@@ -261,7 +261,7 @@ Partial Public Class FormMain
             Dim index As Integer = CType(splitted_str(0), Integer) - 1
             transactionData(scale, index) = splitted_str(1)
             transactionData(scale, index + 10) = splitted_str(2)
-            readTimeout(scale) = CType(2000 / TimerApplication.Interval, Integer)
+            readTimeout(scale) = CType(READ_INTERVAL / TimerApplication.Interval, Integer)
             ' Index 0 restarts the sequence. After that, only the next consecutive index moves the
             ' counter on. An out-of-order line is still stored but never completes the set.
             If index = 0 Then
@@ -374,7 +374,7 @@ Partial Public Class FormMain
         If modeFromFreetext = id Then
             id += 1
         End If
-        readTimeout(scale) = CType(2000 / TimerApplication.Interval, Integer)
+        readTimeout(scale) = CType(READ_INTERVAL / TimerApplication.Interval, Integer)
         If id <= lastVisibleFreetext Then
             ' Sends a 1-based, three-digit number followed by the value. For example, id 0 with
             ' value "ABC" sends "ST001ABC".
@@ -749,7 +749,7 @@ Partial Public Class FormMain
                         countAutofill += 1
                     End If
                     FillDatabaseBackgroundWorker.RunWorkerAsync(loadFreeAndAnDOnly)
-                    timeoutAutoFillDatabase = CType(2000 / TimerApplication.Interval, Integer)
+                    timeoutAutoFillDatabase = CType(AUTOFILL_INTERVAL / TimerApplication.Interval, Integer)
                 End If
             Else
                 timeoutAutoFillDatabase -= 1

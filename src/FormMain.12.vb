@@ -58,7 +58,7 @@ Partial Public Class FormMain
    Private Sub LblStatus_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblStatus.TextChanged
       ' Number of timer ticks in 5 seconds, e.g. 20 with a 250 ms interval; CInt rounds the
       ' quotient.
-      timeoutMsgStatus = CInt(5000 / TimerApplication.Interval)
+      timeoutMsgStatus = CInt(STATUS_INTERVAL / TimerApplication.Interval)
    End Sub
 
    Private Sub InitializeDatabase(ByVal rCategories As Boolean, rCustomers As Boolean, rFreetext As Boolean, rProducts As Boolean, rScales As Boolean, rTransactions As Boolean)

@@ -374,7 +374,7 @@ Partial Public Class FormMain
          scaleProgressive(scale) = newProgressive(scale)
          ' This is a countdown in timer ticks lasting about 700 ms. With a 100 ms interval it is 7
          ' ticks.
-         showTransaction(scale) = CInt(700 / TimerApplication.Interval)
+         showTransaction(scale) = CInt(SHOW_TRANSACTION_INTERVAL / TimerApplication.Interval)
       End If
 
       tempBindingSource.Dispose()

@@ -207,7 +207,7 @@ Partial Public Class FormMain
         ' than 1 or 2), so the retry delay always restarts. The 2000 ms become timer ticks:
         ' Interval 100 gives 20; the Double result is rounded into the Integer, so Interval 150
         ' gives 13.
-        readTimeout(scale) = 2000 / TimerApplication.Interval
+        readTimeout(scale) = READ_INTERVAL / TimerApplication.Interval
     End Sub
 
     ''' <summary>
@@ -332,7 +332,7 @@ Partial Public Class FormMain
                             deviceStatus(deviceId) = BARCODE_GOT
                             ' The timeout restarts before the code is handled, so a scale left in
                             ' BARCODE_GOT is polled again after about 2 seconds.
-                            readTimeout(deviceId) = 2000 / TimerApplication.Interval
+                            readTimeout(deviceId) = READ_INTERVAL / TimerApplication.Interval
                             GetDataByCodeReader(deviceId, readDataString)
                         ElseIf readDataString.Contains(Chr(6)) Then
                             If DataTransfer And (readDataString.Chars(1) = "W" And stringSize > 7 + memoryExpansionValue) Then
@@ -479,7 +479,7 @@ Partial Public Class FormMain
                                             ' With status 10 and a fresh timeout,
                                             ' ConnectionManagement calls GetWeight again after
                                             ' about 2 seconds.
-                                            readTimeout(deviceId) = 2000 / TimerApplication.Interval
+                                            readTimeout(deviceId) = READ_INTERVAL / TimerApplication.Interval
                                             deviceStatus(deviceId) = DATA_TRANSACTION_GETTING
                                         End If
                                     End If
