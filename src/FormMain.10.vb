@@ -13,7 +13,7 @@ Partial Public Class FormMain
         ' Input is handled only while both validation counters of this scanner are zero, so reads
         ' that arrive during the confirm or reject hold-off set at the end of this method are
         ' dropped.
-        If scanner <= 12 And deviceParameters(4)(scanner) = DEVICE_ON And scannerValidationCounter((scanner - 9) * 2) = 0 And scannerValidationCounter(((scanner - 9) * 2) + 1) = 0 Then
+        If scanner <= 12 And deviceParameters(DEVICE_STATUS)(scanner) = DEVICE_ON And scannerValidationCounter((scanner - 9) * 2) = 0 And scannerValidationCounter(((scanner - 9) * 2) + 1) = 0 Then
 
             ' scA starts at 1 (rejected) and is set to 0 only when a read is accepted. It picks
             ' the reject or confirm LED sequence and which of the two counters is armed.
@@ -61,7 +61,7 @@ Partial Public Class FormMain
             ' The greeting only updates the status line. applyR stays False, so the scanner gets
             ' no LED answer.
             If data.StartsWith("Welcome") Then
-                LblStatus.Text = deviceParameters(0)(scanner) & tr(" connesso e pronto alla trasmissione...")
+                LblStatus.Text = deviceParameters(DEVICE_NAME)(scanner) & tr(" connesso e pronto alla trasmissione...")
 
                 ' PID
             ElseIf data.StartsWith("#PID") And idxA > 4 And idxA <= 8 Then
@@ -223,7 +223,7 @@ Partial Public Class FormMain
                     Dim bmgBuffer As String = data.Substring(0, idxA)
 
                     ' APPLY MODE
-                    Dim applyMode As String = deviceParameters(3)(scanner)
+                    Dim applyMode As String = deviceParameters(DEVICE_MODE)(scanner)
 
                     ' In UNLOAD mode the barcode points to an earlier transaction. Characters 0-1
                     ' are the scale id, 2-5 the year, 6-7 the month, 8-9 the day and 10-15 the
@@ -341,7 +341,7 @@ Partial Public Class FormMain
                             End Try
 
                         Else
-                            LblStatus.Text = tr("Codice a barre non compatibile ricevuto dal dispositivo") & " """ & deviceParameters(0)(scanner) & """ ..."
+                            LblStatus.Text = tr("Codice a barre non compatibile ricevuto dal dispositivo") & " """ & deviceParameters(DEVICE_NAME)(scanner) & """ ..."
                         End If
 
                     Else
@@ -733,11 +733,11 @@ Partial Public Class FormMain
                             LastBarcode(scanner - 9).TimeCustomer = Now
 
                         ElseIf showS <> String.Empty Then
-                            LblStatus.Text = deviceParameters(0)(scanner) & " :   " & showS
+                            LblStatus.Text = deviceParameters(DEVICE_NAME)(scanner) & " :   " & showS
                             ' Cleared so that the final message box does not repeat the warning.
                             showS = String.Empty
                         Else
-                            LblStatus.Text = tr("Codice a barre non compatibile ricevuto dal dispositivo") & " """ & deviceParameters(0)(scanner) & """ ..."
+                            LblStatus.Text = tr("Codice a barre non compatibile ricevuto dal dispositivo") & " """ & deviceParameters(DEVICE_NAME)(scanner) & """ ..."
                         End If
 
                     End If
@@ -749,7 +749,7 @@ Partial Public Class FormMain
 
             Else
 
-                LblStatus.Text = tr("Codice a barre non compatibile ricevuto dal dispositivo") & " """ & deviceParameters(0)(scanner) & """ ..."
+                LblStatus.Text = tr("Codice a barre non compatibile ricevuto dal dispositivo") & " """ & deviceParameters(DEVICE_NAME)(scanner) & """ ..."
 
             End If
 

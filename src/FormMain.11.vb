@@ -100,9 +100,9 @@ Partial Public Class FormMain
         Dim index As Integer = -1
         ' In any other connection mode the index stays -1 and nothing changes.
         If connectionMode = 1 Then
-            index = deviceParameters(1).IndexOf(device)
+            index = deviceParameters(DEVICE_SERIAL).IndexOf(device)
         ElseIf connectionMode = 2 Then
-            index = deviceParameters(2).IndexOf(device)
+            index = deviceParameters(DEVICE_NETWORK).IndexOf(device)
         End If
 
         If index >= 0 And index <= 12 Then
@@ -178,7 +178,7 @@ Partial Public Class FormMain
         ' Never below 3. Only the first nine entries are checked, and only scales switched on.
         Dim dec As Integer = 3
         For i As Integer = 0 To 8
-            If deviceParameters(4)(i) = DEVICE_ON Then
+            If deviceParameters(DEVICE_STATUS)(i) = DEVICE_ON Then
                 If scaleDecimals(i) > dec Then
                     dec = scaleDecimals(i)
                 End If
@@ -509,15 +509,15 @@ Partial Public Class FormMain
         Dim info As NumberFormatInfo = New CultureInfo(CultureInfo.CurrentCulture.Name, False).NumberFormat
         info.NumberGroupSeparator = String.Empty
 
-        If deviceParameters(0)(0) <> String.Empty Then
-            LblNameScale1.Text = deviceParameters(0)(0)
-            ConnectScale1MenuStrip.Text = deviceParameters(0)(0)
+        If deviceParameters(DEVICE_NAME)(0) <> String.Empty Then
+            LblNameScale1.Text = deviceParameters(DEVICE_NAME)(0)
+            ConnectScale1MenuStrip.Text = deviceParameters(DEVICE_NAME)(0)
         Else
             LblNameScale1.Text = MyTranslationManager.tr("Bilancia") & " 1"
             ConnectScale1MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 1"
         End If
 
-        If deviceParameters(4)(0) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(0) = DEVICE_ON Then
             ' Weights are shown only for statuses above 2. Below that the label reads "OFF".
             If deviceStatus(0) > 2 Then
                 LblNetScale1.Text = scaleNet(0).ToString("N" & scaleDecimals(0).ToString, info)
@@ -529,15 +529,15 @@ Partial Public Class FormMain
             ConnectScale1MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(1) <> String.Empty Then
-            LblNameScale2.Text = deviceParameters(0)(1)
-            ConnectScale2MenuStrip.Text = deviceParameters(0)(1)
+        If deviceParameters(DEVICE_NAME)(1) <> String.Empty Then
+            LblNameScale2.Text = deviceParameters(DEVICE_NAME)(1)
+            ConnectScale2MenuStrip.Text = deviceParameters(DEVICE_NAME)(1)
         Else
             LblNameScale2.Text = MyTranslationManager.tr("Bilancia") & " 2"
             ConnectScale2MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 2"
         End If
 
-        If deviceParameters(4)(1) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(1) = DEVICE_ON Then
             If deviceStatus(1) > 2 Then
                 LblNetScale2.Text = scaleNet(1).ToString("N" & scaleDecimals(1).ToString, info)
             Else
@@ -548,15 +548,15 @@ Partial Public Class FormMain
             ConnectScale2MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(2) <> String.Empty Then
-            LblNameScale3.Text = deviceParameters(0)(2)
-            ConnectScale3MenuStrip.Text = deviceParameters(0)(2)
+        If deviceParameters(DEVICE_NAME)(2) <> String.Empty Then
+            LblNameScale3.Text = deviceParameters(DEVICE_NAME)(2)
+            ConnectScale3MenuStrip.Text = deviceParameters(DEVICE_NAME)(2)
         Else
             LblNameScale3.Text = MyTranslationManager.tr("Bilancia") & " 3"
             ConnectScale3MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 3"
         End If
 
-        If deviceParameters(4)(2) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(2) = DEVICE_ON Then
             If deviceStatus(2) > 2 Then
                 LblNetScale3.Text = scaleNet(2).ToString("N" & scaleDecimals(2).ToString, info)
             Else
@@ -567,15 +567,15 @@ Partial Public Class FormMain
             ConnectScale3MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(3) <> String.Empty Then
-            LblNameScale4.Text = deviceParameters(0)(3)
-            ConnectScale4MenuStrip.Text = deviceParameters(0)(3)
+        If deviceParameters(DEVICE_NAME)(3) <> String.Empty Then
+            LblNameScale4.Text = deviceParameters(DEVICE_NAME)(3)
+            ConnectScale4MenuStrip.Text = deviceParameters(DEVICE_NAME)(3)
         Else
             LblNameScale4.Text = MyTranslationManager.tr("Bilancia") & " 4"
             ConnectScale4MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 4"
         End If
 
-        If deviceParameters(4)(3) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(3) = DEVICE_ON Then
             If deviceStatus(3) > 2 Then
                 LblNetScale4.Text = scaleNet(3).ToString("N" & scaleDecimals(3).ToString, info)
             Else
@@ -586,15 +586,15 @@ Partial Public Class FormMain
             ConnectScale4MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(4) <> String.Empty Then
-            LblNameScale5.Text = deviceParameters(0)(4)
-            ConnectScale5MenuStrip.Text = deviceParameters(0)(4)
+        If deviceParameters(DEVICE_NAME)(4) <> String.Empty Then
+            LblNameScale5.Text = deviceParameters(DEVICE_NAME)(4)
+            ConnectScale5MenuStrip.Text = deviceParameters(DEVICE_NAME)(4)
         Else
             LblNameScale5.Text = MyTranslationManager.tr("Bilancia") & " 5"
             ConnectScale5MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 5"
         End If
 
-        If deviceParameters(4)(4) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(4) = DEVICE_ON Then
             If deviceStatus(4) > 2 Then
                 LblNetScale5.Text = scaleNet(4).ToString("N" & scaleDecimals(4).ToString, info)
             Else
@@ -605,15 +605,15 @@ Partial Public Class FormMain
             ConnectScale5MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(5) <> String.Empty Then
-            LblNameScale6.Text = deviceParameters(0)(5)
-            ConnectScale6MenuStrip.Text = deviceParameters(0)(5)
+        If deviceParameters(DEVICE_NAME)(5) <> String.Empty Then
+            LblNameScale6.Text = deviceParameters(DEVICE_NAME)(5)
+            ConnectScale6MenuStrip.Text = deviceParameters(DEVICE_NAME)(5)
         Else
             LblNameScale6.Text = MyTranslationManager.tr("Bilancia") & " 6"
             ConnectScale6MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 6"
         End If
 
-        If deviceParameters(4)(5) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(5) = DEVICE_ON Then
             If deviceStatus(5) > 2 Then
                 LblNetScale6.Text = scaleNet(5).ToString("N" & scaleDecimals(5).ToString, info)
             Else
@@ -624,15 +624,15 @@ Partial Public Class FormMain
             ConnectScale6MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(6) <> String.Empty Then
-            LblNameScale7.Text = deviceParameters(0)(6)
-            ConnectScale7MenuStrip.Text = deviceParameters(0)(6)
+        If deviceParameters(DEVICE_NAME)(6) <> String.Empty Then
+            LblNameScale7.Text = deviceParameters(DEVICE_NAME)(6)
+            ConnectScale7MenuStrip.Text = deviceParameters(DEVICE_NAME)(6)
         Else
             LblNameScale7.Text = MyTranslationManager.tr("Bilancia") & " 7"
             ConnectScale7MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 7"
         End If
 
-        If deviceParameters(4)(6) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(6) = DEVICE_ON Then
             If deviceStatus(6) > 2 Then
                 LblNetScale7.Text = scaleNet(6).ToString("N" & scaleDecimals(6).ToString, info)
             Else
@@ -643,15 +643,15 @@ Partial Public Class FormMain
             ConnectScale7MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(7) <> String.Empty Then
-            LblNameScale8.Text = deviceParameters(0)(7)
-            ConnectScale8MenuStrip.Text = deviceParameters(0)(7)
+        If deviceParameters(DEVICE_NAME)(7) <> String.Empty Then
+            LblNameScale8.Text = deviceParameters(DEVICE_NAME)(7)
+            ConnectScale8MenuStrip.Text = deviceParameters(DEVICE_NAME)(7)
         Else
             LblNameScale8.Text = MyTranslationManager.tr("Bilancia") & " 8"
             ConnectScale8MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 8"
         End If
 
-        If deviceParameters(4)(7) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(7) = DEVICE_ON Then
             If deviceStatus(7) > 2 Then
                 LblNetScale8.Text = scaleNet(7).ToString("N" & scaleDecimals(7).ToString, info)
             Else
@@ -662,15 +662,15 @@ Partial Public Class FormMain
             ConnectScale8MenuStrip.Visible = True
         End If
 
-        If deviceParameters(0)(8) <> String.Empty Then
-            LblNameScale9.Text = deviceParameters(0)(8)
-            ConnectScale9MenuStrip.Text = deviceParameters(0)(8)
+        If deviceParameters(DEVICE_NAME)(8) <> String.Empty Then
+            LblNameScale9.Text = deviceParameters(DEVICE_NAME)(8)
+            ConnectScale9MenuStrip.Text = deviceParameters(DEVICE_NAME)(8)
         Else
             LblNameScale9.Text = MyTranslationManager.tr("Bilancia") & " 9"
             ConnectScale9MenuStrip.Text = MyTranslationManager.tr("Bilancia") & " 9"
         End If
 
-        If deviceParameters(4)(8) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(8) = DEVICE_ON Then
             If deviceStatus(8) > 2 Then
                 LblNetScale9.Text = scaleNet(8).ToString("N" & scaleDecimals(8).ToString, info)
             Else
@@ -688,8 +688,8 @@ Partial Public Class FormMain
 
         If currentScale >= 0 Then
 
-            If deviceParameters(0)(currentScale) <> String.Empty Then
-                LblNameScale.Text = deviceParameters(0)(currentScale)
+            If deviceParameters(DEVICE_NAME)(currentScale) <> String.Empty Then
+                LblNameScale.Text = deviceParameters(DEVICE_NAME)(currentScale)
             Else
                 LblNameScale.Text = MyTranslationManager.tr("Bilancia") & " " & (currentScale + 1)
             End If

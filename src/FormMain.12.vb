@@ -389,9 +389,9 @@ Partial Public Class FormMain
    Sub WriteProductList()
       Dim i As Integer
       For i = 0 To 8
-         ' Only scales whose deviceParameters(4) entry is DEVICE_ON get a first record, each
+         ' Only scales whose deviceParameters(DEVICE_STATUS) entry is DEVICE_ON get a first record, each
          ' starting at 1.
-         If deviceParameters(4)(i) = DEVICE_ON Then
+         If deviceParameters(DEVICE_STATUS)(i) = DEVICE_ON Then
             WriteProduct(i, 1)
          End If
       Next
@@ -536,7 +536,7 @@ Partial Public Class FormMain
    Sub WriteCustomerList()
       Dim i As Integer
       For i = 0 To 8
-         If deviceParameters(4)(i) = DEVICE_ON Then
+         If deviceParameters(DEVICE_STATUS)(i) = DEVICE_ON Then
             WriteCustomer(i, 1)
          End If
       Next
@@ -600,7 +600,7 @@ Partial Public Class FormMain
    Sub WriteCategoryList()
       Dim i As Integer
       For i = 0 To 8
-         If deviceParameters(4)(i) = DEVICE_ON Then
+         If deviceParameters(DEVICE_STATUS)(i) = DEVICE_ON Then
             WriteCategory(i, 1)
          End If
       Next

@@ -17,7 +17,7 @@ Partial Public Class FormMain
 
     Public Sub WriteFreetextList()
         For scale As Integer = 0 To 8
-            If deviceParameters(4)(scale) = DEVICE_ON Then WriteFreetext(scale, 1)
+            If deviceParameters(DEVICE_STATUS)(scale) = DEVICE_ON Then WriteFreetext(scale, 1)
         Next
 
         ' ShowDialog inside OpenDataTransfer blocks until the transfer form closes, so the first
@@ -87,7 +87,7 @@ Partial Public Class FormMain
     Public Sub GetProductList()
         ' A fetch needs the master scale switched on and with a status above 2. Fetching only ever
         ' talks to the master.
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
+        If deviceParameters(DEVICE_STATUS)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetProduct(scaleMaster, 1)
             Dim s As Integer = 1
             If FormArchivio.Descriptions Then s = maxDescriptionRows
@@ -103,7 +103,7 @@ Partial Public Class FormMain
             FormArchivio.ProductsTableAdapter.Fill(FormArchivio.DataSetMain.Products)
             FormArchivio.ProductsBindingSource.Position = currentRow 'load last row selected (no change)
 
-            LblStatus.Text = deviceParameters(0)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
+            LblStatus.Text = deviceParameters(DEVICE_NAME)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
             MsgBox(LblStatus.Text, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         End If
     End Sub
@@ -170,7 +170,7 @@ Partial Public Class FormMain
 #Region " CUSTOMER COMMANDS "
 
     Public Sub GetCustomerList()
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
+        If deviceParameters(DEVICE_STATUS)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetCustomer(scaleMaster, 1)
             OpenDataTransfer(UtilityFunctions.INPUT, FormArchivio.DataGridCustomers.SelectedRows.Count)
         Else
@@ -179,7 +179,7 @@ Partial Public Class FormMain
             FormArchivio.CustomersTableAdapter.Fill(FormArchivio.DataSetMain.Customers)
             FormArchivio.CustomersBindingSource.Position = currentRow 'load last row selected (no change)
 
-            LblStatus.Text = deviceParameters(0)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
+            LblStatus.Text = deviceParameters(DEVICE_NAME)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
             MsgBox(LblStatus.Text, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         End If
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class FormMain
 #Region " CATEGORY COMMANDS "
 
     Public Sub GetCategoryList()
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
+        If deviceParameters(DEVICE_STATUS)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetCategory(scaleMaster, 1)
             OpenDataTransfer(UtilityFunctions.INPUT, FormArchivio.DataGridCategories.SelectedRows.Count)
         Else
@@ -228,7 +228,7 @@ Partial Public Class FormMain
             FormArchivio.CategoriesTableAdapter.Fill(FormArchivio.DataSetMain.Categories)
             FormArchivio.CategoriesBindingSource.Position = currentRow 'load last row selected (no change)
 
-            LblStatus.Text = deviceParameters(0)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
+            LblStatus.Text = deviceParameters(DEVICE_NAME)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
             MsgBox(LblStatus.Text, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         End If
     End Sub
@@ -264,7 +264,7 @@ Partial Public Class FormMain
 #Region " FREETEXT COMMANDS "
 
     Public Sub GetFreetextList()
-        If deviceParameters(4)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
+        If deviceParameters(DEVICE_STATUS)(scaleMaster) = DEVICE_ON And deviceStatus(scaleMaster) > CONNECTED Then
             GetFreetext(scaleMaster, 1)
             OpenDataTransfer(UtilityFunctions.INPUT, FormArchivio.DataGridFreetext.SelectedRows.Count)
         Else
@@ -273,7 +273,7 @@ Partial Public Class FormMain
             FormArchivio.FreetextTableAdapter.Fill(FormArchivio.DataSetMain.Freetext)
             FormArchivio.FreetextBindingSource.Position = currentRow 'load last row selected (no change)
 
-            LblStatus.Text = deviceParameters(0)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
+            LblStatus.Text = deviceParameters(DEVICE_NAME)(scaleMaster) + " ( Master )  " + MyTranslationManager.tr("non connessa") + "..."
             MsgBox(LblStatus.Text, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         End If
     End Sub
@@ -342,13 +342,13 @@ Partial Public Class FormMain
                 Dim panel As Panel = CType(FormTrasmissione.FlpMain.Controls(index), Panel)
                 ' Sending shows every scale that is switched on, while fetching shows only the
                 ' master.
-                If (mode = UtilityFunctions.OUTPUT And deviceParameters(4)(scale) = DEVICE_ON) Or
+                If (mode = UtilityFunctions.OUTPUT And deviceParameters(DEVICE_STATUS)(scale) = DEVICE_ON) Or
                    (mode = UtilityFunctions.INPUT And scale = scaleMaster) Then
                     panel.Visible = True
 
                     Dim lblScale As Label
                     lblScale = CType(panel.Controls.Find("LblScaleName" + (scale + 1).ToString, True)(0), Label)
-                    lblScale.Text = deviceParameters(0)(scale)
+                    lblScale.Text = deviceParameters(DEVICE_NAME)(scale)
                     If mode = UtilityFunctions.INPUT Then lblScale.Text += "  ( Master )"
 
                     activeDevicesCounting += 1
@@ -393,7 +393,7 @@ Partial Public Class FormMain
     Public Sub CloseDataTransfer()
         If DataTransfer Then
             For scale As Integer = 0 To 8
-                If deviceParameters(4)(scale) = DEVICE_ON Then
+                If deviceParameters(DEVICE_STATUS)(scale) = DEVICE_ON Then
                     ' A status above 5 means the scale is still in a transfer state, so it is set
                     ' to 4 and asked for weight. Scales that are switched off are left alone.
                     If deviceStatus(scale) > WEIGHT_GOT Then
@@ -576,12 +576,12 @@ Partial Public Class FormMain
             Dim deviceConnections As New List(Of String)
 
             For scale As Integer = 0 To 8
-                Dim deviceUser As String = deviceParameters(5)(scale)
+                Dim deviceUser As String = deviceParameters(DEVICE_USER)(scale)
                 ' A scale counts as this user's only when it is owned by nobody, has no owner, or
                 ' is owned by the current Windows user. Scales owned by others are listed as OFF
                 ' and are not closed.
                 If deviceUser = UtilityFunctions.NESSUNO Or deviceUser = String.Empty Or deviceUser = My.User.Name Then
-                    If deviceParameters(4)(scale) = DEVICE_ON Then
+                    If deviceParameters(DEVICE_STATUS)(scale) = DEVICE_ON Then
                         deviceStatuses.Add(DEVICE_ON)
                         CloseDevice(scale)
                     Else
@@ -632,26 +632,26 @@ Partial Public Class FormMain
                 End If
             Next
 
-            deviceParameters(0) = deviceNames
-            deviceParameters(1) = deviceSerials
-            deviceParameters(2) = deviceNetworks
-            deviceParameters(3) = deviceModes
-            deviceParameters(4) = deviceStatuses
-            deviceParameters(5) = deviceUsers
-            deviceParameters(6) = deviceConnections
+            deviceParameters(DEVICE_NAME) = deviceNames
+            deviceParameters(DEVICE_SERIAL) = deviceSerials
+            deviceParameters(DEVICE_NETWORK) = deviceNetworks
+            deviceParameters(DEVICE_MODE) = deviceModes
+            deviceParameters(DEVICE_STATUS) = deviceStatuses
+            deviceParameters(DEVICE_USER) = deviceUsers
+            deviceParameters(DEVICE_CONNECTION) = deviceConnections
 
             For index As Integer = 0 To 12
                 ' Devices are reopened from 12 down to 0, using the owners and statuses just
                 ' reloaded from the table.
-                Dim deviceUser As String = deviceParameters(5)(12 - index)
-                If (deviceUser = UtilityFunctions.NESSUNO Or deviceUser = String.Empty Or deviceUser = My.User.Name) AndAlso deviceParameters(4)(12 - index) = DEVICE_ON Then
+                Dim deviceUser As String = deviceParameters(DEVICE_USER)(12 - index)
+                If (deviceUser = UtilityFunctions.NESSUNO Or deviceUser = String.Empty Or deviceUser = My.User.Name) AndAlso deviceParameters(DEVICE_STATUS)(12 - index) = DEVICE_ON Then
                     OpenDevice(12 - index)
                 End If
             Next
 
             ' A negative master index skips this call, which would otherwise index
             ' deviceParameters out of range.
-            If scaleMaster >= 0 AndAlso deviceParameters(4)(scaleMaster) = DEVICE_ON Then SetCurrentScale(scaleMaster)
+            If scaleMaster >= 0 AndAlso deviceParameters(DEVICE_STATUS)(scaleMaster) = DEVICE_ON Then SetCurrentScale(scaleMaster)
 
             If restartRequired AndAlso MsgBox(MyTranslationManager.tr("La connessione al database è stata modificata") & " ,  " &
                                               MyTranslationManager.tr("per rendere attive le nuove impostazioni l'applicazione dovrà essere riavviata") & " .   " & vbCrLf & vbCrLf &

@@ -21,7 +21,7 @@ Partial Public Class FormMain
     ''' All parameters of the connected device
     ''' </summary>
     ''' <remarks>Only the Scales (device type 1) has more than one instance</remarks>
-    Private deviceParameters(6) As List(Of String)
+    Private deviceParameters(DEVICE_CONNECTION) As List(Of String)
 
     ''' <summary>
     ''' System v 4.7

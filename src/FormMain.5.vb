@@ -9,13 +9,13 @@ Partial Public Class FormMain
             ' disconnected.
             TimerApplication.Stop()
             ' Both loops assume 13 scales, indexed 0 to 12, in every port array and in the list at
-            ' deviceParameters(5).
+            ' deviceParameters(DEVICE_USER).
             For i = 0 To 12
                 serialPort(i).Disconnect()
                 networkPort(i).Disconnect()
             Next i
             For i As Integer = 0 To 12
-                deviceParameters(5)(i) = UtilityFunctions.NESSUNO
+                deviceParameters(DEVICE_USER)(i) = UtilityFunctions.NESSUNO
                 UpdateDeviceParameters(i)
             Next i
             ' The size is stored only in the Normal state, so a maximized or minimized size never

@@ -208,13 +208,13 @@ Partial Public Class FormMain
 
                 ' Define deviceParameters(0) to n vb variables
                 ReDim deviceParameters(6)
-                deviceParameters(0) = deviceName
-                deviceParameters(1) = deviceSerial
-                deviceParameters(2) = deviceNetwork
-                deviceParameters(3) = deviceMode
-                deviceParameters(4) = deviceStatus
-                deviceParameters(5) = deviceUser
-                deviceParameters(6) = deviceConnection
+                deviceParameters(DEVICE_NAME) = deviceName
+                deviceParameters(DEVICE_SERIAL) = deviceSerial
+                deviceParameters(DEVICE_NETWORK) = deviceNetwork
+                deviceParameters(DEVICE_MODE) = deviceMode
+                deviceParameters(DEVICE_STATUS) = deviceStatus
+                deviceParameters(DEVICE_USER) = deviceUser
+                deviceParameters(DEVICE_CONNECTION) = deviceConnection
 
                 ' serialPort and networkPort must each hold 13 created instances by now. Both
                 ' links of every terminal share the same three handlers, so Receiving,
@@ -293,12 +293,12 @@ Partial Public Class FormMain
         For scaleIndex = 0 To 12
             ' Index 5 is the User column list, filled from deviceRecord("User"). The loop walks
             ' terminals from 12 down to 0.
-            Dim deviceConnection As String = deviceParameters(5)(12 - scaleIndex)
+            Dim deviceConnection As String = deviceParameters(DEVICE_USER)(12 - scaleIndex)
             ' The device is opened only when the User value is NESSUNO, empty or the current
             ' Windows user name, and its Status is ON.
             If deviceConnection = NESSUNO Or deviceConnection = String.Empty Or deviceConnection = My.User.Name Then
                 ' Assegna la connessione solo se la bilancia non e' in uso oppure all' utente 
-                If deviceParameters(4)(12 - scaleIndex) = DEVICE_ON Then
+                If deviceParameters(DEVICE_STATUS)(12 - scaleIndex) = DEVICE_ON Then
                     OpenDevice(12 - scaleIndex)
                 End If
             End If
@@ -308,7 +308,7 @@ Partial Public Class FormMain
         scaleMaster = My.Settings.ScaleMaster
         ' AndAlso keeps a negative ScaleMaster, such as -1 for none, from indexing the list. A
         ' value above 12 would throw.
-        If scaleMaster >= 0 AndAlso (deviceParameters(4)(scaleMaster)) = DEVICE_ON Then
+        If scaleMaster >= 0 AndAlso (deviceParameters(DEVICE_STATUS)(scaleMaster)) = DEVICE_ON Then
             ' Current scale register (location of the current active scale terminal)
             SetCurrentScale(scaleMaster)
         End If

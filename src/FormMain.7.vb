@@ -262,13 +262,13 @@ Partial Public Class FormMain
 
         Try
             With CType(DevicesBindingSource.Item(device), DataRowView)
-                .Item("Name") = Me.deviceParameters(0).Item(device)
-                .Item("Serial") = Me.deviceParameters(1).Item(device)
-                .Item("Network") = Me.deviceParameters(2).Item(device)
-                .Item("Mode") = Me.deviceParameters(3).Item(device)
-                .Item("Status") = Me.deviceParameters(4).Item(device)
-                .Item("User") = Me.deviceParameters(5).Item(device)
-                .Item("Connection") = Me.deviceParameters(6).Item(device)
+                .Item("Name") = Me.deviceParameters(DEVICE_NAME).Item(device)
+                .Item("Serial") = Me.deviceParameters(DEVICE_SERIAL).Item(device)
+                .Item("Network") = Me.deviceParameters(DEVICE_NETWORK).Item(device)
+                .Item("Mode") = Me.deviceParameters(DEVICE_MODE).Item(device)
+                .Item("Status") = Me.deviceParameters(DEVICE_STATUS).Item(device)
+                .Item("User") = Me.deviceParameters(DEVICE_USER).Item(device)
+                .Item("Connection") = Me.deviceParameters(DEVICE_CONNECTION).Item(device)
             End With
 
             ' The pending edit is committed first so that Update writes the values just assigned.
@@ -374,8 +374,8 @@ Partial Public Class FormMain
 
         ' Status must be set to OFF before the search below so the closed scale cannot be selected
         ' again.
-        Me.deviceParameters(4).Item(device) = DEVICE_OFF
-        Me.deviceParameters(5).Item(device) = UtilityFunctions.NESSUNO
+        Me.deviceParameters(DEVICE_STATUS).Item(device) = DEVICE_OFF
+        Me.deviceParameters(DEVICE_USER).Item(device) = UtilityFunctions.NESSUNO
 
         ' ** Aggiorna lo stato del dispositivo
         UpdateDeviceParameters(device)
@@ -389,7 +389,7 @@ Partial Public Class FormMain
             ' The search runs from index 8 down to 0, so the highest-numbered connected scale
             ' becomes current. If none is connected the result is -1.
             For i As Int32 = 0 To 8
-                If Me.deviceParameters(4).Item(8 - i) = DEVICE_ON Then
+                If Me.deviceParameters(DEVICE_STATUS).Item(8 - i) = DEVICE_ON Then
                     nextScale = 8 - i
                     Exit For
                 End If
@@ -439,7 +439,7 @@ Partial Public Class FormMain
         If device < 0 Then Exit Sub
 
         ' Writing a user here is what disables this scale in the connect menu for other sessions.
-        Me.deviceParameters(5).Item(device) = My.User.Name
+        Me.deviceParameters(DEVICE_USER).Item(device) = My.User.Name
         ' aggiorna lo stato del dispositivo
         UpdateDeviceParameters(device)
 
@@ -452,7 +452,7 @@ Partial Public Class FormMain
 
         ' Status becomes ON only after the save and SetCurrentScale, so neither of them sees this
         ' scale as ON in deviceParameters.
-        Me.deviceParameters(4).Item(device) = DEVICE_ON
+        Me.deviceParameters(DEVICE_STATUS).Item(device) = DEVICE_ON
 
     End Sub
     ''' <summary>

@@ -69,7 +69,7 @@ Partial Public Class FormMain
             End Select
             PnlCurrentScale.Visible = False
 
-            If deviceParameters(4)(currentScale) = DEVICE_ON Then
+            If deviceParameters(DEVICE_STATUS)(currentScale) = DEVICE_ON Then
                startPoint = New Point((TlpMain.Location.X + TlpScale.Location.X + FlpScaleList.Location.X + tempPnl.Location.X), (TlpMain.Location.Y + TlpScale.Location.Y + FlpScaleList.Location.Y + tempPnl.Location.Y))
                finalPoint = New Point((TlpMain.Location.X + TlpScale.Location.X + TlpCurrentScale.Location.X + PnlCurrentScale.Location.X + CInt(PnlCurrentScale.Width / 2) - CInt(tempPnl.Width / 2)), _
                                  (TlpMain.Location.Y + TlpScale.Location.Y + TlpCurrentScale.Location.Y + PnlCurrentScale.Location.Y + CInt(PnlCurrentScale.Height / 2) - CInt(tempPnl.Height / 2)))
@@ -271,8 +271,8 @@ Partial Public Class FormMain
          ' Mode comes from the device setting when one is configured. Otherwise it comes from the
          ' freetext field numbered modeFromFreetext, matched case-insensitively against the input
          ' and output values. Failing both, it is NESSUNO.
-         If (deviceParameters(3)(scale) <> NESSUNO) And (deviceParameters(3)(scale) <> String.Empty) Then
-            newRow.Item("Mode") = deviceParameters(3)(scale)
+         If (deviceParameters(DEVICE_MODE)(scale) <> NESSUNO) And (deviceParameters(DEVICE_MODE)(scale) <> String.Empty) Then
+            newRow.Item("Mode") = deviceParameters(DEVICE_MODE)(scale)
 
          ElseIf modeFromFreetext >= 0 Then
             ' Columns 10 to 19 of transactionData hold freetext fields 1 to 10.
@@ -460,7 +460,7 @@ Partial Public Class FormMain
          Dim currentRowPos As Integer = TransactionsBindingSource.Position
 
          ' Position is -1 when the list is empty.
-         If (deviceParameters(0) IsNot Nothing) And (currentRowPos >= 0) Then     'Check if deviceParameters is initialized and if CurrentRow is not NewRow
+         If (deviceParameters(DEVICE_NAME) IsNot Nothing) And (currentRowPos >= 0) Then     'Check if deviceParameters is initialized and if CurrentRow is not NewRow
             Dim currentRow As DataRowView = CType(TransactionsBindingSource.Item(currentRowPos), DataRowView)
 
             LblDateTime.Text = currentRow.Item("DateTime").ToString
@@ -480,8 +480,8 @@ Partial Public Class FormMain
             ' idScale is stored 1-based. Ids above 9 are labelled "Lettore" when no device name is
             ' set.
             Dim iDevice As Integer = CInt(currentRow.Item("idScale")) - 1
-            If deviceParameters(0)(iDevice) <> String.Empty Then
-               LblTransactionScale.Text = deviceParameters(0)(iDevice)
+            If deviceParameters(DEVICE_NAME)(iDevice) <> String.Empty Then
+               LblTransactionScale.Text = deviceParameters(DEVICE_NAME)(iDevice)
             ElseIf iDevice > 8 Then
                LblTransactionScale.Text = tr("Lettore ") & currentRow.Item("IdScale").ToString
             Else

@@ -23,7 +23,7 @@ Partial Public Class FormMain
         ' For each scale in the ranking
         For scale As Integer = 0 To 8
             ' If the scale is enabled
-            If deviceParameters(4)(scale) = DEVICE_ON Then
+            If deviceParameters(DEVICE_STATUS)(scale) = DEVICE_ON Then
                 ' If the scale is not in transaction, verifies status
                 If deviceStatus(scale) <= WEIGHT_GETTING Then
                     ' If is time for first weight acquisition
@@ -110,7 +110,7 @@ Partial Public Class FormMain
     Private Sub VerifyScannerStatus(scanner As Integer)
 
         ' If the device is disabled, closes communication port and skips the diagnosis
-        If deviceParameters(4)(scanner) = DEVICE_ON Then
+        If deviceParameters(DEVICE_STATUS)(scanner) = DEVICE_ON Then
             ' If device is in a connection phase
             If deviceStatus(scanner) < CONNECTING Then
                 ' connectionMode 1 is serial and 2 is network; with any other value nothing is
@@ -119,7 +119,7 @@ Partial Public Class FormMain
                     ' If needed, disconnects the device and closes the communication port
                     ' If the network is available, initializes the device communication port
                     If My.Computer.Network.IsAvailable Then
-                        Dim deviceSerialPort As String = deviceParameters(2)(scanner)
+                        Dim deviceSerialPort As String = deviceParameters(DEVICE_NETWORK)(scanner)
                         ' If the configured address has changed, the old connection is dropped
                         ' first. Connect is tried again on every pass while the status stays below
                         ' 1.
@@ -134,7 +134,7 @@ Partial Public Class FormMain
                 ElseIf connectionMode = 1 Then
                     ' If needed, disconnects the device and closes the communication port
                     ' Sets the communication parameters and tries to init the serial port
-                    Dim deviceSerialPort As String = deviceParameters(1)(scanner)
+                    Dim deviceSerialPort As String = deviceParameters(DEVICE_SERIAL)(scanner)
                     If serialPort(scanner).CurrentPort <> deviceSerialPort Then
                         If serialPort(scanner).Status > 0 Then serialPort(scanner).Disconnect()
                     End If
@@ -178,7 +178,7 @@ Partial Public Class FormMain
             frame = Chr(2) & data & Chr(4)
             If connectionMode = 2 Then
                 If My.Computer.Network.IsAvailable Then
-                    Dim deviceAddress As String = deviceParameters(2)(scale)
+                    Dim deviceAddress As String = deviceParameters(DEVICE_NETWORK)(scale)
                     If deviceAddress <> networkPort(scale).CurrentAddress Then
                         If networkPort(scale).Status > 0 Then networkPort(scale).Disconnect()
                     End If
@@ -192,7 +192,7 @@ Partial Public Class FormMain
                     LblStatus.Text = tr("Verificare la connessione.  Sistema non connesso alla rete locale") & "..."
                 End If
             ElseIf connectionMode = 1 Then
-                Dim deviceSerialPort As String = deviceParameters(1)(scale)
+                Dim deviceSerialPort As String = deviceParameters(DEVICE_SERIAL)(scale)
                 If serialPort(scale).CurrentPort <> deviceSerialPort Then
                     If serialPort(scale).Status > 0 Then serialPort(scale).Disconnect()
                 End If
@@ -286,9 +286,9 @@ Partial Public Class FormMain
         ' lower index gets the data. An unknown port gives -1 and the data is dropped.
         If connectionMode = 1 Then
             ' Gets the scale index in the device ranking
-            deviceId = deviceParameters(1).IndexOf(devicePort)
+            deviceId = deviceParameters(DEVICE_SERIAL).IndexOf(devicePort)
         ElseIf connectionMode = 2 Then
-            deviceId = deviceParameters(2).IndexOf(devicePort)
+            deviceId = deviceParameters(DEVICE_NETWORK).IndexOf(devicePort)
         End If
         ' Indices 9 to 12 are scanners, and their data bypasses the frame buffer below.
         If deviceId > 8 Then
@@ -297,7 +297,7 @@ Partial Public Class FormMain
             ' If the device is present in the table of ranking
             If deviceId >= 0 Then
                 ' If the scale is enabled
-                If deviceParameters(4)(deviceId) = DEVICE_ON Then
+                If deviceParameters(DEVICE_STATUS)(deviceId) = DEVICE_ON Then
 
                     ' Appends the received data to the buffer
                     For idx As Integer = 0 To data.Length - 1
