@@ -447,8 +447,8 @@ Partial Public Class FormArchivio
             ' Record numbers from any product page are folded into the 0 to 999 range of the
             ' working page, so the row index is the same on every page; for example "2345" gives
             ' 2344 and then 344.
-            While idx >= &H3E8
-                idx -= &H3E8
+            While idx >= 1000
+                idx -= 1000
             End While
             ' Seleziona il record interessato (nella pagina di lavoro)
             DataGridProducts.Rows(idx).Selected = True
@@ -498,8 +498,8 @@ Partial Public Class FormArchivio
             If FormMain.MemoryExpansion Then step2 = 1
             Dim idx As Integer = CInt(str.Substring(0, 3 + step2))
             ' The fold to 0 to 999 comes before the 1 is subtracted, so "1012" gives row 11.
-            While idx >= &H3E8
-                idx -= &H3E8
+            While idx >= 1000
+                idx -= 1000
             End While
             idx -= 1
             ' Seleziona il record interessato (nella pagina di lavoro)
