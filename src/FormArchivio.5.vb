@@ -300,7 +300,7 @@ Partial Public Class FormArchivio
                         ' Escape the LIKE wildcards by wrapping [, ], * and % in brackets, and
                         ' double single quotes. For example, 50% becomes 50[%] and O'Neil becomes
                         ' O''Neil. The pattern then matches the typed value literally.
-                        Dim filterValue As String = System.Text.RegularExpressions.Regex.Replace(formattedValue, "[\[\]*%]", "[$0]").Replace("'", "''")
+                        Dim filterValue As String = LikeLiteral(formattedValue)
                         bindingSourceTest.Filter = grid.Columns(e.ColumnIndex).DataPropertyName & " LIKE '" & filterValue & "'"
                         If bindingSourceTest.Count > 0 Then
                             bindingSourceTest.Dispose()

@@ -104,7 +104,7 @@ Public Class FormHideProducts
             If Not TxbSearchProduct.Text.Replace(Chr(32), String.Empty) = String.Empty Then
                 ' Quotes are doubled so they stay inside the filter string literal.
                 ' Wildcard and bracket characters are wrapped in brackets so they match literally.
-                Dim searchedParameter As String = System.Text.RegularExpressions.Regex.Replace(TxbSearchProduct.Text.TrimStart(Chr(32)), "[\[\]\*%]", "[$0]").Replace("'", "''")
+                Dim searchedParameter As String = LikeLiteral(TxbSearchProduct.Text.TrimStart(Chr(32)))
                 filterString &= " AND ((Code LIKE '%" & searchedParameter & "%') OR (Name LIKE '%" & searchedParameter & "%'))"
             End If
 

@@ -615,7 +615,7 @@ Public Class FormRicerca
                         ' Doubling the quote keeps a name like O'Neil inside the string literal of
                         ' the filter, and wildcard and bracket characters are wrapped in brackets
                         ' so they match literally.
-                        parameterText = System.Text.RegularExpressions.Regex.Replace(TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" "), "[\[\]\*%]", "[$0]").Replace("'", "''")
+                        parameterText = LikeLiteral(TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" "))
 
                         ' Se si sta impostando modo corpo peso
                     ElseIf parameter = 5 Then
@@ -775,7 +775,7 @@ Public Class FormRicerca
                     Dim parameterText As String
 
                     ' Recupera il parametro di ricerca
-                    parameterText = System.Text.RegularExpressions.Regex.Replace(TxbSearchCustomer.Text.TrimStart(" ").TrimEnd(" "), "[\[\]\*%]", "[$0]").Replace("'", "''")
+                    parameterText = LikeLiteral(TxbSearchCustomer.Text.TrimStart(" ").TrimEnd(" "))
 
                     ' Impostazione filtro righe tabella clienti
                     Select Case parameter
@@ -809,7 +809,7 @@ Public Class FormRicerca
                     currentParameter = 0
 
                     ' Recupera il parametro di ricerca
-                    Dim parameterText As String = System.Text.RegularExpressions.Regex.Replace(TxbSearchCategory.Text.TrimStart(" ").TrimEnd(" "), "[\[\]\*%]", "[$0]").Replace("'", "''")
+                    Dim parameterText As String = LikeLiteral(TxbSearchCategory.Text.TrimStart(" ").TrimEnd(" "))
 
                     CategoriesBindingSource.Filter = "(Name LIKE '%" & parameterText & "%') AND (ID > 0)"
 

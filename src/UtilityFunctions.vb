@@ -120,6 +120,14 @@ Friend Module UtilityFunctions
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The text as a row filter's LIKE literal that matches it as written: [, ], * and % are
+    ''' wrapped in brackets and single quotes doubled, so 50% gives 50[%] and O'Neil gives O''Neil.
+    ''' </summary>
+    Public Function LikeLiteral(ByVal text As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(text, "[\[\]*%]", "[$0]").Replace("'", "''")
+    End Function
+
     Public Enum SCANNER_VALIDATION
         NONE
         DIRECT
