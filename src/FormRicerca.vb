@@ -58,7 +58,8 @@ Public Class FormRicerca
             currentId = Value
         End Set
         Get
-            ' After closing this holds the ID of the current row, or 0 when the list was empty.
+            ' After a pick this holds the ID of the picked row; after a cancel, or with an empty
+            ' list, 0.
             Return currentId
         End Get
     End Property
@@ -166,12 +167,14 @@ Public Class FormRicerca
         ' Setta id di default
         currentId = 0
 
+        ' Only a pick, a double click that sets OK, hands on an ID. The close button and the
+        ' window's own close give Cancel and leave 0, so the archive stays where it was.
+        If Me.DialogResult <> DialogResult.OK Then Exit Sub
+
         ' In funzione della tabella corrente
         Select Case currentTable
 
-            ' This handler runs on every close, including the close button whose DialogResult is
-            ' Cancel. id therefore always ends up holding the current row's ID, or 0. The caller
-            ' must look at the dialog result to tell a pick from a cancel.
+            ' After a pick id holds the current row's ID, or 0 when the list is empty.
             Case PRODUCT
 
                 ' Se ci sono prodotti in tabella
@@ -1411,6 +1414,7 @@ Public Class FormRicerca
         End Select
 
         ' Chiude la finestra corrente
+        Me.DialogResult = DialogResult.OK
         Me.Close()
 
     End Sub

@@ -240,6 +240,15 @@ Public Class FormArchivioTests
                                                               End Sub)))
             Assert.Equal(6, archive.CustomersBindingSource.Position)
             Assert.Equal("Rossi Mario", archive.DataGridCustomers.CurrentRow.Cells("ColumnCustomerName").Value)
+            ' The close button cancels: the archive stays where it was.
+            Assert.Equal(0, Answering(Sub() Click(archive.BtnSearchCustomer),
+                                      Showing(Of FormRicerca)(Sub(search)
+                                                                  search.ActiveControl = search.TxbSearchCustomer
+                                                                  search.TxbSearchCustomer.Text = "bian"
+                                                                  Assert.Equal(1, search.DataGridCustomers.RowCount)
+                                                                  search.BtnClose.PerformClick()
+                                                              End Sub)))
+            Assert.Equal(6, archive.CustomersBindingSource.Position)
         Finally
             CloseAll()
         End Try
