@@ -299,11 +299,12 @@ Partial Public Class FormMain
                                     ' year ending in 31, scale 3 and progressive 123 give "31" &
                                     ' "3" & "000123" = 313000123.
                                     Dim progrX As String = progr.ToString.PadLeft(6, "0"c)
-                                    Dim progrV As Integer = CInt(idscalascaleX & progrX)
-                                    ' While that number is taken, the leading part is replaced by
-                                    ' a random three-digit number and the six-digit progressive is
-                                    ' kept. This repeats until a free value is found.
-                                    While bdS.Find("Progressive", progrV) >= 0
+                                    Dim progrV As Long = CLng(idscalascaleX & progrX)
+                                    ' While that number is taken, or too large for the Progressive
+                                    ' column as a scale id of 10 or more makes it, the leading part
+                                    ' is replaced by a random three-digit number and the six-digit
+                                    ' progressive is kept. This repeats until a free value is found.
+                                    While progrV > Integer.MaxValue OrElse bdS.Find("Progressive", CInt(progrV)) >= 0
                                         progrV = CInt(New Random().Next(1000).ToString.PadLeft(3, "0"c) & progrX)
                                     End While
                                     drN.Item("Progressive") = progrV

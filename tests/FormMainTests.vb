@@ -215,6 +215,17 @@ Public Class FormMainTests
             Assert.Equal({"Mele", "1.25"}, {reading("ProductName").ToString(), CSng(reading("Net")).ToString(Globalization.CultureInfo.InvariantCulture)})
             ' Its progressive is the number the new row took before the update, counted up as the server counts.
             Assert.True(CInt(reading("Progressive")) > 0, reading("Progressive").ToString())
+            ' Set to unload (deviceParameters(DEVICE_MODE)), the scanner reads a label of that reading:
+            ' device 10, its date and progressive. The unload is stored and both are marked managed.
+            Field(Of List(Of String)())(form, "deviceParameters")(3)(9) = UtilityFunctions.UNLOAD
+            Dim said As New List(Of String)
+            Answering(Sub()
+                          devices.Run("scan", "10", "10" & Now.ToString("yyyyMMdd") & CInt(reading("Progressive")).ToString("000000"))
+                          WaitFor(Function() Stored().Select("IdScale = 10 AND Managed = TRUE").Length = 2 OrElse said.Count > 0)
+                      End Sub, Reply(DialogResult.OK, said))
+            Assert.Empty(said)
+            Dim unload As DataRow = Stored().Select("IdScale = 10 AND Mode = '" & UtilityFunctions.OUTPUT & "'").Single()
+            Assert.Equal(unload("Progressive"), Stored().Select("ID = " & reading("ID").ToString())(0)("Progressive"))
 
             ' The close button of the current scale: link closed, device free and off.
             form.BtnCloseScale.PerformClick()
